@@ -49,7 +49,7 @@ Public Class Form3
     Public Sub CopyStringToLines(ByVal FileMode As FileMode, Optional ByVal ComboList As System.Windows.Forms.ComboBox = Nothing, Optional ByVal LineLine As String = "")
         ' Each Write(String) stores a length-prefixed string, so the list file is a run of such
         ' strings rather than text lines and must be read back with BinaryReader.ReadString.
-        Dim bw As New BinaryWriter(File.Open(AppSettings.IndexListPath, FileMode), AppSettings.ListEncoding)
+        Dim bw As New BinaryWriter(File.Open(Module1.IndexListPath, FileMode), Module1.FileEncoding)
         If Not ComboList Is Nothing Then
             Dim Item As String
             For Each Item In ComboList.Items

@@ -1,7 +1,7 @@
 Public Class IndexProgressForm
 
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
-        IndexBuilder.StopRequested = True
+        Module1.StopRequested = True
         Me.lblStatus.Text = "מבצע עצירה ..."
         ' Re-enabled only on closing, so stop is requested once per showing.
         Me.btnStop.Enabled = False

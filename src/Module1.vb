@@ -8,7 +8,7 @@ Module Module1
     Public Const MF_ENABLED As Long = 0
     Public Const SC_CLOSE As Integer = 61536
     Public IsBusy As Boolean = False
-    Public SharedData As 楺樚
+    Public SharedData As Search
     Public SearchMode As Short
     Public SearchOption As Short
     Public SearchWatch As New Stopwatch

@@ -243,11 +243,11 @@ Friend Class Search
                     _positionCache.RemoveAt(i)
                 Next
             End If
-            ' A set 楺氾.楺汒 also empties both caches, and it is reset here so that happens once.
-            If Not UseCache Or 楺氾.楺汒 Then
+            ' A set Module1.IsBusy also empties both caches, and it is reset here so that happens once.
+            If Not UseCache Or Module1.IsBusy Then
                 _positionCache.Clear()
                 _wordCache.Clear()
-                楺氾.楺汒 = False
+                Module1.IsBusy = False
             End If
             .SearchThread = New Thread(AddressOf SearchFolders)
             .SearchThread.Priority = ThreadPriority.Highest
@@ -256,7 +256,7 @@ Friend Class Search
     End Sub
 
     Private Sub SearchFolders()
-        楺氾.楺汚.Reset()
+        Module1.SearchWatch.Reset()
         Dim dataStream As FileStream
         Dim dataReader As BinaryReader
         Dim data() As Byte
@@ -277,16 +277,16 @@ Friend Class Search
                 ' The whole index is loaded into memory so that parsing and seeks do not touch
                 ' the disk. CInt limits it to under 2 GB.
                 dataStream = New FileStream(folder & "\sun.dat", FileMode.Open)
-                dataReader = New BinaryReader(dataStream, 楺氾.楺池)
+                dataReader = New BinaryReader(dataStream, Module1.FileEncoding)
                 ReDim data(CInt(dataReader.BaseStream.Length - 1))
                 dataReader.Read(data, 0, CInt(dataReader.BaseStream.Length))
                 dataReader.Close()
                 dataStream.Close()
                 memory = New MemoryStream(data)
-                _indexReader = New BinaryReader(memory, 楺氾.楺池)
+                _indexReader = New BinaryReader(memory, Module1.FileEncoding)
                 ' sum2.dat must sit next to sun.dat. It stays open for the whole folder,
                 ' because every entry seeks into it.
-                _positionsReader = New BinaryReader(File.Open(folder & "\sum2.dat", FileMode.Open), 楺氾.楺池)
+                _positionsReader = New BinaryReader(File.Open(folder & "\sum2.dat", FileMode.Open), Module1.FileEncoding)
                 counter = 0
                 length = _indexReader.BaseStream.Length
                 Do While _indexReader.BaseStream.Position < length And Not Interrupt
@@ -345,16 +345,16 @@ Friend Class Search
     ''' </summary>
     Private Sub ReadFileEntry(ByRef filePath As String, ByRef positions As List(Of Integer))
         Dim wordIndexes As New List(Of Integer)
-        Dim wordList As 楺浆.楺浰 = Nothing
+        Dim wordList As IndexBuilder.WordList = Nothing
         filePath = _indexReader.ReadString()
         Dim skipOffset As Long = _indexReader.ReadInt64()
         Dim unusedText As String = _indexReader.ReadString()
-        wordList.楺浴 = _indexReader.ReadInt64()
+        wordList.PositionsOffset = _indexReader.ReadInt64()
         Dim readWords As Boolean
         Dim foundIndex As Integer
         Dim pattern As String
         Dim starPosition As Short
-        Dim positionArrays() As 楺浆.楺浶
+        Dim positionArrays() As IndexBuilder.WordPositions
         Dim found As Boolean
         Dim p, q, r As Integer
         ' Term and word objects are reused for every entry, so results from the previous file
@@ -396,23 +396,23 @@ Friend Class Search
                     starPosition = InStr(pattern, 枅枢.斠斑曮)
                     Select Case starPosition
                         Case 0
-                            foundIndex = FindWord(wordList.楺浲, pattern)
+                            foundIndex = FindWord(wordList.Words, pattern)
                             If foundIndex > -1 Then
                                 wordIndexes.Add(foundIndex)
                                 word.Indexes.Add(foundIndex)
                                 found = True
                             End If
                         Case 1
-                            For p = 0 To wordList.楺浲.Length - 1
-                                If MatchesWildcard(pattern, wordList.楺浲(p)) Then
+                            For p = 0 To wordList.Words.Length - 1
+                                If MatchesWildcard(pattern, wordList.Words(p)) Then
                                     word.Indexes.Add(p)
                                     wordIndexes.Add(p)
                                     found = True
                                 End If
                             Next
                         Case Is > 1
-                            For q = 0 To wordList.楺浲.Length - 1
-                                If pattern(0) = wordList.楺浲(q)(0) AndAlso MatchesWildcard(pattern, wordList.楺浲(q)) Then
+                            For q = 0 To wordList.Words.Length - 1
+                                If pattern(0) = wordList.Words(q)(0) AndAlso MatchesWildcard(pattern, wordList.Words(q)) Then
                                     word.Indexes.Add(q)
                                     wordIndexes.Add(q)
                                     found = True
@@ -450,7 +450,7 @@ Friend Class Search
             LoadCachedPositions(filePath, wordIndexes, positionArrays)
         End If
         If wordIndexes.Count > 0 Then
-            ReadPositions(_positionsReader, wordList.楺浴, positionArrays, wordIndexes)
+            ReadPositions(_positionsReader, wordList.PositionsOffset, positionArrays, wordIndexes)
         End If
         If UseCache Then
             ' Only indexes still in wordIndexes are stored, which are the ones just read from
@@ -460,15 +460,15 @@ Friend Class Search
         For Each term As SearchTerm In Terms
             For Each word As SearchTerm.TermWord In term.Words
                 For Each index As Integer In word.Indexes
-                    term.Positions.AddRange(positionArrays(index).楺浸)
+                    term.Positions.AddRange(positionArrays(index).Positions)
                     If word.IncludeB Then
-                        term.Positions.AddRange(positionArrays(index).楺浼)
+                        term.Positions.AddRange(positionArrays(index).PositionsB)
                     End If
                     If word.IncludeA Then
-                        term.Positions.AddRange(positionArrays(index).楺浺)
+                        term.Positions.AddRange(positionArrays(index).PositionsA)
                     End If
                     If word.IncludeC Then
-                        term.Positions.AddRange(positionArrays(index).楺浾)
+                        term.Positions.AddRange(positionArrays(index).PositionsC)
                     End If
                 Next
             Next
@@ -480,13 +480,13 @@ Friend Class Search
     ''' The stored count is the last index, so count + 1 strings are read; a stored 2 gives 3
     ''' words. FindWord depends on this list being sorted.
     ''' </summary>
-    Public Sub ReadWordList(ByRef wordList As 楺浆.楺浰)
+    Public Sub ReadWordList(ByRef wordList As IndexBuilder.WordList)
         Dim count, i As Integer
         With _indexReader
             count = .ReadInt32()
-            ReDim wordList.楺浲(count)
+            ReDim wordList.Words(count)
             For i = 0 To count
-                wordList.楺浲(i) = .ReadString()
+                wordList.Words(i) = .ReadString()
             Next
         End With
     End Sub
@@ -497,7 +497,7 @@ Friend Class Search
     ''' that are not wanted are skipped by byte count. wordIndexes must be ascending without
     ''' repeats, because listIndex only advances on a match.
     ''' </summary>
-    Public Sub ReadPositions(ByRef reader As BinaryReader, ByRef offset As Long, ByRef positions() As 楺浆.楺浶, ByRef wordIndexes As List(Of Integer))
+    Public Sub ReadPositions(ByRef reader As BinaryReader, ByRef offset As Long, ByRef positions() As IndexBuilder.WordPositions, ByRef wordIndexes As List(Of Integer))
         Dim listIndex As Integer = 0
         reader.BaseStream.Seek(offset, SeekOrigin.Begin)
         Dim count, i, length, j, shortCount, k, shortLength, m As Integer
@@ -513,9 +513,9 @@ Friend Class Search
                     length = .ReadInt32()
                     If i = wordIndexes(listIndex) Then
                         listIndex += 1
-                        ReDim positions(i).楺浸(length)
+                        ReDim positions(i).Positions(length)
                         For j = 0 To length
-                            positions(i).楺浸(j) = .ReadInt32()
+                            positions(i).Positions(j) = .ReadInt32()
                         Next
                     Else
                         .ReadBytes(4 * (length + 1))
@@ -531,9 +531,9 @@ Friend Class Search
                     shortLength = .ReadUInt16() - 1
                     If k = wordIndexes(listIndex) Then
                         listIndex += 1
-                        ReDim positions(k).楺浸(shortLength)
+                        ReDim positions(k).Positions(shortLength)
                         For m = 0 To shortLength
-                            positions(k).楺浸(m) = .ReadUInt16()
+                            positions(k).Positions(m) = .ReadUInt16()
                         Next
                     Else
                         .ReadBytes(2 * (shortLength + 1))
@@ -544,7 +544,7 @@ Friend Class Search
     End Sub
 
     ''' <summary>
-    ''' Each entry of 楺氾.楺汸 gets 枅枢.旊斑服 inserted before it, and the text is then split on
+    ''' Each entry of Module1.Separators gets 枅枢.旊斑服 inserted before it, and the text is then split on
     ''' 枅枢.旌斑朎. If reading fails, the message is shown and whatever text is in builder is still
     ''' split.
     ''' </summary>
@@ -554,7 +554,7 @@ Friend Class Search
         Dim builder As New StringBuilder()
         Dim separators() As String
         Try
-            楺楺.楺榈(builder, filePath, Nothing)
+            TextExtractor.AppendFileText(builder, filePath, Nothing)
         Catch ex As Exception
             MsgBox(枅枢.早斑曯 & 枅枢.斪斑曰 & 枅枢.於斑曱 & 枅枢.斨斑曲 & 枅枢.斮斑曳 & 枅枢.斸斑更 &
                 枅枢.斣斑曵 & 枅枢.旘斑曶 & 枅枢.旨斑曷 & 枅枢.旞斑書 & 枅枢.旬斑曹 & 枅枢.斢斑曺 &
@@ -563,7 +563,7 @@ Friend Class Search
                 枅枢.斪斑朇 & 枅枢.斚斑月 & 枅枢.旊斑有 & 枅枢.斵斑朊 & 枅枢.旙斑朋 & 枅枢.斚斑朌 &
                 vbCrLf & filePath & vbCrLf & ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
         End Try
-        For Each marker As String In 楺氾.楺汸
+        For Each marker As String In Module1.Separators
             builder.Replace(marker, 枅枢.旊斑服 & marker)
         Next
         separators = New String() {枅枢.旌斑朎}
@@ -574,7 +574,7 @@ Friend Class Search
 
     ''' <summary>
     ''' resultNumber is 1-based into LastResults; 0 or a value past the count throws
-    ''' ArgumentOutOfRangeException. The viewer file 楺氾.楺汞 is overwritten on every call.
+    ''' ArgumentOutOfRangeException. The viewer file Module1.HitsPath is overwritten on every call.
     ''' </summary>
     Public Sub ShowResult(ByVal resultNumber As Integer)
         Dim half As Integer = ContextWidth \ 2
@@ -599,7 +599,7 @@ Friend Class Search
         With LastResults(resultNumber - 1)
             ' A missing file gets a message naming its path written in place of passages.
             If Not File.Exists(.FilePath) Then
-                File.WriteAllText(楺氾.楺汞, 枅枢.斗斑朢 & 枅枢.旚斑朣 & 枅枢.斬斑朤 & 枅枢.旪斑朥 & 枅枢.旃斑朦 & 枅枢.旚斑朧 &
+                File.WriteAllText(Module1.HitsPath, 枅枢.斗斑朢 & 枅枢.旚斑朣 & 枅枢.斬斑朤 & 枅枢.旪斑朥 & 枅枢.旃斑朦 & 枅枢.旚斑朧 &
                     枅枢.旃斑木 & 枅枢.旚斑朩 & 枅枢.族斑未 & 枅枢.旖斑末 & 枅枢.旰斑本 & 枅枢.旖斑札 &
                     枅枢.斝斑朮 & 枅枢.斬斑术 & 枅枢.斢斑朰 & 枅枢.斷斑朱 & 枅枢.斨斑朲 & 枅枢.旑斑朳 &
                     枅枢.斩斑朴 & 枅枢.旫斑朵 & 枅枢.旛斑朶 & 枅枢.斧斑朷 & 枅枢.斾斑朸 & 枅枢.旕斑朹 &
@@ -685,7 +685,7 @@ Friend Class Search
             builder.Replace(vbCrLf, 枅枢.旆斒无 & 枅枢.斥斒旡 & 枅枢.旞斒既 & 枅枢.旱斒旣 & 枅枢.旎斒旤 & 枅枢.斦斒日)
             content = Header & builder.ToString() & Footer
         End If
-        File.WriteAllText(楺氾.楺汞, content, Encoding.UTF8)
+        File.WriteAllText(Module1.HitsPath, content, Encoding.UTF8)
     End Sub
 
     Private Function GetLines(ByRef lines() As String, ByRef fromLine As Long, ByRef toLine As Long, Optional ByVal markLast As Boolean = True) As String
@@ -870,7 +870,7 @@ Friend Class Search
     ''' wordIndexes must be ascending for FindIndex. Each found index is used before RemoveAt
     ''' shortens the list.
     ''' </summary>
-    Private Sub LoadCachedPositions(ByRef folder As String, ByRef wordIndexes As List(Of Integer), ByRef positions() As 楺浆.楺浶)
+    Private Sub LoadCachedPositions(ByRef folder As String, ByRef wordIndexes As List(Of Integer), ByRef positions() As IndexBuilder.WordPositions)
         Dim cacheIndex As Integer = FindPositionCache(folder, cacheIndex)
         Dim found As Integer
         If cacheIndex > -1 Then
@@ -894,7 +894,7 @@ Friend Class Search
         Return -1
     End Function
 
-    Private Sub StorePositions(ByRef positions() As 楺浆.楺浶, ByRef folder As String, ByRef wordIndexes As List(Of Integer))
+    Private Sub StorePositions(ByRef positions() As IndexBuilder.WordPositions, ByRef folder As String, ByRef wordIndexes As List(Of Integer))
         Dim cache As FolderPositionCache
         Dim cacheIndex As Integer = FindPositionCache(folder, cacheIndex)
         Dim i As Integer
@@ -1063,7 +1063,7 @@ Friend Class Search
 
         Public Structure CachedPositions
             Public WordIndex As Integer
-            Public Positions As 楺浆.楺浶
+            Public Positions As IndexBuilder.WordPositions
         End Structure
     End Class
 

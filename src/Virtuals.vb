@@ -109,7 +109,7 @@ NF:             Try
             Case StringTable.LetterX1 & StringTable.LetterL3 & StringTable.LetterS4 & StringTable.LetterM5
 FX:
                 Try
-                    output.Append(New 楺榞(filePath).楺榰)
+                    output.Append(New XlsxText(filePath).Text)
                 Catch ex As Exception
                     GoTo CF
                 End Try
@@ -123,7 +123,7 @@ FX:
             Case StringTable.LetterD5 & StringTable.LetterO4 & StringTable.LetterT3 & StringTable.LetterX3
 DOCX:
                 Try
-                    output.Append(New 楺洊(filePath).楺洜)
+                    output.Append(New DocxText(filePath).Text)
                 Catch ex As Exception
                     GoTo CF
                 End Try

@@ -3,12 +3,12 @@ Public Class חלון_הגדרות
         ' Cancelling the picker leaves the label and font unchanged.
         If דיאלוג_גופן.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             With דיאלוג_גופן.Font
-                תווית_גופן.Text = 枅枎.旜斐斑 & 枅枎.旣斐斒 & 枅枎.斥斐斓 & 枅枎.斿斐斔 & 枅枎.旧斐斕 & 枅枎.旣斐斖 & _
-                    枅枎.斺斐斗 & 枅枎.斿斐斘 & 枅枎.斳斐料 & 枅枎.斩斐斚 & 枅枎.旡斐斛 & 枅枎.旇斐斜 & _
-                    枅枎.旆斐斝 & 枅枎.族斐斞 & 枅枎.料斐斟 & 枅枎.旘斐斠 & 枅枎.斪斐斡 & 枅枎.斖斐斢 & _
-                    枅枎.斬斐斣 & 枅枎.旱斐斤 & 枅枎.斱斐斥 & 枅枎.旑斐斦 & 枅枎.斵斐斧 & 枅枎.斵斐斨 & _
-                    枅枎.斱斐斩 & 枅枎.斦斐斪 & .Name & 枅枎.斦斐斫 & 枅枎.斻斐斬 & 枅枎.旎斐断 & _
-                    枅枎.斩斐斮 & 枅枎.旕斐斯 & 枅枎.旋斐新 & 枅枎.旍斐斱 & .Size
+                תווית_גופן.Text = HebrewChars.He6 & HebrewChars.Gimel5 & HebrewChars.Vav3 & HebrewChars.Pe3 & HebrewChars.FinalNun4 & HebrewChars.Space13 & _
+                    HebrewChars.He4 & HebrewChars.Nun1 & HebrewChars.Bet1 & HebrewChars.Het1 & HebrewChars.Resh2 & HebrewChars.Space10 & _
+                    HebrewChars.He5 & HebrewChars.Vav7 & HebrewChars.Alef1 & HebrewChars.Colon3 & HebrewChars.Space6 & HebrewChars.Shin1 & _
+                    HebrewChars.FinalMem1 & HebrewChars.Space14 & HebrewChars.Gimel2 & HebrewChars.Vav8 & HebrewChars.Pe2 & HebrewChars.FinalNun1 & _
+                    HebrewChars.Colon1 & HebrewChars.Space4 & .Name & HebrewChars.Space5 & HebrewChars.Gimel3 & HebrewChars.Vav6 & _
+                    HebrewChars.Dalet1 & HebrewChars.Lamed2 & HebrewChars.Colon2 & HebrewChars.Space12 & .Size
             End With
         End If
     End Sub
@@ -17,8 +17,8 @@ Public Class חלון_הגדרות
         My.Settings.גופן_תוצאות = דיאלוג_גופן.Font
         My.Settings.Save()
         ' When this is Nothing, the font is still saved but not applied now.
-        If 楺氾.楺汔 IsNot Nothing Then
-            楺氾.楺汔.楺樢 = My.Settings.גופן_תוצאות
+        If Module1.SharedData IsNot Nothing Then
+            Module1.SharedData.Font = My.Settings.גופן_תוצאות
         End If
     End Sub
     '    form load
@@ -26,12 +26,12 @@ Public Class חלון_הגדרות
         ' Seeding the dialog with the stored font means OK without picking re-saves that font, and
         ' the picker opens on it.
         With My.Settings.גופן_תוצאות
-            תווית_גופן.Text = 枅枎.斘斐斲 & 枅枎.斕斐斳 & 枅枎.斠斐斴 & 枅枎.斩斐斵 & 枅枎.斸斐斶 & 枅枎.旋斐斷 & _
-                枅枎.断斐斸 & 枅枎.旤斐方 & 枅枎.旪斐斺 & 枅枎.旅斐斻 & 枅枎.斷斐於 & 枅枎.斑斐施 & _
-                枅枎.斪斐斾 & 枅枎.斡斐斿 & 枅枎.旑斐旀 & 枅枎.旳斐旁 & 枅枎.新斐旂 & 枅枎.斩斐旃 & _
-                枅枎.旨斐旄 & 枅枎.斝斐旅 & 枅枎.旉斐旆 & 枅枎.旍斐旇 & 枅枎.旎斐旈 & 枅枎.旖斐旉 & _
-                枅枎.旦斐旊 & 枅枎.斚斐旋 & .Name & 枅枎.斸斐旌 & 枅枎.旣斐旍 & 枅枎.斫斐旎 & _
-                枅枎.旔斐族 & 枅枎.斸斐旐 & 枅枎.旤斐旑 & 枅枎.於斐旒 & .Size
+            תווית_גופן.Text = HebrewChars.He1 & HebrewChars.Gimel1 & HebrewChars.Vav1 & HebrewChars.Pe1 & HebrewChars.FinalNun2 & HebrewChars.Space11 & _
+                HebrewChars.He3 & HebrewChars.Nun2 & HebrewChars.Bet2 & HebrewChars.Het2 & HebrewChars.Resh1 & HebrewChars.Space1 & _
+                HebrewChars.He2 & HebrewChars.Vav2 & HebrewChars.Alef2 & HebrewChars.Colon6 & HebrewChars.Space7 & HebrewChars.Shin2 & _
+                HebrewChars.FinalMem2 & HebrewChars.Space3 & HebrewChars.Gimel4 & HebrewChars.Vav5 & HebrewChars.Pe4 & HebrewChars.FinalNun3 & _
+                HebrewChars.Colon5 & HebrewChars.Space2 & .Name & HebrewChars.Space8 & HebrewChars.Gimel6 & HebrewChars.Vav4 & _
+                HebrewChars.Dalet2 & HebrewChars.Lamed1 & HebrewChars.Colon4 & HebrewChars.Space9 & .Size
         End With
         דיאלוג_גופן.Font = My.Settings.גופן_תוצאות
     End Sub

@@ -24,7 +24,7 @@ Public Class 楺潤
     End Sub
 
     Private Sub StartSearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartSearchButton.Click
-        If Not System.IO.File.Exists(楺氾.楺汤) Then
+        If Not System.IO.File.Exists(Module1.IndexListPath) Then
             MsgBox("לא ניתן לפתוח או להריץ את התוכנה במחשב זה.." & vbCrLf _
             & "ISSHERCY.INI או DUMMY.INI במחשב זה מאותו מיקום." & vbCrLf _
             & "המחפש Microsoft IFilter ייתכן כי דרוש לרכוש ולהתקין את התוכנה" & vbCrLf _
@@ -43,20 +43,20 @@ Public Class 楺潤
 
     Private Sub ResultsGrid_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ResultsGrid.ColumnHeaderMouseClick
         If e.ColumnIndex = 3 Then
-            If 楺氾.楺汖 = 2 Then
+            If Module1.SearchMode = 2 Then
                 ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Ascending, 3))
-                楺氾.楺汖 = 1
+                Module1.SearchMode = 1
             Else
                 ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Descending, 3))
-                楺氾.楺汖 = 2
+                Module1.SearchMode = 2
             End If
         ElseIf e.ColumnIndex = 0 Then
-            If 楺氾.楺汘 = 2 Then
+            If Module1.SearchOption = 2 Then
                 ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Ascending, 5))
-                楺氾.楺汘 = 1
+                Module1.SearchOption = 1
             Else
                 ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Descending, 5))
-                楺氾.楺汘 = 2
+                Module1.SearchOption = 2
             End If
         End If
     End Sub
@@ -71,8 +71,8 @@ Public Class 楺潤
                      & "docs.university.example/PHT/TTstage2.htm or http://www.pages.example/~user/photos.htm  Ignore ﻿Google results at .NET - It works! - CodeProject " & vbCrLf _
                      & "for an allowance in the bandwidth RIBA ( Ridge Interference Bandwidth Array ) beln gib dos"
                     MainStatusStrip.Refresh()
-                    楺氾.楺汔.楺檰(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
-                    DocumentBrowser.Navigate(楺氾.楺汞)
+                    Module1.SharedData.ShowResult(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
+                    DocumentBrowser.Navigate(Module1.HitsPath)
                 End If
             End If
             Cursor = Cursors.Default
@@ -85,12 +85,12 @@ Public Class 楺潤
 
     Private Sub PageSizeComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSizeComboBox.TextChanged
         Try
-            楺氾.楺汔.楺樠 = PageSizeComboBox.Text
+            Module1.SharedData.ContextWidth = PageSizeComboBox.Text
             If Not 楺潨 Then
                 Cursor = Cursors.WaitCursor
                 Try
-                    楺氾.楺汔.楺檰(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
-                    DocumentBrowser.Navigate(楺氾.楺汞)
+                    Module1.SharedData.ShowResult(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
+                    DocumentBrowser.Navigate(Module1.HitsPath)
                 Catch ex As Exception
 
                 End Try
@@ -113,7 +113,7 @@ Public Class 楺潤
     End Sub
 
     Private Sub OpenDocumentButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDocumentButton.Click
-        My.Forms.楺洪.ShowDialog()
+        My.Forms.חלון_הגדרות.ShowDialog()
     End Sub
 
     Private Sub HighlightButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HighlightButton.CheckedChanged
@@ -148,7 +148,7 @@ Public Class 楺潤
         & "Bible, thought to have been originally composed in Hebrew, is the holy book of Christianity בְּרֵאשִׁית, this word occurs 55 times of Genesis 50 chapters המילה בראשית" & vbCrLf _
         & "Church record reads לתגובה מלאה, יש לשלוח את התגובה למייל או" & vbCrLf _
         & "Works - of - Justification December 2016 - 1100 Dalton was the interpreter for Rev indicates that the commentary of ordination be reconsidered, set aside, and annulled" & vbCrLf, MsgBoxStyle.ApplicationModal + MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
-            楺氾.楺汔.楺樶 = True
+            Module1.SharedData.Interrupt = True
         End If
     End Sub
 
@@ -179,7 +179,7 @@ Public Class 楺潤
     End Sub
 
     Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
-        Dim dialog As New 楺滒
+        Dim dialog As New AboutForm
         dialog.ShowDialog()
     End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class 楺滠
     ''' <summary>
     ''' Replaced with a new instance on each start. The timer reads its counters.
     ''' </summary>
-    Public 楺沲 As 楺浆
+    Public 楺沲 As IndexBuilder
 
     ''' <summary>
     ''' Rebuilt from the list on each start, in the same order as the saved file.
@@ -37,40 +37,40 @@ Public Class 楺滠
         ' before Value so Value is checked against the new limit.
         statusText = "" & _
            "סה""כ זמן: " & Math.Floor(elapsed.TotalHours) & "s " & elapsed.Minutes & "d " & elapsed.Seconds & "." & (elapsed.Milliseconds / 10) & "ThSec" & vbNewLine & _
-           "מעבדים: " & 楺沲.楺浒.楺浞 & vbNewLine & _
-           "קבצים עם שגיאה: " & 楺沲.楺浒.楺浬 & vbNewLine & _
-           "קבצים שהושמו: " & 楺沲.楺浒.楺浤 & vbNewLine & _
-           "קבצים שהושמטו: " & 楺沲.楺浒.楺浢 & vbNewLine & _
-           "שגיאות: " & 楺沲.楺浒.楺浠
+           "מעבדים: " & 楺沲.Progress.CurrentFile & vbNewLine & _
+           "קבצים עם שגיאה: " & 楺沲.Progress.StatusText & vbNewLine & _
+           "קבצים שהושמו: " & 楺沲.Progress.IndexedFiles & vbNewLine & _
+           "קבצים שהושמטו: " & 楺沲.Progress.SkippedFiles & vbNewLine & _
+           "שגיאות: " & 楺沲.Progress.TotalFiles
 
-        楺槶.楺槾.Text = statusText
-        楺槶.楺樄.Maximum = 楺沲.楺浒.楺浠
-        楺槶.楺樄.Value = 楺沲.楺浒.楺浤
+        IndexProgressForm.lblOperationInfo.Text = statusText
+        IndexProgressForm.pbProgress.Maximum = 楺沲.Progress.TotalFiles
+        IndexProgressForm.pbProgress.Value = 楺沲.Progress.IndexedFiles
 
         ' A False flag means the scan has ended. The close command, timer and stopwatch are
         ' restored or stopped only here.
-        If 楺沲.楺浒.楺浦 = False Then
+        If 楺沲.Progress.IsRunning = False Then
 
-            楺漎.楺漜()
-            With 楺槶
-                .楺樀.Enabled = False
+            SleepPreventer.AllowSleep()
+            With IndexProgressForm
+                .btnStop.Enabled = False
                 ' This tests the text left from the earlier state, because the line below
                 ' overwrites it.
-                If .楺樂.Text.Contains("הסתיימה") Then
-                    .楺槾.Text = "סה""כ זמן: " & "s " & "d " & "." & "ThSec" & vbNewLine & _
+                If .lblStatus.Text.Contains("הסתיימה") Then
+                    .lblOperationInfo.Text = "סה""כ זמן: " & "s " & "d " & "." & "ThSec" & vbNewLine & _
                     "מעבדים: " & vbNewLine & _
                     "קבצים עם שגיאה: " & vbNewLine & _
                     "קבצים שהושמו: " & vbNewLine & _
                     "קבצים שהושמטו: " & vbNewLine & _
                     "שגיאות: "
-                    .楺樄.Value = .楺樄.Maximum
+                    .pbProgress.Value = .pbProgress.Maximum
                 End If
-                .楺樂.Text = 楺沲.楺浒.楺浬
+                .lblStatus.Text = 楺沲.Progress.StatusText
 
                 ' &HF060 is the system menu's Close command. Start passes it with &H2 and this
                 ' passes it with &H0, so the two calls form a pair.
-                Dim menuHandle As IntPtr = 楺氾.GetSystemMenu(.Handle, False)
-                楺氾.楺汄(menuHandle, &HF060, &H0)
+                Dim menuHandle As IntPtr = Module1.GetSystemMenu(.Handle, False)
+                Module1.EnableMenuItem(menuHandle, &HF060, &H0)
             End With
 
             elapsedWatch.Stop()
@@ -110,12 +110,12 @@ Public Class 楺滠
 
             楺滮.Enabled = True : elapsedWatch.Reset() : elapsedWatch.Start()
 
-            楺沲 = New 楺浆
+            楺沲 = New IndexBuilder
 
             楺沴.Clear()
             ' FileMode.Create truncates any earlier list. The encoding must match the reader in
             ' ReadFileList, or saved paths read back wrong.
-            Dim writer As New BinaryWriter(File.Open(楺滲.Text & "\indl.dat", FileMode.Create), 楺氾.楺池)
+            Dim writer As New BinaryWriter(File.Open(楺滲.Text & "\indl.dat", FileMode.Create), Module1.FileEncoding)
             ' The saved file and 楺沴 get the same items in the same order.
             For Each item As String In 楺滪.Items
                 writer.Write(item)
@@ -123,17 +123,17 @@ Public Class 楺滠
             Next
             writer.Close()
 
-            楺漎.楺漞()
-            楺沲.楺淌(楺沴, Path.GetDirectoryName(楺滲.Text), Path.GetFileName(楺滲.Text), 楺滰.Checked, 楺滺.Checked, 楺滼.Checked)
+            SleepPreventer.PreventSleep()
+            楺沲.Start(楺沴, Path.GetDirectoryName(楺滲.Text), Path.GetFileName(楺滲.Text), 楺滰.Checked, 楺滺.Checked, 楺滼.Checked)
 
-            With 楺槶
+            With IndexProgressForm
 
-                Dim menuHandle As IntPtr = 楺氾.GetSystemMenu(.Handle, False)
-                楺氾.楺汄(menuHandle, &HF060, &H2)
+                Dim menuHandle As IntPtr = Module1.GetSystemMenu(.Handle, False)
+                Module1.EnableMenuItem(menuHandle, &HF060, &H2)
 
                 ' The progress bar is reset before ShowDialog blocks. The modal loop still pumps
                 ' messages, so timer ticks keep updating the dialog.
-                .楺樄.Value = 0 : .ShowDialog()
+                .pbProgress.Value = 0 : .ShowDialog()
             End With
 
         End If
@@ -252,11 +252,11 @@ Public Class 楺滠
         For Each item As String In 楺滲.Items
             profiles.Add(item)
         Next
-        楺渨.楺渪 = profiles.ToArray
+        Form3.Lines = profiles.ToArray
 
         ' On OK the combo is reloaded and the last entry, taken as the new profile, is selected.
-        If 楺渨.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            楺氾.楺汴(楺滲)
+        If Form3.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Module1.LoadIndexList(楺滲)
             楺滲.SelectedIndex = 楺滲.Items.Count - 1
             UpdateButtonsState()
         End If
@@ -264,7 +264,7 @@ Public Class 楺滠
     End Sub
 
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        楺氾.楺汴(楺滲)
+        Module1.LoadIndexList(楺滲)
     End Sub
 
     Private Sub ProfileCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滲.SelectedIndexChanged
@@ -287,7 +287,7 @@ Public Class 楺滠
 
         Dim items As New List(Of String)
 
-        Dim reader As New BinaryReader(File.Open(basePath & "\indl.dat", FileMode.Open), 楺氾.楺池)
+        Dim reader As New BinaryReader(File.Open(basePath & "\indl.dat", FileMode.Open), Module1.FileEncoding)
         ' Each item is a length-prefixed string as written by BinaryWriter.Write. Reading stops at
         ' the end of the stream.
         Do Until reader.BaseStream.Position >= reader.BaseStream.Length
@@ -352,10 +352,10 @@ Public Class 楺滠
                     vbNewLine & profilePath, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                 End If
 
-                File.Delete(楺氾.楺汦)
-                File.Delete(楺氾.楺汨)
+                File.Delete(Module1.IndexScPath)
+                File.Delete(Module1.SIndexPath)
 
-                楺渨.楺游(System.IO.FileMode.Create, 楺滲, "") : UpdateButtonsState()
+                Form3.CopyStringToLines(System.IO.FileMode.Create, 楺滲, "") : UpdateButtonsState()
 
             End If : Catch ex As Exception : MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading) : End Try
 
@@ -401,7 +401,7 @@ Public Class 楺滠
 
             ' GetExtension returns ".dat", so a folder counts as a base folder only if it directly
             ' holds "Start_SavingFileName.dat".
-            Dim files() As String = Directory.GetFiles(楺漆.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), SearchOption.TopDirectoryOnly)
+            Dim files() As String = Directory.GetFiles(楺漆.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), IO.SearchOption.TopDirectoryOnly)
 
             If files.Length > 0 Then
 
@@ -416,7 +416,7 @@ Public Class 楺滠
                 Else
 
                     楺滲.Items.Add(楺漆.SelectedPath)
-                    楺渨.楺游(System.IO.FileMode.Create, 楺滲, "")
+                    Form3.CopyStringToLines(System.IO.FileMode.Create, 楺滲, "")
 
                     楺滲.SelectedIndex = 楺滲.Items.Count - 1
 

@@ -1,0 +1,4 @@
+Public Class LoadSearchForm
+    Inherits Form
+    Public SelectedSearch As SavedSearch
+End Class
