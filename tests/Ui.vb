@@ -1,0 +1,51 @@
+<Assembly: Apartment(Threading.ApartmentState.STA)>
+
+''' <summary>
+''' Runs the program's windows the way a user would: answers the modal windows and message boxes
+''' they open.
+''' </summary>
+Public Module Ui
+    ''' <summary>Runs action; every modal window it opens is recorded and closed with answer.</summary>
+    Public Function Modal(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of Form)
+        Dim seen As New List(Of Form)
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each shown As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If shown.Modal AndAlso Not seen.Contains(shown) Then
+                                            seen.Add(shown)
+                                            shown.DialogResult = answer
+                                        End If
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Stop()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>The text of a message box that Modal recorded.</summary>
+    Public Function MessageText(ByVal box As Form) As String
+        Dim field = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(field Is Nothing, box.Text, CStr(field.GetValue(box)))
+    End Function
+
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "search-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>Points the program's files (inds.dat, his.dat, hits.html ...) at a fresh folder.</summary>
+    Public Function UseFreshDataFolder() As String
+        Dim folder As String = NewFolder()
+        Module1.IndexListPath = Path.Combine(folder, "inds.dat")
+        Module1.HistoryPath = Path.Combine(folder, "his.dat")
+        Module1.HitsPath = Path.Combine(folder, "hits.html")
+        Module1.IndexScPath = Path.Combine(folder, "indsc.dat")
+        Module1.SIndexPath = Path.Combine(folder, "sinds.dat")
+        Return folder
+    End Function
+End Module
