@@ -5,15 +5,19 @@
 ''' they open.
 ''' </summary>
 Public Module Ui
-    ''' <summary>Runs action; every modal window it opens is recorded and closed with answer.</summary>
-    Public Function Modal(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of Form)
-        Dim seen As New List(Of Form)
+    ''' <summary>
+    ''' Runs action; every new modal window it opens is recorded and closed with answer, or handed to
+    ''' act, which answers it, once ready says it may be.
+    ''' </summary>
+    Public Function Modal(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK, Optional ByVal act As Action(Of Form) = Nothing, Optional ByVal ready As Func(Of Boolean) = Nothing) As List(Of Form)
+        Dim seen As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim before As Integer = seen.Count
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     For Each shown As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                        If shown.Modal AndAlso Not seen.Contains(shown) Then
+                                        If shown.Modal AndAlso Not seen.Contains(shown) AndAlso (ready Is Nothing OrElse ready()) Then
                                             seen.Add(shown)
-                                            shown.DialogResult = answer
+                                            If act Is Nothing Then shown.DialogResult = answer Else act(shown)
                                         End If
                                     Next
                                 End Sub
@@ -23,7 +27,7 @@ Public Module Ui
         Finally
             closer.Stop()
         End Try
-        Return seen
+        Return seen.Skip(before).ToList()
     End Function
 
     ''' <summary>The text of a message box that Modal recorded.</summary>

@@ -1,0 +1,200 @@
+Public Class IndexTests
+    Private data As String
+
+    <SetUp> Public Sub FreshData()
+        data = UseFreshDataFolder()
+    End Sub
+
+    Private Function Messages(ByVal seen As List(Of Form)) As String()
+        Return seen.Select(Function(f) MessageText(f)).ToArray()
+    End Function
+
+    <Test> Public Sub NewIndexRefusesEmptyFolderOrNameElseMakesListsAndSelectsIt()
+        Dim manager As New 楺滠
+        manager.Show()
+        Dim parent As String = NewFolder()
+        Dim refused As New List(Of String)
+        Modal(Sub() manager.楺滾.PerformClick(), act:=Sub(dialog)
+                                                         Dim form3 As Form3 = dialog
+                                                         refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
+                                                         form3.SrcFolderLabel.Text = parent
+                                                         refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
+                                                         form3.SrcFolder.Text = "ספרים"
+                                                         form3.OK_Button.PerformClick()
+                                                     End Sub)
+        Assert.That(refused.Count, [Is].EqualTo(2))
+        Assert.That(refused(0), [Is].Not.EqualTo(refused(1)))
+        Dim index As String = parent & "\ספרים"
+        Assert.That(Directory.Exists(index))
+        Assert.That(manager.楺滲.Text, [Is].EqualTo(index))
+        Dim listed As New ComboBox
+        Module1.LoadIndexList(listed)
+        Assert.That(listed.Items.Cast(Of String)(), [Is].EqualTo({index}))
+        manager.Close()
+    End Sub
+
+    <Test> Public Sub OpenIndexListsABuiltIndexFolderAndRefusesAnother()
+        Dim manager As New 楺滠
+        manager.Show()
+        manager.楺漆.SelectedPath = NewFolder()
+        Dim seen = Modal(Sub() manager.楺漈.PerformClick())
+        Assert.That(seen.Count, [Is].EqualTo(2), "the folder dialog, then the refusal")
+        Assert.That(manager.楺滲.Items.Count, [Is].EqualTo(0))
+        Dim index As String = NewFolder()
+        File.WriteAllText(index & "\Start_SavingFileName.dat", "")
+        manager.楺漆.SelectedPath = index
+        Modal(Sub() manager.楺漈.PerformClick())
+        Assert.That(manager.楺滲.Text, [Is].EqualTo(index))
+        Dim listed As New ComboBox
+        Module1.LoadIndexList(listed)
+        Assert.That(listed.Items.Cast(Of String)(), [Is].EqualTo({index}))
+        manager.Close()
+    End Sub
+
+    Private Function ManagerOn(ByVal index As String) As 楺滠
+        App.Forms.Form3.CopyStringToLines(FileMode.Create, Nothing, index)
+        Dim manager As New 楺滠
+        manager.Show()
+        manager.楺滲.SelectedIndex = 0
+        Return manager
+    End Function
+
+    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
+    Private Sub Drop(ByVal manager As 楺滠, ByVal ParamArray paths() As String)
+        Dim dropped As New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
+        manager.GetType().GetMethod("FileList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(manager, New Object() {manager.楺滪, dropped})
+    End Sub
+
+    <Test> Public Sub FileListAddsDropsRemovesClearsKeepsTenAndComesBackFromIndl()
+        Dim index As String = NewFolder()
+        Dim manager As 楺滠 = ManagerOn(index)
+        Dim docs As String = NewFolder()
+        File.WriteAllText(docs & "/a.txt", "")
+        manager.楺滬.FileName = docs & "/a.txt"
+        Modal(Sub() manager.楺滴.PerformClick(), act:=Sub(dialog) Descendants(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick())
+        manager.楺漆.SelectedPath = docs
+        Modal(Sub() manager.楺漄.PerformClick())
+        Drop(manager, docs & "/b.txt", docs & "/c.txt")
+        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs, docs & "/b.txt", docs & "/c.txt"}))
+        manager.楺滪.SelectedItem = docs
+        manager.楺滸.PerformClick()
+        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(3))
+        manager.楺滶.PerformClick()
+        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(0))
+
+        Drop(manager, Enumerable.Range(1, 12).Select(Function(i) docs & "/" & i & ".txt").ToArray())
+        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(10))
+        Dim seen = Modal(Sub() Drop(manager, docs & "/more.txt"))
+        Assert.That(seen.Count, [Is].EqualTo(1))
+        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(10))
+        Assert.That(manager.楺滴.Enabled Or manager.楺漄.Enabled, [Is].False)
+
+        Dim writer As New BinaryWriter(File.Open(index & "\indl.dat", FileMode.Create), Module1.FileEncoding)
+        writer.Write(docs & "/a.txt") : writer.Write(docs)
+        writer.Close()
+        manager.楺滲.SelectedIndex = -1
+        manager.楺滲.SelectedIndex = 0
+        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs}))
+        manager.Close()
+    End Sub
+    Private status As String
+
+    ''' <summary>Clicks build; stopNow presses the progress window's stop button as soon as it shows.</summary>
+    Private Function Build(ByVal manager As 楺滠, Optional ByVal stopNow As Boolean = False) As IndexBuilder.BuildProgress
+        Modal(Sub() manager.楺滨.PerformClick(), act:=Sub(window)
+                                                         If stopNow Then DirectCast(window, IndexProgressForm).btnStop.PerformClick()
+                                                         Do While manager.楺滮.Enabled
+                                                             Application.DoEvents()
+                                                         Loop
+                                                         status = DirectCast(window, IndexProgressForm).lblStatus.Text
+                                                         window.Close()
+                                                     End Sub)
+        Return manager.楺沲.Progress
+    End Function
+
+    <Test> Public Sub BuildIndexesFilesAndFoldersShowsProgressAndSkipsUnreadable()
+        Dim index As String = NewFolder()
+        Dim manager As 楺滠 = ManagerOn(index)
+        Dim docs As String = NewFolder()
+        File.WriteAllText(docs & "/one.txt", "שלום עולם hello world")
+        File.WriteAllText(docs & "/two.html", "<html><body><p>שלום</p> בית ספר</body></html>")
+        Directory.CreateDirectory(docs & "/deep")
+        File.WriteAllText(docs & "/deep/three.txt", "alpha beta")
+        manager.楺滰.Checked = True
+        Drop(manager, docs, docs & "/missing.txt")
+        Dim progress = Build(manager)
+        Assert.That({progress.TotalFiles, progress.IndexedFiles, progress.SkippedFiles}, [Is].EqualTo({4, 3, 1}))
+        Assert.That(status, [Is].EqualTo(progress.StatusText))
+        Assert.That(App.Forms.IndexProgressForm.pbProgress.Value, [Is].EqualTo(3))
+        Assert.That(File.Exists(index & Module1.SunFileName) And File.Exists(index & "\Start_SavingFileName.dat"))
+        Dim reader As New BinaryReader(File.OpenRead(index & "\indl.dat"), Module1.FileEncoding)
+        Assert.That({reader.ReadString(), reader.ReadString()}, [Is].EqualTo({docs, docs & "/missing.txt"}))
+        reader.Close()
+        manager.Close()
+    End Sub
+
+    <Test> Public Sub StopEndsTheBuildAfterTheCurrentFile()
+        Dim index As String = NewFolder()
+        Dim manager As 楺滠 = ManagerOn(index)
+        Dim docs As String = NewFolder()
+        Dim text As String = String.Join(" ", Enumerable.Range(1, 3000).Select(Function(i) "מילה" & i))
+        For i As Integer = 1 To 400
+            File.WriteAllText(docs & "/" & i & ".txt", text)
+        Next
+        Drop(manager, docs)
+        Dim progress = Build(manager, stopNow:=True)
+        Assert.That(progress.IndexedFiles, [Is].GreaterThan(0).And.LessThan(400))
+        Assert.That(status, [Is].EqualTo(progress.StatusText).And.Not.EqualTo(Build(ManagerOn(index)).StatusText))
+    End Sub
+
+    <Test> Public Sub DeleteAsksThenRemovesTheFolderAndItsEntry()
+        Dim index As String = NewFolder()
+        Dim manager As 楺滠 = ManagerOn(index)
+        Modal(Sub() manager.楺漀.PerformClick(), DialogResult.No)
+        Assert.That(Directory.Exists(index))
+        Modal(Sub() manager.楺漀.PerformClick(), DialogResult.Yes)
+        Assert.That(Directory.Exists(index), [Is].False)
+        Assert.That(manager.楺滲.Items.Count, [Is].EqualTo(0))
+        Assert.That(File.ReadAllBytes(Module1.IndexListPath), [Is].Empty)
+        manager.Close()
+    End Sub
+
+    Private Function Find(ByVal index As String, ByVal word As String) As List(Of Search.ResultFile)
+        Dim search As New Search
+        search.Folders.Add(index)
+        Dim term As New Search.SearchTerm
+        term.Words.Add(New Search.SearchTerm.TermWord With {.Text = word})
+        search.Terms.Add(term)
+        search.StartSearch()
+        Do While search.h_s.IsRunning
+            Threading.Thread.Sleep(20)
+        Loop
+        Return search.Results
+    End Function
+
+    <Test> Public Sub BuiltIndexIsReadBackBySearchAtLoadTextPositions()
+        Dim docs As String = NewFolder()
+        File.WriteAllText(docs & "/1.txt", "target alpha" & vbCrLf & "beta target")
+        File.WriteAllText(docs & "/2.txt", "gamma delta")
+        File.WriteAllText(docs & "/3.txt", String.Join(" ", Enumerable.Repeat("filler", 70000)) & " שלום target")
+        Dim index As String = NewFolder()
+        Dim builder As New IndexBuilder
+        builder.Start(New List(Of String) From {docs & "/1.txt", docs & "/2.txt", docs & "/3.txt"}, Path.GetDirectoryName(index), Path.GetFileName(index), False, False, False)
+        Do While builder.Progress.IsRunning
+            Threading.Thread.Sleep(20)
+        Loop
+        Dim loadText = GetType(Search).GetMethod("LoadText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim results = Find(index, "target")
+        Assert.That(results.Select(Function(r) r.FilePath), [Is].EqualTo({docs & "/1.txt", docs & "/3.txt"}))
+        For Each result In results
+            Dim pieces() As String = loadText.Invoke(New Search, New Object() {result.FilePath})
+            Dim expected = Enumerable.Range(1, pieces.Length).Where(Function(p) pieces(p - 1) = "target")
+            Assert.That(result.Positions, [Is].EqualTo(expected))
+        Next
+        Assert.That(Find(index, "שלום").Single().Positions.Single(), [Is].GreaterThan(70000))
+        Assert.That(Find(index, "nothere"), [Is].Empty)
+    End Sub
+End Class
