@@ -89,20 +89,7 @@ Public Class DocumentTests
         File.WriteAllText(docs & "/f.txt", "שלום without mark", New UTF8Encoding(False))
         File.WriteAllText(docs & "/g.txt", "שלום in utf-16", Encoding.Unicode)
         files.AddRange({docs & "/d.html", docs & "/e.txt", docs & "/f.txt", docs & "/g.txt"})
-        Dim index As String = NewFolder()
-        Dim builder As New IndexBuilder
-        builder.Start(files, Path.GetDirectoryName(index), Path.GetFileName(index), False, False, False)
-        Do While builder.Progress.IsRunning
-            Threading.Thread.Sleep(20)
-        Loop
-        Dim search As New Search With {.Font = New Font("Tahoma", 12)}
-        search.Folders.Add(index)
-        search.Terms.Add(New Search.SearchTerm)
-        search.Terms(0).Words.Add(New Search.SearchTerm.TermWord With {.Text = "שלום"})
-        search.StartSearch()
-        Do While search.h_s.IsRunning
-            Threading.Thread.Sleep(20)
-        Loop
+        Dim search As Search = Find(BuildIndex(files), "שלום")
         Assert.That(search.Results.Select(Function(r) r.FilePath), [Is].EquivalentTo(files))
         For i As Integer = 1 To search.Results.Count
             search.ShowResult(i)

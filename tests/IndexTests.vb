@@ -162,39 +162,21 @@ Public Class IndexTests
         manager.Close()
     End Sub
 
-    Private Function Find(ByVal index As String, ByVal word As String) As List(Of Search.ResultFile)
-        Dim search As New Search
-        search.Folders.Add(index)
-        Dim term As New Search.SearchTerm
-        term.Words.Add(New Search.SearchTerm.TermWord With {.Text = word})
-        search.Terms.Add(term)
-        search.StartSearch()
-        Do While search.h_s.IsRunning
-            Threading.Thread.Sleep(20)
-        Loop
-        Return search.Results
-    End Function
-
     <Test> Public Sub BuiltIndexIsReadBackBySearchAtLoadTextPositions()
         Dim docs As String = NewFolder()
         File.WriteAllText(docs & "/1.txt", "target alpha" & vbCrLf & "beta target")
         File.WriteAllText(docs & "/2.txt", "gamma delta")
         File.WriteAllText(docs & "/3.txt", String.Join(" ", Enumerable.Repeat("filler", 70000)) & " שלום target")
-        Dim index As String = NewFolder()
-        Dim builder As New IndexBuilder
-        builder.Start(New List(Of String) From {docs & "/1.txt", docs & "/2.txt", docs & "/3.txt"}, Path.GetDirectoryName(index), Path.GetFileName(index), False, False, False)
-        Do While builder.Progress.IsRunning
-            Threading.Thread.Sleep(20)
-        Loop
+        Dim index As String = BuildIndex(New List(Of String) From {docs & "/1.txt", docs & "/2.txt", docs & "/3.txt"})
         Dim loadText = GetType(Search).GetMethod("LoadText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim results = Find(index, "target")
+        Dim results = Find(index, "target").Results
         Assert.That(results.Select(Function(r) r.FilePath), [Is].EqualTo({docs & "/1.txt", docs & "/3.txt"}))
         For Each result In results
             Dim pieces() As String = loadText.Invoke(New Search, New Object() {result.FilePath})
             Dim expected = Enumerable.Range(1, pieces.Length).Where(Function(p) pieces(p - 1) = "target")
             Assert.That(result.Positions, [Is].EqualTo(expected))
         Next
-        Assert.That(Find(index, "שלום").Single().Positions.Single(), [Is].GreaterThan(70000))
-        Assert.That(Find(index, "nothere"), [Is].Empty)
+        Assert.That(Find(index, "שלום").Results.Single().Positions.Single(), [Is].GreaterThan(70000))
+        Assert.That(Find(index, "nothere").Results, [Is].Empty)
     End Sub
 End Class

@@ -52,4 +52,31 @@ Public Module Ui
         Module1.SIndexPath = Path.Combine(folder, "sinds.dat")
         Return folder
     End Function
+
+    ''' <summary>Builds an index of the files with the program's IndexBuilder and returns its folder.</summary>
+    Public Function BuildIndex(ByVal files As List(Of String)) As String
+        Dim index As String = NewFolder()
+        Dim builder As New IndexBuilder
+        builder.Start(files, Path.GetDirectoryName(index), Path.GetFileName(index), False, False, False)
+        Do While builder.Progress.IsRunning
+            Threading.Thread.Sleep(20)
+        Loop
+        Return index
+    End Function
+
+    ''' <summary>Runs a Search over the index for the word groups and waits for its thread.</summary>
+    Friend Function Find(ByVal index As String, ByVal ParamArray groups() As String) As Search
+        Dim search As New Search With {.Font = New Font("Tahoma", 12)}
+        search.Folders.Add(index)
+        For Each group As String In groups
+            Dim term As New Search.SearchTerm
+            term.Words.AddRange(group.Split(" "c).Select(Function(w) New Search.SearchTerm.TermWord With {.Text = w}))
+            search.Terms.Add(term)
+        Next
+        search.StartSearch()
+        Do While search.h_s.IsRunning
+            Threading.Thread.Sleep(20)
+        Loop
+        Return search
+    End Function
 End Module
