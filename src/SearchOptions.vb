@@ -255,7 +255,7 @@ Friend Class 楺湆
                     ' cells.
                     Try
                         Dim fileIcon As System.Drawing.Icon = FileIconCache.GetFileIcon(result.FilePath)
-                        楺潤.ResultsGrid.Rows(i).Cells(0).Value = fileIcon
+                        楺潤.ResultsGrid.Rows(i).Cells(0).Value = fileIcon.ToBitmap()
                     Catch ex As Exception
                         ErrorLog.WriteError(ex.Message, ex.StackTrace)
                     End Try
