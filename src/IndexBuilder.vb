@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Text
-Imports System.Threading
-
 ''' <summary>
 ''' Builds an index on a background thread into the base folder: sun.dat holds an entry a file with
 ''' its sorted distinct words, sum2.dat each entry's word positions, in the layout Search reads.
@@ -50,7 +46,7 @@ Public Class IndexBuilder
         Module1.StopRequested = False
         Progress.IsRunning = True
         Progress.StatusText = "בונה אינדקס ..."
-        Dim builder As New Thread(AddressOf Build)
+        Dim builder As New Threading.Thread(AddressOf Build)
         builder.IsBackground = True
         builder.Start()
     End Sub

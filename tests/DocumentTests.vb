@@ -1,6 +1,3 @@
-Imports System.IO.Compression
-Imports System.Text
-
 Public Class DocumentTests
     Private docs As String
 
