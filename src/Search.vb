@@ -690,13 +690,13 @@ Friend Class Search
 
     Private Function GetLines(ByRef lines() As String, ByRef fromLine As Long, ByRef toLine As Long, Optional ByVal markLast As Boolean = True) As String
         Dim builder As New StringBuilder()
-        ' fromLine is 1-based: line n is lines(n - 1). toLine is capped at Length - 1, so the
-        ' final piece of the split array is never output.
+        ' fromLine is 1-based: line n is lines(n - 1). toLine is capped so that the final piece
+        ' of the split array can still be marked, or output after a hit.
         If fromLine < 1 Then
             fromLine = 1
         End If
-        If toLine > lines.Length - 1 Then
-            toLine = lines.Length - 1
+        If toLine > lines.Length Then
+            toLine = lines.Length + If(markLast, 0, 1)
         End If
         Dim lineNumber As Long
         For lineNumber = fromLine To toLine - 1

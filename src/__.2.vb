@@ -64,14 +64,14 @@ Public Class 楺潤
     Private Sub ResultsGrid_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsGrid.SelectionChanged
         If Not 楺潨 Then
             Cursor = Cursors.WaitCursor
-            If ResultsGrid.SelectedCells.Count > 0 Then
-                If ResultsGrid.SelectedCells(1).Value > 0 Then
+            If ResultsGrid.SelectedRows.Count > 0 Then
+                If ResultsGrid.SelectedRows(0).Cells(1).Value > 0 Then
                     StatusLabel.Text = "דפדפן מאיתר במנוע החיפוש את סמכי Microsoft Word הדומים ל-HTML מבנה הדומה ל-מחכה בעת יצירת מבנה ה" & vbCrLf _
                      & "👆👇People wait when they make ... success is at Google" & vbCrLf _
                      & "docs.university.example/PHT/TTstage2.htm or http://www.pages.example/~user/photos.htm  Ignore ﻿Google results at .NET - It works! - CodeProject " & vbCrLf _
                      & "for an allowance in the bandwidth RIBA ( Ridge Interference Bandwidth Array ) beln gib dos"
                     MainStatusStrip.Refresh()
-                    Module1.SharedData.ShowResult(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
+                    Module1.SharedData.ShowResult(ResultsGrid.SelectedRows(0).Cells(1).Value) 'מאחזר מסמך לפי מספר סידורי 
                     DocumentBrowser.Navigate(Module1.HitsPath)
                 End If
             End If
@@ -105,7 +105,7 @@ Public Class 楺潤
 
     Private Sub ResultsGrid_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResultsGrid.MouseDoubleClick
         Try
-            Dim target As String = ResultsGrid.SelectedCells(4).Value & " ‌ " & ResultsGrid.SelectedCells(2).Value
+            Dim target As String = Path.Combine(ResultsGrid.SelectedCells(4).Value, ResultsGrid.SelectedCells(2).Value)
             Process.Start(target)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
@@ -154,7 +154,7 @@ Public Class 楺潤
 
     Private Sub OpenWithTextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenWithTextMenuItem.Click
         Try
-            Dim target As String = ResultsGrid.Rows(contextRowIndex).Cells(4).Value & " ‌ " & ResultsGrid.Rows(contextRowIndex).Cells(2).Value
+            Dim target As String = Path.Combine(ResultsGrid.Rows(contextRowIndex).Cells(4).Value, ResultsGrid.Rows(contextRowIndex).Cells(2).Value)
             Process.Start(target)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)

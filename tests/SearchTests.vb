@@ -129,10 +129,15 @@ Public Class SearchTests
         headerClick(0)
         Assert.That(GridColumn(5), [Is].EqualTo({".txt", ".txt", ".html"}))
 
-        main.ResultsGrid.Rows(2).Selected = True
+        ' A mouse click on the third row picks it.
+        Dim cell As Rectangle = main.ResultsGrid.GetCellDisplayRectangle(2, 2, False)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)
+        For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+            main.ResultsGrid.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.ResultsGrid, {press})
+        Next
         Dim picked As String = File.ReadAllText(Module1.HitsPath)
         Assert.That(picked, [Is].Not.EqualTo(shown))
-        StringAssert.Contains(Module1.SharedData.MarkStart & "word", picked)
+        Assert.That(picked.Split({"word" & Module1.SharedData.MarkEnd}, StringSplitOptions.None).Length - 1, [Is].EqualTo(2), "both hits, the file's last word among them")
         main.ResultsGrid.Rows(0).Selected = True
         Dim wide As Integer = File.ReadAllText(Module1.HitsPath).Length
         main.PageSizeComboBox.Text = "20"
