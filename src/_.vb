@@ -1,6 +1,8 @@
 Public Class חלון_הגדרות
     Private Sub לחצן_בחר_גופן_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles לחצן_בחר_גופן.Click
-        ' Cancelling the picker leaves the label and font unchanged.
+        ' Cancelling the picker leaves the label and font unchanged; the picker may change its font
+        ' while the user browses, so the confirmed one is put back.
+        Dim confirmedFont As Font = דיאלוג_גופן.Font
         If דיאלוג_גופן.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             With דיאלוג_גופן.Font
                 תווית_גופן.Text = HebrewChars.He6 & HebrewChars.Gimel5 & HebrewChars.Vav3 & HebrewChars.Pe3 & HebrewChars.FinalNun4 & HebrewChars.Space13 & _
@@ -10,6 +12,8 @@ Public Class חלון_הגדרות
                     HebrewChars.Colon1 & HebrewChars.Space4 & .Name & HebrewChars.Space5 & HebrewChars.Gimel3 & HebrewChars.Vav6 & _
                     HebrewChars.Dalet1 & HebrewChars.Lamed2 & HebrewChars.Colon2 & HebrewChars.Space12 & .Size
             End With
+        Else
+            דיאלוג_גופן.Font = confirmedFont
         End If
     End Sub
     Private Sub לחצן_אישור_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles לחצן_אישור.Click

@@ -31,7 +31,16 @@ Public Class StartTests
         Dim settings As New חלון_הגדרות
         settings.Show()
         StringAssert.Contains(App.Settings.גופן_תוצאות.Name, settings.תווית_גופן.Text)
-        settings.דיאלוג_גופן.Font = New Font("Courier New", 14)
+        ' The user browses to a size in the picker's size list and then clicks one of its buttons.
+        Dim pick = Sub(size As String, button As String) Modal(Sub() settings.לחצן_בחר_גופן.PerformClick(), act:=Sub(picker)
+                                                                  Dim sizes As ListBox = picker.Controls.OfType(Of ListBox)().First(Function(list) list.FindStringExact("72") >= 0)
+                                                                  sizes.SelectedIndex = sizes.FindStringExact(size)
+                                                                  picker.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                                                              End Sub)
+        pick("14", "OK")
+        StringAssert.EndsWith("14", settings.תווית_גופן.Text)
+        pick("20", "Cancel")
+        StringAssert.EndsWith("14", settings.תווית_גופן.Text)
         settings.לחצן_ביטול.PerformClick()
         Assert.That(App.Settings.גופן_תוצאות.Size, [Is].EqualTo(12))
         settings.לחצן_אישור.PerformClick()
@@ -51,14 +60,11 @@ Public Class StartTests
         about.Show()
         Assert.That(about.Label1.Text, [Is].Not.Empty)
         Assert.That(about.PictureBox1.Image, [Is].Not.Null)
-        ' Mono cannot hand a document to the desktop, so opening it ends in the button's message.
+        ' Mono cannot hand a document or a mail link to the desktop, so each ends in its message.
         Modal(Sub() about.Button1.PerformClick())
         Assert.That(File.ReadAllText(Directory.GetFiles(temp).Single()), [Is].EqualTo(App.Resources.מחירון))
-        Try
-            about.GetType().GetMethod("LinkLabel1_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(about, New Object() {about.LinkLabel1, Nothing})
-        Catch ex As Reflection.TargetInvocationException
-            StringAssert.Contains("Process.Start", ex.InnerException.StackTrace)
-        End Try
+        seen = Modal(Sub() about.GetType().GetMethod("LinkLabel1_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(about, New Object() {about.LinkLabel1, Nothing}))
+        Assert.That(seen.Count, [Is].EqualTo(1))
         Assert.That(about.LinkLabel1.LinkVisited, [Is].True)
         about.Close()
     End Sub
