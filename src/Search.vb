@@ -812,7 +812,7 @@ Friend Class Search
             If difference <= distance AndAlso difference > 0 Then
                 Return True
             End If
-            If value < list(middle) Then
+            If value <= list(middle) Then
                 high = middle - 1
             Else
                 low = middle + 1

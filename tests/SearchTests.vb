@@ -203,13 +203,13 @@ Public Class SearchTests
     End Sub
 
     <Test> Public Sub GroupsMustBeWithinTheirDistanceAndInOrderWhenAsked()
-        Dim index As String = BuildIndex(New List(Of String) From {Doc("1.txt", "one two three four")})
+        Dim index As String = BuildIndex(New List(Of String) From {Doc("1.txt", "one two three four"), Doc("2.txt", "five six seven eight five seven")})
         Dim positions = Function(distance As Short, ordered As Boolean, groups() As String)
                             Dim search As New Search
                             search.Folders.Add(index)
                             For Each group As String In groups
                                 search.Terms.Add(New Search.SearchTerm With {.Distance = distance, .Ordered = ordered})
-                                search.Terms.Last().Words.Add(New Search.SearchTerm.TermWord With {.Text = group})
+                                search.Terms.Last().Words.AddRange(group.Split(" "c).Select(Function(w) New Search.SearchTerm.TermWord With {.Text = w}))
                             Next
                             search.StartSearch()
                             Do While search.h_s.IsRunning
@@ -224,6 +224,8 @@ Public Class SearchTests
         Assert.That(positions(2, True, {"one", "three"}), [Is].EqualTo({1, 3}))
         Assert.That(positions(1, False, {"one", "two", "three"}), [Is].EqualTo({1, 2, 3}))
         Assert.That(positions(1, False, {"one", "two", "four"}), [Is].Empty)
+        ' "seven" at 3 is in both of the first two groups; "five" at 1 leads to it.
+        Assert.That(positions(3, True, {"five seven", "seven", "eight"}), [Is].EqualTo({1, 3, 4}))
     End Sub
 
     <Test> Public Sub HitsCloserThanThePageSizeShareOnePassage()
