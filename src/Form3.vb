@@ -14,28 +14,33 @@ Public Class Form3
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Const otherButton = MsgBoxStyle.MsgBoxRtlReading
         If SrcFolderLabel.Text = "" Then
-            MsgBox("לא נבחרה תיקיה לשמירת האינדקס !", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+            MsgBox("לא נבחרה תיקיה לשמירת האינדקס !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
             BrowseButton.Focus()
         Else
             If SrcFolder.Text = "" Then
-                MsgBox("לא נבחר שם לאינדקס !", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+                MsgBox("לא נבחר שם לאינדקס !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
                 SrcFolder.Focus()
             Else
                 Dim New_Addon As String
                 New_Addon = (SrcFolderLabel.Text) + "\" + SrcFolder.Text
                 ' Lines must be set before OK is clicked. The match is exact and case-sensitive.
                 If Lines.Contains(New_Addon) = True Then
-                    MsgBox("אינדקס עם שם זהה כבר קיים !", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+                    MsgBox("אינדקס עם שם זהה כבר קיים !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
 
                 Else
 
                     Me.Cursor = Windows.Forms.Cursors.WaitCursor
-                    ' The entry is saved before the folder is created, so a failure in
-                    ' CreateDirectory leaves it in the list.
-                    CopyStringToLines(FileMode.Append, Nothing, New_Addon)
-                    System.IO.Directory.CreateDirectory(New_Addon)
-                    ' Setting DialogResult closes the modal dialog.
-                    Me.DialogResult = Windows.Forms.DialogResult.OK
+                    ' The folder is created before the entry is saved, so a name that cannot
+                    ' become a folder is refused and never listed.
+                    Try
+                        System.IO.Directory.CreateDirectory(New_Addon)
+                        CopyStringToLines(FileMode.Append, Nothing, New_Addon)
+                        ' Setting DialogResult closes the modal dialog.
+                        Me.DialogResult = Windows.Forms.DialogResult.OK
+                    Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+                        SrcFolder.Focus()
+                    End Try
                     Me.Cursor = Windows.Forms.Cursors.Default
                 End If
             End If

@@ -19,11 +19,16 @@ Public Class IndexTests
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
                                                          form3.SrcFolderLabel.Text = parent
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
+                                                         ' A name that a file in the folder already holds cannot become a folder.
+                                                         File.WriteAllText(parent & "/taken", "")
+                                                         form3.SrcFolder.Text = "taken"
+                                                         refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
+                                                         Assert.That(form3.Cursor, [Is].EqualTo(Cursors.Default))
                                                          form3.SrcFolder.Text = "ספרים"
                                                          form3.OK_Button.PerformClick()
                                                      End Sub)
-        Assert.That(refused.Count, [Is].EqualTo(2))
-        Assert.That(refused(0), [Is].Not.EqualTo(refused(1)))
+        Assert.That(refused.Count, [Is].EqualTo(3))
+        Assert.That(refused.Distinct().Count(), [Is].EqualTo(3))
         Dim index As String = parent & "\ספרים"
         Assert.That(Directory.Exists(index))
         Assert.That(manager.楺滲.Text, [Is].EqualTo(index))
