@@ -33,10 +33,10 @@ Public Class 楺滠
 
         Dim elapsed As TimeSpan = elapsedWatch.Elapsed
         ' The time reads hours, minutes, seconds and hundredths; for example 1:05:07.430 shows as
-        ' "1s 5d 7.43ThSec". "/" is floating division, so 437 ms shows as 43.7. Maximum is set
-        ' before Value so Value is checked against the new limit.
+        ' "1s 5d 7.43ThSec". Hundredths are whole and take two digits, so 50 ms shows as 05.
+        ' Maximum is set before Value so Value is checked against the new limit.
         statusText = "" & _
-           "סה""כ זמן: " & Math.Floor(elapsed.TotalHours) & "s " & elapsed.Minutes & "d " & elapsed.Seconds & "." & (elapsed.Milliseconds / 10) & "ThSec" & vbNewLine & _
+           "סה""כ זמן: " & Math.Floor(elapsed.TotalHours) & "s " & elapsed.Minutes & "d " & elapsed.Seconds & "." & (elapsed.Milliseconds \ 10).ToString("00") & "ThSec" & vbNewLine & _
            "מעבדים: " & 楺沲.Progress.CurrentFile & vbNewLine & _
            "קבצים עם שגיאה: " & 楺沲.Progress.StatusText & vbNewLine & _
            "קבצים שהושמו: " & 楺沲.Progress.IndexedFiles & vbNewLine & _
@@ -191,12 +191,14 @@ Public Class 楺滠
 
     Private Sub ClearListButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滶.Click
         楺滪.Items.Clear()
+        楺滴.Enabled = True : 楺漄.Enabled = True
     End Sub
 
     Private Sub RemoveSelectedButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滸.Click
         While 楺滪.SelectedItems.Count > 0
             楺滪.Items.Remove(楺滪.SelectedItem)
         End While
+        楺滴.Enabled = True : 楺漄.Enabled = True
     End Sub
 
     Private Sub FileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles 楺滪.DragEnter
@@ -223,9 +225,10 @@ Public Class 楺滠
             Dim start As Integer = 0
 
             For index As Integer = start To droppedFiles.Length - 1
-                楺滪.Items.Add(droppedFiles(index))
-                ' Index 9 caps a single drop at ten paths. This loop does not skip duplicates.
-                If index = 9 Then : Exit For : End If
+                ' As with the add buttons, paths already listed are skipped and the list stops at
+                ' ten paths.
+                If Not 楺滪.Items.Contains(droppedFiles(index)) Then 楺滪.Items.Add(droppedFiles(index))
+                If 楺滪.Items.Count > 9 Then : Exit For : End If
             Next
 
             ' This gives the form focus after files are dropped from another window.
@@ -287,14 +290,14 @@ Public Class 楺滠
 
         Dim items As New List(Of String)
 
-        Dim reader As New BinaryReader(File.Open(basePath & "\indl.dat", FileMode.Open), Module1.FileEncoding)
-        ' Each item is a length-prefixed string as written by BinaryWriter.Write. Reading stops at
-        ' the end of the stream.
-        Do Until reader.BaseStream.Position >= reader.BaseStream.Length
-            items.Add(reader.ReadString)
-            If items.Count = 10 Then : Exit Do : End If
-        Loop
-        reader.Close()
+        Using reader As New BinaryReader(File.Open(basePath & "\indl.dat", FileMode.Open), Module1.FileEncoding)
+            ' Each item is a length-prefixed string as written by BinaryWriter.Write. Reading stops
+            ' at the end of the stream.
+            Do Until reader.BaseStream.Position >= reader.BaseStream.Length
+                items.Add(reader.ReadString)
+                If items.Count = 10 Then : Exit Do : End If
+            Loop
+        End Using
 
         Return items.ToArray
 

@@ -90,8 +90,9 @@ Public Class IndexTests
         manager.楺滶.PerformClick()
         Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(0))
 
+        Drop(manager, docs & "/1.txt", docs & "/2.txt")
         Drop(manager, Enumerable.Range(1, 12).Select(Function(i) docs & "/" & i & ".txt").ToArray())
-        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(10))
+        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo(Enumerable.Range(1, 10).Select(Function(i) docs & "/" & i & ".txt")))
         Dim seen = Modal(Sub() Drop(manager, docs & "/more.txt"))
         Assert.That(seen.Count, [Is].EqualTo(1))
         Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(10))
