@@ -32,6 +32,8 @@ Friend Class 楺湆
         CType(found(0), TextBox).Select(CType(found(0), TextBox).Text.Length, 0)
     End Sub
     Private Sub FocusNextTextBox(ByVal textBox As TextBox)
+        ' One space moves once, so the text changes that Clear and Load make later stay as set.
+        spaceMode = False
         Dim boxName As String = textBox.Name
         ' The name is converted to Integer after the replacement, so the removed text has to match
         ' the prefix given in Load, or the conversion throws.
@@ -305,14 +307,14 @@ Friend Class 楺湆
             ' already loaded are kept.
             If IO.File.Exists(Module1.IndexListPath) = True Then
                 Me.楺殈.Clear()
-                Dim reader As New IO.BinaryReader(IO.File.Open(Module1.IndexListPath, IO.FileMode.Open), Module1.FileEncoding)
-                Dim counter As Short = 0
-                ' The file is read as length-prefixed strings up to its end, one folder per
-                ' string.
-                While reader.BaseStream.Position < reader.BaseStream.Length
-                    Me.楺殈.Add(reader.ReadString)
-                End While
-                reader.Close()
+                Using reader As New IO.BinaryReader(IO.File.Open(Module1.IndexListPath, IO.FileMode.Open), Module1.FileEncoding)
+                    Dim counter As Short = 0
+                    ' The file is read as length-prefixed strings up to its end, one folder per
+                    ' string.
+                    While reader.BaseStream.Position < reader.BaseStream.Length
+                        Me.楺殈.Add(reader.ReadString)
+                    End While
+                End Using
             End If
         Else
             If IO.File.Exists(Module1.SIndexPath) = True Then

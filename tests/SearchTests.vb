@@ -178,6 +178,12 @@ Public Class SearchTests
         OpenSearchWindow()
         window.楺溰.Value = 1
         window.楺溮.PerformClick()
+        ' A word typed with a space after it moves on to the next box before the load is clicked.
+        Dim typed As TextBox = Boxes(0)(0)
+        typed.Text = "typed"
+        typed.GetType().GetMethod("OnPreviewKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(typed, {New PreviewKeyDownEventArgs(Keys.Space)})
+        typed.Text = "typed "
+        Assert.That(typed.Text, [Is].EqualTo("typed"))
         Dim pick = Sub(dialog As Form)
                        Dim load As LoadSearchForm = dialog
                        Assert.That(load.SearchList.Items.Count, [Is].EqualTo(2))
