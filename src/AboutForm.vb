@@ -16,7 +16,7 @@ Public Class AboutForm
                                              AboutActionText.MailLink21 + AboutActionText.MailLink22 + AboutActionText.MailLink23 + AboutActionText.MailLink24 + AboutActionText.MailLink25 + AboutActionText.MailLink26 + AboutActionText.MailLink27 + AboutActionText.MailLink28 + AboutActionText.MailLink29 + AboutActionText.MailLink30 + AboutActionText.MailLink31 +
                                              AboutActionText.MailLink32 + AboutActionText.MailLink33 + AboutActionText.MailLink34 + AboutActionText.MailLink35 + AboutActionText.MailLink36 + AboutActionText.MailLink37 + AboutActionText.MailLink38 + AboutActionText.MailLink39 + AboutActionText.MailLink40 + AboutActionText.MailLink41 + AboutActionText.MailLink42 + AboutActionText.MailLink43 + AboutActionText.MailLink44 + AboutActionText.MailLink45 + AboutActionText.MailLink46 + AboutActionText.MailLink47 + AboutActionText.MailLink48 + AboutActionText.MailLink49 + AboutActionText.MailLink50 + AboutActionText.MailLink51 + AboutActionText.MailLink52 + AboutActionText.MailLink53 + AboutActionText.MailLink54 + AboutActionText.MailLink55 + AboutActionText.MailLink56 + AboutActionText.MailLink57 + AboutActionText.MailLink58 + AboutActionText.MailLink59 + AboutActionText.MailLink60 + AboutActionText.MailLink61)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
         End Try
     End Sub
     ''' <summary> Designer Initialization Sub</summary>
@@ -38,7 +38,7 @@ Public Class AboutForm
         Catch ex As Exception
             ' A failure in any of the three steps above ends here with only the message shown.
             ' The RTL flags right-align and mirror the box for Hebrew text.
-            MsgBox(ex.Message, MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
         End Try
     End Sub
 End Class

@@ -112,13 +112,13 @@ Module Module1
     Public Sub LoadIndexList(ByRef list As Object)
         If Not System.IO.File.Exists(IndexListPath) Then Exit Sub
         list.Items.Clear()
-        Dim reader As New BinaryReader(System.IO.File.Open(IndexListPath, System.IO.FileMode.Open), FileEncoding)
-        ' Reads length-prefixed strings up to the end of the stream, so the file must hold only
-        ' strings written by BinaryWriter.Write(String).
-        Do While reader.BaseStream.Position < reader.BaseStream.Length
-            list.Items.Add(reader.ReadString)
-        Loop
-        reader.Close()
+        Using reader As New BinaryReader(System.IO.File.Open(IndexListPath, System.IO.FileMode.Open), FileEncoding)
+            ' Reads length-prefixed strings up to the end of the stream, so the file must hold
+            ' only strings written by BinaryWriter.Write(String).
+            Do While reader.BaseStream.Position < reader.BaseStream.Length
+                list.Items.Add(reader.ReadString)
+            Loop
+        End Using
     End Sub
     ''' <summary>
     ''' Appends 21 × 15 = 315 forms and never clears words. The bare word is not added, because no
@@ -171,9 +171,9 @@ Module Module1
         ' version changes.
         bf.AssemblyFormat = Runtime.Serialization.Formatters.FormatterAssemblyStyle.Simple
         ' This throws if the file does not exist. The caller has to cast the result.
-        Dim stream As New System.IO.FileStream(path, FileMode.Open)
-        obj = bf.Deserialize(stream)
-        stream.Close()
+        Using stream As New System.IO.FileStream(path, FileMode.Open)
+            obj = bf.Deserialize(stream)
+        End Using
         Return obj
     End Function
 End Module

@@ -20,7 +20,7 @@ Public Class TextExtractor
         ElseIf header(0) = &HFE AndAlso header(1) = &HFF Then
             Return System.Text.Encoding.BigEndianUnicode()
         ElseIf header(0) = 0 AndAlso header(1) = 0 AndAlso header(2) = &HFE AndAlso header(3) = &HFF Then
-            Return System.Text.Encoding.UTF32
+            Return New System.Text.UTF32Encoding(True, True)
         Else
             ' With no byte order mark the whole file is read, as UTF-8 and possibly again as
             ' ASCII, so cost grows with file size.
@@ -96,10 +96,9 @@ Public Class TextExtractor
                 GoTo NF
             Case StringTable.LetterR3 & StringTable.LetterT1 & StringTable.LetterF2
 NF:             Try
-                    Dim reader As IO.TextReader
-                    reader = New EPocalipse.IFilter.FilterReader(filePath)
-                    output.Append(reader.ReadToEnd)
-                    reader.Close()
+                    Using reader As IO.TextReader = New EPocalipse.IFilter.FilterReader(filePath)
+                        output.Append(reader.ReadToEnd)
+                    End Using
                 Catch ex As Exception
                     GoTo CF
                 End Try

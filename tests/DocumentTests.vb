@@ -68,7 +68,7 @@ Public Class DocumentTests
             {New Byte() {&HEF, &HBB, &HBF, &H41}, Encoding.UTF8},
             {New Byte() {&HFF, &HFE, &H41, 0}, Encoding.Unicode},
             {New Byte() {&HFE, &HFF, 0, &H41}, Encoding.BigEndianUnicode},
-            {New Byte() {0, 0, &HFE, &HFF}, Encoding.UTF32},
+            {New Byte() {0, 0, &HFE, &HFF}, New UTF32Encoding(True, True)},
             {New Byte() {&H2B, &H2F, &H76, &H38}, Encoding.UTF7},
             {Encoding.UTF8.GetBytes("מילים בעברית"), Encoding.UTF8},
             {Encoding.ASCII.GetBytes("plain words"), Encoding.Default},
