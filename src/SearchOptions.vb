@@ -1,7 +1,7 @@
-Friend Class 楺湆
+Friend Class SearchOptions
 
-    Friend 楺殄 As New Stopwatch
-    Public 楺殈 As New List(Of String)
+    Friend ElapsedWatch As New Stopwatch
+    Public Folders As New List(Of String)
     Private activeTextBox As TextBox
     Private spaceMode As Boolean = False
     Private spaceText As String = ""
@@ -60,7 +60,7 @@ Friend Class 楺湆
         Dim textBox As TextBox = CType(sender, TextBox)
         Select Case e.KeyCode
             Case Keys.Enter
-                楺溺.Focus()
+                SearchButton.Focus()
             Case Keys.Space
                 spaceMode = True
                 ' The text is saved before the space reaches the box. TextChanged then calls
@@ -75,7 +75,7 @@ Friend Class 楺湆
                 spaceMode = False
                 ' Any other key in a read-only box only shows a tip beside it for 5000 ms.
                 If textBox.ReadOnly = True Then
-                    楺溼.Show(CharacterPool.Tav1 + CharacterPool.Yod20 + CharacterPool.Bet3 + CharacterPool.Tav4 + CharacterPool.Space41 + CharacterPool.Tet1 + CharacterPool.Qof1 + CharacterPool.Samekh1 + CharacterPool.Tet4 + CharacterPool.Space26 + CharacterPool.Zayin1 + CharacterPool.Vav15 + CharacterPool.Space37 + CharacterPool.Mem3 + CharacterPool.Kaf1 + CharacterPool.Yod1 + CharacterPool.Lamed8 + CharacterPool.He3 + CharacterPool.Space12 + CharacterPool.Apostrophe1 + CharacterPool.Bet5 + CharacterPool.Yod6 + CharacterPool.Tet3 + CharacterPool.Vav7 + CharacterPool.Yod18 + CharacterPool.Apostrophe4 + CharacterPool.Comma1 + vbCrLf + CharacterPool.Space13 + CharacterPool.Tav10 + CharacterPool.Vav2 + CharacterPool.Kaf2 + CharacterPool.Lamed14 + CharacterPool.Space19 + CharacterPool.Lamed3 + CharacterPool.Ayin1 + CharacterPool.Resh5 + CharacterPool.Vav1 + CharacterPool.FinalKaf1 + CharacterPool.Space16 + CharacterPool.Alef18 + CharacterPool.Vav4 + CharacterPool.Tav9 + CharacterPool.Vav3 + CharacterPool.Space34 + CharacterPool.Resh2 + CharacterPool.Qof4 + CharacterPool.Space43 + CharacterPool.Ayin5 + CharacterPool.Lamed4 + CharacterPool.Space42 + CharacterPool.Yod10 + CharacterPool.Dalet4 + CharacterPool.Yod2 + CharacterPool.Space5 + CharacterPool.Lamed10 + CharacterPool.Het1 + CharacterPool.Yod16 + CharacterPool.Tsadi3 + CharacterPool.He4 + CharacterPool.Space18 + CharacterPool.Ayin3 + CharacterPool.Lamed5 + CharacterPool.Space38 + CharacterPool.Lamed1 + CharacterPool.Het3 + CharacterPool.Tsadi2 + CharacterPool.FinalNun4 + CharacterPool.Space36 + CharacterPool.Apostrophe2 + CharacterPool.Bet10 + CharacterPool.Yod13 + CharacterPool.Tet2 + CharacterPool.Vav10 + CharacterPool.Yod21 + CharacterPool.Apostrophe3 + CharacterPool.Space6 + CharacterPool.Exclamation1, textBox, 0, 20, 5000)
+                    ReadOnlyToolTip.Show(CharacterPool.Tav1 + CharacterPool.Yod20 + CharacterPool.Bet3 + CharacterPool.Tav4 + CharacterPool.Space41 + CharacterPool.Tet1 + CharacterPool.Qof1 + CharacterPool.Samekh1 + CharacterPool.Tet4 + CharacterPool.Space26 + CharacterPool.Zayin1 + CharacterPool.Vav15 + CharacterPool.Space37 + CharacterPool.Mem3 + CharacterPool.Kaf1 + CharacterPool.Yod1 + CharacterPool.Lamed8 + CharacterPool.He3 + CharacterPool.Space12 + CharacterPool.Apostrophe1 + CharacterPool.Bet5 + CharacterPool.Yod6 + CharacterPool.Tet3 + CharacterPool.Vav7 + CharacterPool.Yod18 + CharacterPool.Apostrophe4 + CharacterPool.Comma1 + vbCrLf + CharacterPool.Space13 + CharacterPool.Tav10 + CharacterPool.Vav2 + CharacterPool.Kaf2 + CharacterPool.Lamed14 + CharacterPool.Space19 + CharacterPool.Lamed3 + CharacterPool.Ayin1 + CharacterPool.Resh5 + CharacterPool.Vav1 + CharacterPool.FinalKaf1 + CharacterPool.Space16 + CharacterPool.Alef18 + CharacterPool.Vav4 + CharacterPool.Tav9 + CharacterPool.Vav3 + CharacterPool.Space34 + CharacterPool.Resh2 + CharacterPool.Qof4 + CharacterPool.Space43 + CharacterPool.Ayin5 + CharacterPool.Lamed4 + CharacterPool.Space42 + CharacterPool.Yod10 + CharacterPool.Dalet4 + CharacterPool.Yod2 + CharacterPool.Space5 + CharacterPool.Lamed10 + CharacterPool.Het1 + CharacterPool.Yod16 + CharacterPool.Tsadi3 + CharacterPool.He4 + CharacterPool.Space18 + CharacterPool.Ayin3 + CharacterPool.Lamed5 + CharacterPool.Space38 + CharacterPool.Lamed1 + CharacterPool.Het3 + CharacterPool.Tsadi2 + CharacterPool.FinalNun4 + CharacterPool.Space36 + CharacterPool.Apostrophe2 + CharacterPool.Bet10 + CharacterPool.Yod13 + CharacterPool.Tet2 + CharacterPool.Vav10 + CharacterPool.Yod21 + CharacterPool.Apostrophe3 + CharacterPool.Space6 + CharacterPool.Exclamation1, textBox, 0, 20, 5000)
                 End If
         End Select
     End Sub
@@ -88,12 +88,12 @@ Friend Class 楺湆
     End Sub
 
     Private Sub SearchOptions_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        楺溶.Enabled = False
-        楺溸.Checked = True : 楺溸.Enabled = False
+        ChooseFoldersButton.Enabled = False
+        SearchAllCheckBox.Checked = True : SearchAllCheckBox.Enabled = False
         ' Text boxes are numbered 1 to 24 in control order, with four per group across the six
         ' groups. The focus moves depend on these names and on that layout.
         Dim index As Integer = 1
-        For Each group As GroupBox In 楺湎.Controls
+        For Each group As GroupBox In GroupsBox.Controls
             For Each ctl As Control In group.Controls
                 If TypeOf ctl Is TextBox Then
                     AddHandler ctl.PreviewKeyDown, AddressOf Me.TextBox_PreviewKeyDown
@@ -109,15 +109,15 @@ Friend Class 楺湆
                 End If
             Next
         Next
-        楺滄.Checked = My.Settings.שמור_חיפושים_קודמים
-        LoadFolders(楺溸.Checked)
-        楺滂.Checked = My.Settings.הוסף_סיומות
-        楺滀.Checked = My.Settings.הוסף_קידומות
+        SaveSearchesCheckBox.Checked = My.Settings.שמור_חיפושים_קודמים
+        LoadFolders(SearchAllCheckBox.Checked)
+        AddSuffixesCheckBox.Checked = My.Settings.הוסף_סיומות
+        AddPrefixesCheckBox.Checked = My.Settings.הוסף_קידומות
     End Sub
 
     Private Sub SearchOptions_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        楺湘.Focus()
-        activeTextBox = 楺湘
+        Group1Word1.Focus()
+        activeTextBox = Group1Word1
     End Sub
 
     Private Sub LoadSavedSearch(ByVal search As SavedSearch)
@@ -129,7 +129,7 @@ Friend Class 楺湆
         ' the first positions.
         For i As Integer = 0 To search.Groups.Count - 1
             Dim wordIndex As Integer = 0
-            For Each ctl As Control In 楺湎.Controls(i).Controls
+            For Each ctl As Control In GroupsBox.Controls(i).Controls
                 If TypeOf ctl Is NumericUpDown Then
                     CType(ctl, NumericUpDown).Value = search.Groups(i).Distance
                 ElseIf TypeOf ctl Is CheckBox Then
@@ -154,7 +154,7 @@ Friend Class 楺湆
     End Sub
 
     Private Sub ClearTextBoxes()
-        For Each group As GroupBox In 楺湎.Controls
+        For Each group As GroupBox In GroupsBox.Controls
             For Each ctl As Control In group.Controls
                 If TypeOf ctl Is TextBox Then
                     CType(ctl, TextBox).Text = ""
@@ -163,7 +163,7 @@ Friend Class 楺湆
         Next
     End Sub
 
-    Private Sub LoadSearchButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溾.Click
+    Private Sub LoadSearchButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoadSearchButton.Click
         ' TopMost is dropped so the load dialog can appear above this form. It is set back
         ' afterwards.
         Me.TopMost = False
@@ -176,39 +176,39 @@ Friend Class 楺湆
         Me.TopMost = True
     End Sub
 
-    Private Sub ApplyDistanceButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溮.Click
-        For Each group As GroupBox In 楺湎.Controls
+    Private Sub ApplyDistanceButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ApplyDistanceButton.Click
+        For Each group As GroupBox In GroupsBox.Controls
             For Each ctl As Control In group.Controls
                 If TypeOf ctl Is NumericUpDown Then
-                    CType(ctl, NumericUpDown).Value = 楺溰.Value
+                    CType(ctl, NumericUpDown).Value = DistanceForAll.Value
                 End If
             Next
         Next
     End Sub
 
-    Private Sub ClearButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溲.Click
+    Private Sub ClearButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ClearButton.Click
         ClearTextBoxes()
-        楺湘.Focus()
+        Group1Word1.Focus()
     End Sub
 
-    Private Sub SearchAllCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溸.CheckedChanged
-        楺溶.Enabled = Not 楺溸.Checked
-        LoadFolders(楺溸.Checked)
+    Private Sub SearchAllCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SearchAllCheckBox.CheckedChanged
+        ChooseFoldersButton.Enabled = Not SearchAllCheckBox.Checked
+        LoadFolders(SearchAllCheckBox.Checked)
     End Sub
 
-    Private Sub ChooseFoldersButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溶.Click
+    Private Sub ChooseFoldersButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseFoldersButton.Click
         Me.TopMost = False
     End Sub
 
-    Private Sub SearchButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溺.Click
+    Private Sub SearchButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton.Click
         StartSearch()
     End Sub
 
     Private Sub ReadGroupOptions(ByVal group As GroupBox, ByRef inOrder As Boolean, ByRef distance As Integer)
-        ' A Tag of -1 means there is no linked group. Any other Tag is the index, in 楺湎.Controls,
+        ' A Tag of -1 means there is no linked group. Any other Tag is the index, in GroupsBox.Controls,
         ' of the group whose options are read.
         If group.Tag = -1 Then Exit Sub
-        Dim linkedGroup As GroupBox = CType(楺湎.Controls(CInt(group.Tag)), GroupBox)
+        Dim linkedGroup As GroupBox = CType(GroupsBox.Controls(CInt(group.Tag)), GroupBox)
         Dim allText As String = ""
         For Each ctl As Control In linkedGroup.Controls
             If TypeOf ctl Is CheckBox Then
@@ -229,26 +229,26 @@ Friend Class 楺湆
         End If
     End Sub
 
-    Private Sub SearchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles 楺滆.Tick
-        With 楺潤.StatusLabel
+    Private Sub SearchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchTimer.Tick
+        With MainForm.StatusLabel
             .Text = CharacterPool.He6 + CharacterPool.Zayin2 + CharacterPool.Mem6 + CharacterPool.FinalNun5 + CharacterPool.Space27 + CharacterPool.Shin9 + CharacterPool.Het6 + CharacterPool.Lamed7 + CharacterPool.FinalPe1 + CharacterPool.Colon11 + CharacterPool.Space14 + Me.ElapsedText + CharacterPool.Space10 + CharacterPool.Pipe1 + CharacterPool.Space7 + Module1.SharedData.h_s.sourcefile + CharacterPool.Space30 + CharacterPool.Pipe4 + CharacterPool.Space20 + CStr(Module1.SharedData.h_s.curfilenumber) + CharacterPool.Percent1 + CharacterPool.Space35 + CharacterPool.Pipe3 + CharacterPool.Space45 + If(Module1.SharedData.h_s.IsRunning = False, CharacterPool.Space22 + CharacterPool.Bet8 + CharacterPool.Vav13 + CharacterPool.Tsadi4 + CharacterPool.Ayin2 + CharacterPool.Space21, CharacterPool.Space44 + CharacterPool.Bet6 + CharacterPool.Pe4 + CharacterPool.Ayin4 + CharacterPool.Vav14 + CharacterPool.Lamed9 + CharacterPool.He2 + CharacterPool.Dot4 + CharacterPool.Dot3 + CharacterPool.Dot1) + CharacterPool.Space3 + CharacterPool.Pipe5 + CharacterPool.Space9 + CStr(Module1.SharedData.h_s.FoundCount) + CharacterPool.Space31 + CharacterPool.Pipe2 + CharacterPool.Space25 + Module1.SharedData.h_s.Message
         End With
-        楺潤.StatusProgressBar.Value = Module1.SharedData.h_s.curfilenumber
+        MainForm.StatusProgressBar.Value = Module1.SharedData.h_s.curfilenumber
         If Module1.SharedData.h_s.IsRunning = False Then
-            楺潤.ResetSearchButton.Enabled = False
-            楺潤.StartSearchButton.Enabled = True
+            MainForm.ResetSearchButton.Enabled = False
+            MainForm.StartSearchButton.Enabled = True
             ' Results are shown once IsRunning is False and the list is not empty. Otherwise the timer
             ' stops and the bar drops to 0.
             If Module1.SharedData.Results.Count > 0 Then
-                楺滆.Enabled = False
-                楺潤.StatusProgressBar.Value = 楺潤.StatusProgressBar.Maximum
-                楺潤.ResultsGrid.Rows.Clear()
-                楺潤.ResultsGrid.Rows(0).Cells(0).Value = My.Resources.ריק
+                SearchTimer.Enabled = False
+                MainForm.StatusProgressBar.Value = MainForm.StatusProgressBar.Maximum
+                MainForm.ResultsGrid.Rows.Clear()
+                MainForm.ResultsGrid.Rows(0).Cells(0).Value = My.Resources.ריק
                 ' At most 11 results, indices 0 to 10, go into the grid.
                 For i As Integer = 0 To Module1.SharedData.Results.Count - 1
                     If i = 11 Then Exit For
                     Dim result As Search.ResultFile = Module1.SharedData.Results(i)
-                    Module5.AddGridRow(楺潤.ResultsGrid, New String() {CStr(i + 1), _
+                    Module5.AddGridRow(MainForm.ResultsGrid, New String() {CStr(i + 1), _
                     IO.Path.GetFileName(result.FilePath), _
                     CStr(result.Positions.Count), _
                     IO.Path.GetDirectoryName(result.FilePath), _
@@ -257,45 +257,45 @@ Friend Class 楺湆
                     ' cells.
                     Try
                         Dim fileIcon As System.Drawing.Icon = FileIconCache.GetFileIcon(result.FilePath)
-                        楺潤.ResultsGrid.Rows(i).Cells(0).Value = fileIcon.ToBitmap()
+                        MainForm.ResultsGrid.Rows(i).Cells(0).Value = fileIcon.ToBitmap()
                     Catch ex As Exception
                         ErrorLog.WriteError(ex.Message, ex.StackTrace)
                     End Try
                     If i = 10 Then Exit For
                 Next
-                楺潤.ResultsGrid.Sort(New 楺濌(SortOrder.Descending, 3))
+                MainForm.ResultsGrid.Sort(New GridRowComparer(SortOrder.Descending, 3))
                 Module1.SearchMode = SortOrder.Descending
-                楺潤.楺潨 = True
+                MainForm.LoadingSearch = True
                 Cursor = Cursors.WaitCursor
-                楺潤.ResultsGrid.Rows(0).Selected = True
-                Module1.SharedData.ShowResult(CInt(楺潤.ResultsGrid.SelectedCells(1).Value))
-                楺潤.DocumentBrowser.Navigate(Module1.HitsPath)
-                楺潤.楺潨 = False
+                MainForm.ResultsGrid.Rows(0).Selected = True
+                Module1.SharedData.ShowResult(CInt(MainForm.ResultsGrid.SelectedCells(1).Value))
+                MainForm.DocumentBrowser.Navigate(Module1.HitsPath)
+                MainForm.LoadingSearch = False
                 Cursor = Cursors.Default
             Else
-                楺滆.Enabled = False
-                楺潤.StatusProgressBar.Value = 0
+                SearchTimer.Enabled = False
+                MainForm.StatusProgressBar.Value = 0
                 If MsgBox(CharacterPool.Lamed12 + CharacterPool.Alef7 + CharacterPool.Space4 + CharacterPool.Nun5 + CharacterPool.Mem1 + CharacterPool.Tsadi7 + CharacterPool.Alef8 + CharacterPool.Vav6 + CharacterPool.Space32 + CharacterPool.Tav7 + CharacterPool.Vav12 + CharacterPool.Tsadi5 + CharacterPool.Alef3 + CharacterPool.Vav9 + CharacterPool.Tav6, MsgBoxStyle.Information + MsgBoxStyle.YesNo + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Retry Then
-                    楺殄.Stop()
+                    ElapsedWatch.Stop()
                     Me.Show()
                 End If
             End If
-            楺殄.Stop()
+            ElapsedWatch.Stop()
         End If
     End Sub
     Private Function ElapsedText() As String
         Dim elapsed As TimeSpan
-        elapsed = 楺殄.Elapsed
+        elapsed = ElapsedWatch.Elapsed
         ' Hours come from TotalHours so they do not wrap at a day. One day, 2 hours and 5 minutes
         ' shows 26 hours, not 2.
         Return String.Format(CharacterPool.OpenBrace3 + CharacterPool.Zero7 + CharacterPool.Colon12 + CharacterPool.Zero2 + CharacterPool.Zero9 + CharacterPool.CloseBrace2 + CharacterPool.Colon2 + CharacterPool.OpenBrace2 + CharacterPool.One1 + CharacterPool.Colon1 + CharacterPool.Zero10 + CharacterPool.Zero6 + CharacterPool.CloseBrace3 + CharacterPool.Colon8 + CharacterPool.OpenBrace1 + CharacterPool.Two1 + CharacterPool.Colon4 + CharacterPool.Zero5 + CharacterPool.Zero4 + CharacterPool.CloseBrace1 + CharacterPool.Dot2 + CharacterPool.OpenBrace4 + CharacterPool.Three1 + CharacterPool.Colon9 + CharacterPool.Zero1 + CharacterPool.Zero8 + CharacterPool.Zero3 + CharacterPool.CloseBrace4, Math.Floor(elapsed.TotalHours), elapsed.Minutes, elapsed.Seconds, elapsed.Milliseconds)
     End Function
 
-    Private Sub AllInOrderCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles 楺溬.CheckedChanged
-        For Each group As GroupBox In 楺湎.Controls
+    Private Sub AllInOrderCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AllInOrderCheckBox.CheckedChanged
+        For Each group As GroupBox In GroupsBox.Controls
             For Each ctl As Control In group.Controls
                 If TypeOf ctl Is CheckBox Then
-                    CType(ctl, CheckBox).Checked = 楺溬.Checked
+                    CType(ctl, CheckBox).Checked = AllInOrderCheckBox.Checked
                 End If
             Next
         Next
@@ -306,36 +306,36 @@ Friend Class 楺湆
             ' The list is cleared only when the file exists. If the file is missing, the folders
             ' already loaded are kept.
             If IO.File.Exists(Module1.IndexListPath) = True Then
-                Me.楺殈.Clear()
+                Me.Folders.Clear()
                 Using reader As New IO.BinaryReader(IO.File.Open(Module1.IndexListPath, IO.FileMode.Open), Module1.FileEncoding)
                     Dim counter As Short = 0
                     ' The file is read as length-prefixed strings up to its end, one folder per
                     ' string.
                     While reader.BaseStream.Position < reader.BaseStream.Length
-                        Me.楺殈.Add(reader.ReadString)
+                        Me.Folders.Add(reader.ReadString)
                     End While
                 End Using
             End If
         Else
             If IO.File.Exists(Module1.SIndexPath) = True Then
-                Me.楺殈.Clear()
+                Me.Folders.Clear()
                 Dim reader As New IO.BinaryReader(IO.File.Open(Module1.SIndexPath, IO.FileMode.Open), Module1.FileEncoding)
                 Dim counter As Short = 0
                 While reader.BaseStream.Position < reader.BaseStream.Length
-                    Me.楺殈.Add(reader.ReadString)
+                    Me.Folders.Add(reader.ReadString)
                 End While
                 reader.Close()
             End If
         End If
     End Sub
     Private Sub SearchOptions_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
-        楺湘.Focus()
+        Group1Word1.Focus()
     End Sub
     Public Sub New()
         InitializeComponent()
         CheckForIllegalCrossThreadCalls = False
-        楺溶.Enabled = False
-        楺溸.Checked = True : 楺溸.Enabled = False
+        ChooseFoldersButton.Enabled = False
+        SearchAllCheckBox.Checked = True : SearchAllCheckBox.Enabled = False
     End Sub
 
     Private Sub Control_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
@@ -344,17 +344,17 @@ Friend Class 楺湆
         End If
     End Sub
 
-    Public Property 楺殆 As List(Of Search.SearchTerm)
+    Public Property Terms As List(Of Search.SearchTerm)
     ''' <summary>
     ''' This builds both the saved form of the search and the word groups from the same boxes. It
     ''' then hides the form and starts the timer that polls progress.
     ''' </summary>
     Private Sub StartSearch()
         Me.TopMost = False
-        楺殆 = New List(Of Search.SearchTerm)
+        Terms = New List(Of Search.SearchTerm)
         Dim search As New SavedSearch
         With search
-            For Each group As GroupBox In 楺湎.Controls
+            For Each group As GroupBox In GroupsBox.Controls
                 Dim wordGroup As New Search.SearchTerm
                 Dim savedGroup As New SavedSearch.SavedGroup
                 For Each ctl As Control In group.Controls
@@ -373,8 +373,8 @@ Friend Class 楺湆
                             If secondFlag And firstFlag Then searchWord.IncludeC = True
                             ' The suffix is added before the prefix. Both apply when both boxes
                             ' are checked.
-                            If Me.楺滂.Checked Then searchWord.Text += CharacterPool.Asterisk1
-                            If Me.楺滀.Checked Then searchWord.Text = CharacterPool.Asterisk2 + searchWord.Text
+                            If Me.AddSuffixesCheckBox.Checked Then searchWord.Text += CharacterPool.Asterisk1
+                            If Me.AddPrefixesCheckBox.Checked Then searchWord.Text = CharacterPool.Asterisk2 + searchWord.Text
                             wordGroup.Words.Add(searchWord)
                             ' This is called once per filled box, and every call gives the same
                             ' result for the group.
@@ -386,27 +386,27 @@ Friend Class 楺湆
                         savedGroup.Ordered = CType(ctl, CheckBox).Checked
                     End If
                 Next
-                ' A group goes into both lists only when it has words, so the saved search and 楺殆
+                ' A group goes into both lists only when it has words, so the saved search and Terms
                 ' keep the same length and order.
                 If wordGroup.Words.Count > 0 Then
                     search.Groups.Add(savedGroup)
-                    楺殆.Add(wordGroup)
+                    Terms.Add(wordGroup)
                 End If
             Next
-            If 楺殆.Count = 0 Then
+            If Terms.Count = 0 Then
                 MsgBox(CharacterPool.Alef2 + CharacterPool.Yod5 + CharacterPool.FinalNun1 + CharacterPool.Space11 + CharacterPool.Mem2 + CharacterPool.Resh1 + CharacterPool.Kaf4 + CharacterPool.Yod17 + CharacterPool.Bet7 + CharacterPool.Yod19 + CharacterPool.FinalMem1 + CharacterPool.Space48 + CharacterPool.Bet2 + CharacterPool.Shin8 + CharacterPool.Alef11 + CharacterPool.Yod22 + CharacterPool.Lamed11 + CharacterPool.Tav8 + CharacterPool.Alef15 + CharacterPool.Exclamation3, CInt(MsgBoxStyle.Information + MsgBoxStyle.OkOnly + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading), CharacterPool.Shin4 + CharacterPool.Gimel3 + CharacterPool.Yod14 + CharacterPool.Alef12 + CharacterPool.He8 + CharacterPool.Colon10)
-                楺湘.Focus()
+                Group1Word1.Focus()
                 Me.TopMost = True
                 Exit Sub
             End If
-            ' Folders always come from the all-folders list here, whatever 楺溸 shows.
+            ' Folders always come from the all-folders list here, whatever SearchAllCheckBox shows.
             LoadFolders(True)
-            If 楺殈.Count = 0 Then
+            If Folders.Count = 0 Then
                 MsgBox(CharacterPool.Tav2 + CharacterPool.Het5 + CharacterPool.Yod8 + CharacterPool.Lamed2 + CharacterPool.He7 + CharacterPool.Space24 + CharacterPool.Tsadi1 + CharacterPool.Vav17 + CharacterPool.Resh3 + CharacterPool.Space28 + CharacterPool.Lamed6 + CharacterPool.Pe2 + CharacterPool.Het7 + CharacterPool.Vav5 + CharacterPool.Tav11 + CharacterPool.Space15 + CharacterPool.Alef13 + CharacterPool.Yod3 + CharacterPool.Nun4 + CharacterPool.Dalet3 + CharacterPool.Qof2 + CharacterPool.Samekh2 + CharacterPool.Space23 + CharacterPool.Alef1 + CharacterPool.Het2 + CharacterPool.Dalet1 + CharacterPool.Space40 + CharacterPool.Exclamation2, CInt(MsgBoxStyle.Information + MsgBoxStyle.OkOnly + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading), CharacterPool.Shin5 + CharacterPool.Gimel1 + CharacterPool.Yod9 + CharacterPool.Alef16 + CharacterPool.He1 + CharacterPool.Colon5)
                 Me.Hide()
                 Exit Sub
             End If
-            For Each folder As String In 楺殈
+            For Each folder As String In Folders
                 ' One missing folder stops the search before anything is saved or started.
                 If Not IO.Directory.Exists(folder) Then
                     MsgBox(CharacterPool.Alef4 + CharacterPool.Yod15 + CharacterPool.FinalNun3 + CharacterPool.Space17 + CharacterPool.Alef5 + CharacterPool.Pe3 + CharacterPool.Shin2 + CharacterPool.Resh4 + CharacterPool.Vav11 + CharacterPool.Tav5 + CharacterPool.Space39 + CharacterPool.Lamed13 + CharacterPool.Het4 + CharacterPool.Pe1 + CharacterPool.Shin10 + CharacterPool.Space8 + CharacterPool.Bet9 + CharacterPool.Alef9 + CharacterPool.Yod4 + CharacterPool.Nun1 + CharacterPool.Dalet2 + CharacterPool.Qof3 + CharacterPool.Samekh3 + CharacterPool.Space1 + CharacterPool.Shin3 + CharacterPool.Shin7 + CharacterPool.Mem5 + CharacterPool.Vav8 + CharacterPool.Colon7 + vbCrLf + IO.Path.GetFileName(folder) + vbCrLf + CharacterPool.Kaf3 + CharacterPool.Yod12 + CharacterPool.Vav16 + CharacterPool.FinalNun2 + CharacterPool.Space29 + CharacterPool.Shin1 + CharacterPool.He9 + CharacterPool.Nun2 + CharacterPool.Tav3 + CharacterPool.Yod7 + CharacterPool.Bet1 + CharacterPool.Space33 + CharacterPool.He5 + CharacterPool.Bet4 + CharacterPool.Alef10 + CharacterPool.Space46 + CharacterPool.Lamed15 + CharacterPool.Alef17 + CharacterPool.Space47 + CharacterPool.Nun3 + CharacterPool.Mem4 + CharacterPool.Tsadi6 + CharacterPool.Alef14 + CharacterPool.Colon3 + vbCrLf + folder, CInt(MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading), CharacterPool.Shin6 + CharacterPool.Gimel2 + CharacterPool.Yod11 + CharacterPool.Alef6 + CharacterPool.He10 + CharacterPool.Colon6)
@@ -421,22 +421,22 @@ Friend Class 楺湆
             End Try
             history.Add(search)
             Module1.SaveObject(history, Module1.HistoryPath)
-            My.Settings.שמור_חיפושים_קודמים = 楺滄.Checked
+            My.Settings.שמור_חיפושים_קודמים = SaveSearchesCheckBox.Checked
             My.Settings.Save()
-            楺滆.Enabled = True : 楺殄.Reset() : 楺殄.Start()
+            SearchTimer.Enabled = True : ElapsedWatch.Reset() : ElapsedWatch.Start()
             ' The search object is created once and reused by later searches.
             If Module1.SharedData Is Nothing Then Module1.SharedData = New Search
-            Module1.SharedData.UseCache = 楺滄.Checked
-            Module1.SharedData.Folders = 楺殈
-            Module1.SharedData.Terms = Me.楺殆
+            Module1.SharedData.UseCache = SaveSearchesCheckBox.Checked
+            Module1.SharedData.Folders = Folders
+            Module1.SharedData.Terms = Me.Terms
             Module1.SharedData.StartSearch()
-            楺潤.ResetSearchButton.Enabled = True
-            楺潤.StartSearchButton.Enabled = False
-            Module1.SharedData.ContextWidth = CInt(楺潤.PageSizeComboBox.Text)
+            MainForm.ResetSearchButton.Enabled = True
+            MainForm.StartSearchButton.Enabled = False
+            Module1.SharedData.ContextWidth = CInt(MainForm.PageSizeComboBox.Text)
             Module1.SharedData.Font = My.Settings.גופן_תוצאות
-            My.Settings.הוסף_סיומות = 楺滂.Checked
-            My.Settings.הוסף_קידומות = 楺滀.Checked
-            My.Settings.חפש_בכל_המאגרים = 楺溸.Checked
+            My.Settings.הוסף_סיומות = AddSuffixesCheckBox.Checked
+            My.Settings.הוסף_קידומות = AddPrefixesCheckBox.Checked
+            My.Settings.חפש_בכל_המאגרים = SearchAllCheckBox.Checked
             My.Settings.Save()
             Me.Hide()
         End With

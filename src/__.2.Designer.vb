@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class 楺潤
+Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -27,7 +27,7 @@ Partial Class 楺潤
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(楺潤))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Me.DocumentBrowser = New System.Windows.Forms.WebBrowser
         Me.MainStatusStrip = New System.Windows.Forms.StatusStrip
         Me.StatusProgressBar = New System.Windows.Forms.ToolStripProgressBar
@@ -219,21 +219,21 @@ Partial Class 楺潤
         '
         'OpenWithTextMenuItem
         '
-        Me.OpenWithTextMenuItem.Image = CType(resources.GetObject("楺歪.Image"), System.Drawing.Image)
+        Me.OpenWithTextMenuItem.Image = CType(resources.GetObject("OpenWithTextMenuItem.Image"), System.Drawing.Image)
         Me.OpenWithTextMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.OpenWithTextMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.OpenWithTextMenuItem.Text = "ני&גון תיאור הפעולה"
         '
         'OpenFileMenuItem
         '
-        Me.OpenFileMenuItem.Image = CType(resources.GetObject("楺歬.Image"), System.Drawing.Image)
+        Me.OpenFileMenuItem.Image = CType(resources.GetObject("OpenFileMenuItem.Image"), System.Drawing.Image)
         Me.OpenFileMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.OpenFileMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.OpenFileMenuItem.Text = "עber den ﻿Quran  und ﻿Bibel .."
         '
         'MainToolStrip
         '
-        Me.MainToolStrip.BackgroundImage = CType(resources.GetObject("楺歒.BackgroundImage"), System.Drawing.Image)
+        Me.MainToolStrip.BackgroundImage = CType(resources.GetObject("MainToolStrip.BackgroundImage"), System.Drawing.Image)
         Me.MainToolStrip.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.MainToolStrip.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartSearchButton, Me.ResetSearchButton, Me.ToolStripSeparator1, Me.PageSizeLabel, Me.PageSizeComboBox, Me.HighlightButton, Me.ToolStripSeparator2, Me.TopicSearchButton, Me.OpenDocumentButton, Me.ToolStripSeparator3, Me.AboutButton})
@@ -245,7 +245,7 @@ Partial Class 楺潤
         'StartSearchButton
         '
         Me.StartSearchButton.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StartSearchButton.Image = CType(resources.GetObject("楺歔.Image"), System.Drawing.Image)
+        Me.StartSearchButton.Image = CType(resources.GetObject("StartSearchButton.Image"), System.Drawing.Image)
         Me.StartSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.StartSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.StartSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -255,7 +255,7 @@ Partial Class 楺潤
         'ResetSearchButton
         '
         Me.ResetSearchButton.Enabled = False
-        Me.ResetSearchButton.Image = CType(resources.GetObject("楺武.Image"), System.Drawing.Image)
+        Me.ResetSearchButton.Image = CType(resources.GetObject("ResetSearchButton.Image"), System.Drawing.Image)
         Me.ResetSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.ResetSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ResetSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -283,7 +283,7 @@ Partial Class 楺潤
         '
         Me.HighlightButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.HighlightButton.CheckOnClick = True
-        Me.HighlightButton.Image = CType(resources.GetObject("楺止.Image"), System.Drawing.Image)
+        Me.HighlightButton.Image = CType(resources.GetObject("HighlightButton.Image"), System.Drawing.Image)
         Me.HighlightButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.HighlightButton.ImageTransparentColor = System.Drawing.Color.LemonChiffon
         Me.HighlightButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -296,7 +296,7 @@ Partial Class 楺潤
         '
         'TopicSearchButton
         '
-        Me.TopicSearchButton.Image = CType(resources.GetObject("楺歖.Image"), System.Drawing.Image)
+        Me.TopicSearchButton.Image = CType(resources.GetObject("TopicSearchButton.Image"), System.Drawing.Image)
         Me.TopicSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.TopicSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TopicSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -305,7 +305,7 @@ Partial Class 楺潤
         '
         'OpenDocumentButton
         '
-        Me.OpenDocumentButton.Image = CType(resources.GetObject("楺歠.Image"), System.Drawing.Image)
+        Me.OpenDocumentButton.Image = CType(resources.GetObject("OpenDocumentButton.Image"), System.Drawing.Image)
         Me.OpenDocumentButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.OpenDocumentButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.OpenDocumentButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -318,7 +318,7 @@ Partial Class 楺潤
         '
         'AboutButton
         '
-        Me.AboutButton.Image = CType(resources.GetObject("楺歴.Image"), System.Drawing.Image)
+        Me.AboutButton.Image = CType(resources.GetObject("AboutButton.Image"), System.Drawing.Image)
         Me.AboutButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.AboutButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.AboutButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
@@ -333,7 +333,7 @@ Partial Class 楺潤
         '
         Me.SecondaryTimer.Interval = 60000
         '
-        '楺潤
+        'MainForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -342,7 +342,7 @@ Partial Class 楺潤
         Me.Controls.Add(Me.MainToolStrip)
         Me.Controls.Add(Me.MainStatusStrip)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.Name = "楺潤"
+        Me.Name = "MainForm"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

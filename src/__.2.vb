@@ -1,10 +1,10 @@
 Imports System.IO
 Imports System.Windows
 
-Public Class 楺潤
+Public Class MainForm
     Private contextRowIndex As Integer
 
-    Public 楺潨 As Boolean = False '**משומש בטעינת חיפוש חדש במנוע חיפוש
+    Public LoadingSearch As Boolean = False '**משומש בטעינת חיפוש חדש במנוע חיפוש
     Sub New()
 
         ' This call is required by the Windows Form Designer.
@@ -32,37 +32,37 @@ Public Class 楺潤
             & "Could not load file or assembly 'TextFilter.dll' or one of its dependencies. This assembly is built by a runtime newer than the currently loaded runtime and cannot be loaded. ", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
-        My.Forms.楺湆.TopMost = True
-        My.Forms.楺湆.Show()
+        My.Forms.SearchOptions.TopMost = True
+        My.Forms.SearchOptions.Show()
     End Sub
 
     Private Sub TopicSearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopicSearchButton.Click
-        Dim dialog As New 楺滠
+        Dim dialog As New IndexManager
         dialog.ShowDialog()
     End Sub
 
     Private Sub ResultsGrid_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ResultsGrid.ColumnHeaderMouseClick
         If e.ColumnIndex = 3 Then
             If Module1.SearchMode = 2 Then
-                ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Ascending, 3))
+                ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Ascending, 3))
                 Module1.SearchMode = 1
             Else
-                ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Descending, 3))
+                ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Descending, 3))
                 Module1.SearchMode = 2
             End If
         ElseIf e.ColumnIndex = 0 Then
             If Module1.SearchOption = 2 Then
-                ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Ascending, 5))
+                ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Ascending, 5))
                 Module1.SearchOption = 1
             Else
-                ResultsGrid.Sort(New 楺濌(Windows.Forms.SortOrder.Descending, 5))
+                ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Descending, 5))
                 Module1.SearchOption = 2
             End If
         End If
     End Sub
 
     Private Sub ResultsGrid_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsGrid.SelectionChanged
-        If Not 楺潨 Then
+        If Not LoadingSearch Then
             Cursor = Cursors.WaitCursor
             If ResultsGrid.SelectedRows.Count > 0 Then
                 If ResultsGrid.SelectedRows(0).Cells(1).Value > 0 Then
@@ -80,13 +80,13 @@ Public Class 楺潤
     End Sub
 
     Private Sub ResultsGrid_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsGrid.MouseEnter
-        If Not My.Forms.楺湆.CanFocus Then ResultsGrid.Focus()
+        If Not My.Forms.SearchOptions.CanFocus Then ResultsGrid.Focus()
     End Sub
 
     Private Sub PageSizeComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSizeComboBox.TextChanged
         Try
             Module1.SharedData.ContextWidth = PageSizeComboBox.Text
-            If Not 楺潨 Then
+            If Not LoadingSearch Then
                 Cursor = Cursors.WaitCursor
                 Try
                     Module1.SharedData.ShowResult(ResultsGrid.SelectedCells(1).Value) 'מאחזר מסמך לפי מספר סידורי 

@@ -4,7 +4,7 @@ Imports System.IO
 
 #End Region
 
-Public Class 楺滠
+Public Class IndexManager
 
 #Region "Variables"
 
@@ -18,18 +18,18 @@ Public Class 楺滠
     ''' <summary>
     ''' Replaced with a new instance on each start. The timer reads its counters.
     ''' </summary>
-    Public 楺沲 As IndexBuilder
+    Public Builder As IndexBuilder
 
     ''' <summary>
     ''' Rebuilt from the list on each start, in the same order as the saved file.
     ''' </summary>
-    Public 楺沴 As New List(Of String)
+    Public IndexedPaths As New List(Of String)
 
 #End Region
 
 #Region "Sub - Timer"
 
-    Private Sub UpdateTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滮.Tick
+    Private Sub UpdateTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateTimer.Tick
 
         Dim elapsed As TimeSpan = elapsedWatch.Elapsed
         ' The time reads hours, minutes, seconds and hundredths; for example 1:05:07.430 shows as
@@ -37,19 +37,19 @@ Public Class 楺滠
         ' Maximum is set before Value so Value is checked against the new limit.
         statusText = "" & _
            "סה""כ זמן: " & Math.Floor(elapsed.TotalHours) & "s " & elapsed.Minutes & "d " & elapsed.Seconds & "." & (elapsed.Milliseconds \ 10).ToString("00") & "ThSec" & vbNewLine & _
-           "מעבדים: " & 楺沲.Progress.CurrentFile & vbNewLine & _
-           "קבצים עם שגיאה: " & 楺沲.Progress.StatusText & vbNewLine & _
-           "קבצים שהושמו: " & 楺沲.Progress.IndexedFiles & vbNewLine & _
-           "קבצים שהושמטו: " & 楺沲.Progress.SkippedFiles & vbNewLine & _
-           "שגיאות: " & 楺沲.Progress.TotalFiles
+           "מעבדים: " & Builder.Progress.CurrentFile & vbNewLine & _
+           "קבצים עם שגיאה: " & Builder.Progress.StatusText & vbNewLine & _
+           "קבצים שהושמו: " & Builder.Progress.IndexedFiles & vbNewLine & _
+           "קבצים שהושמטו: " & Builder.Progress.SkippedFiles & vbNewLine & _
+           "שגיאות: " & Builder.Progress.TotalFiles
 
         IndexProgressForm.lblOperationInfo.Text = statusText
-        IndexProgressForm.pbProgress.Maximum = 楺沲.Progress.TotalFiles
-        IndexProgressForm.pbProgress.Value = 楺沲.Progress.IndexedFiles
+        IndexProgressForm.pbProgress.Maximum = Builder.Progress.TotalFiles
+        IndexProgressForm.pbProgress.Value = Builder.Progress.IndexedFiles
 
         ' A False flag means the scan has ended. The close command, timer and stopwatch are
         ' restored or stopped only here.
-        If 楺沲.Progress.IsRunning = False Then
+        If Builder.Progress.IsRunning = False Then
 
             SleepPreventer.AllowSleep()
             With IndexProgressForm
@@ -65,7 +65,7 @@ Public Class 楺滠
                     "שגיאות: "
                     .pbProgress.Value = .pbProgress.Maximum
                 End If
-                .lblStatus.Text = 楺沲.Progress.StatusText
+                .lblStatus.Text = Builder.Progress.StatusText
 
                 ' &HF060 is the system menu's Close command. Start passes it with &H2 and this
                 ' passes it with &H0, so the two calls form a pair.
@@ -74,7 +74,7 @@ Public Class 楺滠
             End With
 
             elapsedWatch.Stop()
-            楺滮.Enabled = False
+            UpdateTimer.Enabled = False
         End If
 
     End Sub
@@ -87,44 +87,44 @@ Public Class 楺滠
     ''' The checks run in order: a profile is selected, the list is not empty, and the base folder
     ''' exists. Only then does anything get written or started.
     ''' </summary>
-    Private Sub StartButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滨.Click
+    Private Sub StartButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButton.Click
 
-        If 楺滲.SelectedIndex < 0 Then
+        If ProfileCombo.SelectedIndex < 0 Then
             MsgBox("" & _
                    "לא נבחרה פרופיל. יש לבחור פרופיל עם הוספת תיקיה, או לפתוח פרופיל קיים" & vbNewLine & _
                    "א. על-מנת להחליף תיקיה יש להוסיף באותו פרופיל את התיקיות להן מתייחס לע תוכנה, ואז לבצע הסרה" & vbNewLine & _
                    "ב. על-מנת ליצור פרופיל חדש [ ל -תיקיות אחרות], יש לפתוח פרופיל ריק או לבצע הוספת תיקיות, ולשמור", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-        ElseIf 楺滪.Items.Count = 0 Then
+        ElseIf FileList.Items.Count = 0 Then
             MsgBox("" & _
                    "לא נקבעה רשימת עיון. יש לסמן את התיקיות שברצונך לקרוא, לפני ביצוע בדיקה." & vbNewLine & _
                    "א. על-מנת לבחור בכל התיקיות הרשומות, יש לבחור בהן על-ידי לבחן על מקש קבוע." & vbNewLine & _
                    "ב. לשם הורדת תכונת קריאה, יש לבחור בה עם הרצת תוכנה.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-        ElseIf Not Directory.Exists(楺滲.Text) Then
+        ElseIf Not Directory.Exists(ProfileCombo.Text) Then
             MsgBox("" & _
                    "תיקיית הבסיס לא נמצא בדיסק" & vbNewLine & _
                    "א. למחיקת הפרופיל, יש לבחור הסר." & vbNewLine & _
                    "ב. להוסיף את התיקיות, יש לבחור בפרופיל אחר ולבצע הוספת תיקיה." & vbNewLine & _
                    "ג. ובחירה בפקד הוספת תיקיה מאפשרת להכניס את התיקיה כבודק ראשי." & vbNewLine & _
-                   vbNewLine & 楺滲.Text, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
+                   vbNewLine & ProfileCombo.Text, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
         Else
 
-            楺滮.Enabled = True : elapsedWatch.Reset() : elapsedWatch.Start()
+            UpdateTimer.Enabled = True : elapsedWatch.Reset() : elapsedWatch.Start()
 
-            楺沲 = New IndexBuilder
+            Builder = New IndexBuilder
 
-            楺沴.Clear()
+            IndexedPaths.Clear()
             ' FileMode.Create truncates any earlier list. The encoding must match the reader in
             ' ReadFileList, or saved paths read back wrong.
-            Dim writer As New BinaryWriter(File.Open(楺滲.Text & "\indl.dat", FileMode.Create), Module1.FileEncoding)
-            ' The saved file and 楺沴 get the same items in the same order.
-            For Each item As String In 楺滪.Items
+            Dim writer As New BinaryWriter(File.Open(ProfileCombo.Text & "\indl.dat", FileMode.Create), Module1.FileEncoding)
+            ' The saved file and IndexedPaths get the same items in the same order.
+            For Each item As String In FileList.Items
                 writer.Write(item)
-                楺沴.Add(item)
+                IndexedPaths.Add(item)
             Next
             writer.Close()
 
             SleepPreventer.PreventSleep()
-            楺沲.Start(楺沴, Path.GetDirectoryName(楺滲.Text), Path.GetFileName(楺滲.Text), 楺滰.Checked, 楺滺.Checked, 楺滼.Checked)
+            Builder.Start(IndexedPaths, Path.GetDirectoryName(ProfileCombo.Text), Path.GetFileName(ProfileCombo.Text), IncludeSubfoldersCheckBox.Checked, SkipHiddenCheckBox.Checked, LeaveOutNiqqudCheckBox.Checked)
 
             With IndexProgressForm
 
@@ -159,65 +159,65 @@ Public Class 楺滠
 
 #Region "Sub - Lists "
 
-    Private Sub AddFilesButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滴.Click
+    Private Sub AddFilesButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddFilesButton.Click
 
         ' More than 9 means ten items are already listed. Adding is refused and both add buttons
         ' are disabled.
-        If 楺滪.Items.Count > 9 Then
+        If FileList.Items.Count > 9 Then
             MsgBox("" & _
                    "בחרת למעלה מ 10 תיקיות. מטעמים בטחוניים יש לבחור עד 10 תיקיות, על-מנת להגן על פרטיותך." & vbNewLine & _
                    "א. על-מנת לכלול את כול התיקיות יותר, אנא חלק אותן בין כמה פרופילים, והפעל את התוכנה על כל" & vbNewLine & _
                    "ב. בית בנפרד. הוספת תוצאות החיפוש אינה אפשרית, יתר על כן: על-מנת לבצע חישוב לבין כל שדות התוכנה.", _
                    MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-            楺滴.Enabled = False
-            楺漄.Enabled = False
+            AddFilesButton.Enabled = False
+            AddFolderButton.Enabled = False
             Exit Sub
         End If
 
-        If 楺滬.ShowDialog = Windows.Forms.DialogResult.OK Then
-            For Each fileName As String In 楺滬.FileNames
+        If AddFilesDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            For Each fileName As String In AddFilesDialog.FileNames
                 ' Paths already listed are skipped and do not count toward the limit.
-                If Not 楺滪.Items.Contains(fileName) Then
+                If Not FileList.Items.Contains(fileName) Then
                     ' Checked per file, so a multi-selection stops once the list reaches ten.
-                    If 楺滪.Items.Count > 9 Then
+                    If FileList.Items.Count > 9 Then
                         Exit For
                     End If
-                    楺滪.Items.Add(fileName)
+                    FileList.Items.Add(fileName)
                 End If
             Next
         End If
 
     End Sub
 
-    Private Sub ClearListButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滶.Click
-        楺滪.Items.Clear()
-        楺滴.Enabled = True : 楺漄.Enabled = True
+    Private Sub ClearListButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearListButton.Click
+        FileList.Items.Clear()
+        AddFilesButton.Enabled = True : AddFolderButton.Enabled = True
     End Sub
 
-    Private Sub RemoveSelectedButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滸.Click
-        While 楺滪.SelectedItems.Count > 0
-            楺滪.Items.Remove(楺滪.SelectedItem)
+    Private Sub RemoveSelectedButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveSelectedButton.Click
+        While FileList.SelectedItems.Count > 0
+            FileList.Items.Remove(FileList.SelectedItem)
         End While
-        楺滴.Enabled = True : 楺漄.Enabled = True
+        AddFilesButton.Enabled = True : AddFolderButton.Enabled = True
     End Sub
 
-    Private Sub FileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles 楺滪.DragEnter
+    Private Sub FileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
         End If
     End Sub
-    Private Sub FileList_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles 楺滪.DragDrop
+    Private Sub FileList_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragDrop
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
-            If 楺滪.Items.Count > 9 Then
+            If FileList.Items.Count > 9 Then
                 MsgBox("" & _
                    "בחרת למעלה מ 10 תיקיות. מטעמים בטחוניים יש לבחור עד 10 תיקיות, על-מנת להגן על פרטיותך." & vbNewLine & _
                    "א. על-מנת לכלול את כול התיקיות יותר, אנא חלק אותן בין כמה פרופילים, והפעל את התוכנה על כל" & vbNewLine & _
                    "ב. בית בנפרד. הוספת תוצאות החיפוש אינה אפשרית, יתר על כן: על-מנת לבצע חישוב לבין כל שדות התוכנה.", _
                    MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-                楺滴.Enabled = False
-                楺漄.Enabled = False
+                AddFilesButton.Enabled = False
+                AddFolderButton.Enabled = False
                 Exit Sub
             End If
 
@@ -227,8 +227,8 @@ Public Class 楺滠
             For index As Integer = start To droppedFiles.Length - 1
                 ' As with the add buttons, paths already listed are skipped and the list stops at
                 ' ten paths.
-                If Not 楺滪.Items.Contains(droppedFiles(index)) Then 楺滪.Items.Add(droppedFiles(index))
-                If 楺滪.Items.Count > 9 Then : Exit For : End If
+                If Not FileList.Items.Contains(droppedFiles(index)) Then FileList.Items.Add(droppedFiles(index))
+                If FileList.Items.Count > 9 Then : Exit For : End If
             Next
 
             ' This gives the form focus after files are dropped from another window.
@@ -237,45 +237,45 @@ Public Class 楺滠
 
     End Sub
 
-    Private Sub NewProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滾.Click
+    Private Sub NewProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewProfileButton.Click
         ' New and open are allowed only while no profile exists. Otherwise both buttons are
         ' disabled.
-        If 楺滲.Items.Count > 0 Then
+        If ProfileCombo.Items.Count > 0 Then
             MsgBox("" & _
                    "לא נקבעה שם התוכנית. שם התוכנית משמש לקביעת פרופילים והתאמות." & vbNewLine & _
                    "א. לשם כך יש להוסיף שם תוכינה בתפריט." & vbNewLine & _
                    "ב. פקד מופיע בחלק העליון (מימין לשם)" & vbNewLine, _
                    MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-            楺漈.Enabled = False
-            楺滾.Enabled = False
+            OpenProfileButton.Enabled = False
+            NewProfileButton.Enabled = False
             Exit Sub
         End If
 
         Dim profiles As New List(Of String)
-        For Each item As String In 楺滲.Items
+        For Each item As String In ProfileCombo.Items
             profiles.Add(item)
         Next
         Form3.Lines = profiles.ToArray
 
         ' On OK the combo is reloaded and the last entry, taken as the new profile, is selected.
         If Form3.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Module1.LoadIndexList(楺滲)
-            楺滲.SelectedIndex = 楺滲.Items.Count - 1
+            Module1.LoadIndexList(ProfileCombo)
+            ProfileCombo.SelectedIndex = ProfileCombo.Items.Count - 1
             UpdateButtonsState()
         End If
 
     End Sub
 
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Module1.LoadIndexList(楺滲)
+        Module1.LoadIndexList(ProfileCombo)
     End Sub
 
-    Private Sub ProfileCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺滲.SelectedIndexChanged
+    Private Sub ProfileCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProfileCombo.SelectedIndexChanged
         UpdateButtonsState()
         ' Any failure while reading leaves the list empty, including a profile with no saved list.
         Try
-            楺滪.Items.Clear()
-            楺滪.Items.AddRange(ReadFileList(楺滲.Text))
+            FileList.Items.Clear()
+            FileList.Items.AddRange(ReadFileList(ProfileCombo.Text))
         Catch ex As Exception
         End Try
     End Sub
@@ -303,9 +303,9 @@ Public Class 楺滠
 
     End Function
 
-    Private Sub DeleteProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺漀.Click
+    Private Sub DeleteProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteProfileButton.Click
 
-        If 楺滲.SelectedIndex < 0 Then
+        If ProfileCombo.SelectedIndex < 0 Then
             MsgBox("" & _
                    "לא נבחר פרופיל. יש לבחור" & vbNewLine & _
                    "א. על-מנת להציג פרופיל יש לבחור בפרופיל המתאים מהתפריט." & vbNewLine & _
@@ -319,7 +319,7 @@ Public Class 楺滠
 
         ' The path is captured first, because removing the item below changes the combo's
         ' selection and text.
-        Dim profilePath As String = 楺滲.Text
+        Dim profilePath As String = ProfileCombo.Text
 
         ' Any exception is shown in a message box. Steps done before the failure are not undone.
         Try : If MsgBox("" & _
@@ -336,9 +336,9 @@ Public Class 楺滠
                 "האם ברצונך להמשיך?", _
                 MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
 
-                楺湆.楺殈.Clear()
-                楺滲.Items.Remove(profilePath)
-                楺滪.Items.Clear()
+                SearchOptions.Folders.Clear()
+                ProfileCombo.Items.Remove(profilePath)
+                FileList.Items.Clear()
 
                 ' A missing folder only shows a warning. The stored files and profile list are
                 ' still updated.
@@ -358,58 +358,58 @@ Public Class 楺滠
                 File.Delete(Module1.IndexScPath)
                 File.Delete(Module1.SIndexPath)
 
-                Form3.CopyStringToLines(System.IO.FileMode.Create, 楺滲, "") : UpdateButtonsState()
+                Form3.CopyStringToLines(System.IO.FileMode.Create, ProfileCombo, "") : UpdateButtonsState()
 
             End If : Catch ex As Exception : MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading) : End Try
 
     End Sub
 
-    Private Sub AddFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺漄.Click
+    Private Sub AddFolderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddFolderButton.Click
 
-        If 楺滪.Items.Count > 9 Then
+        If FileList.Items.Count > 9 Then
             MsgBox("" & _
                    "בחרת למעלה מ 10 תיקיות. מטעמים בטחוניים יש לבחור עד 10 תיקיות, על-מנת להגן על פרטיותך." & vbNewLine & _
                    "א. על-מנת לכלול את כול התיקיות יותר, אנא חלק אותן בין כמה פרופילים, והפעל את התוכנה על כל" & vbNewLine & _
                    "ב. בית בנפרד. הוספת תוצאות החיפוש אינה אפשרית, יתר על כן: על-מנת לבצע חישוב לבין כל שדות התוכנה.", _
                    MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-            楺滴.Enabled = False
-            楺漄.Enabled = False
+            AddFilesButton.Enabled = False
+            AddFolderButton.Enabled = False
             Exit Sub
         End If
 
-        If 楺漆.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim selectedPath As String = 楺漆.SelectedPath
+        If FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim selectedPath As String = FolderDialog.SelectedPath
             ' A folder already in the list is not added again.
-            If Not 楺滪.Items.Contains(selectedPath) Then
-                楺滪.Items.Add(selectedPath)
+            If Not FileList.Items.Contains(selectedPath) Then
+                FileList.Items.Add(selectedPath)
             End If
         End If
 
     End Sub
 
-    Private Sub OpenProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 楺漈.Click
+    Private Sub OpenProfileButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenProfileButton.Click
 
-        If 楺滲.Items.Count > 0 Then
+        If ProfileCombo.Items.Count > 0 Then
             MsgBox("" & _
                    "לא נקבעה שם התוכנית. שם התוכנית משמש לקביעת פרופילים והתאמות." & vbNewLine & _
                    "א. לשם כך יש להוסיף שם תוכינה בתפריט." & vbNewLine & _
                    "ב. פקד מופיע בחלק העליון (מימין לשם)" & vbNewLine, _
                    MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
-            楺漈.Enabled = False
-            楺滾.Enabled = False
+            OpenProfileButton.Enabled = False
+            NewProfileButton.Enabled = False
             Exit Sub
         End If
 
-        If 楺漆.ShowDialog = Windows.Forms.DialogResult.OK Then
+        If FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             ' GetExtension returns ".dat", so a folder counts as a base folder only if it directly
             ' holds "Start_SavingFileName.dat".
-            Dim files() As String = Directory.GetFiles(楺漆.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), IO.SearchOption.TopDirectoryOnly)
+            Dim files() As String = Directory.GetFiles(FolderDialog.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), IO.SearchOption.TopDirectoryOnly)
 
             If files.Length > 0 Then
 
                 ' The same base folder is never added twice.
-                If 楺滲.Items.Contains(楺漆.SelectedPath) Then
+                If ProfileCombo.Items.Contains(FolderDialog.SelectedPath) Then
 
                     MsgBox("" & _
                     "תיקיית הבסיס כבר קיימת בפרופיל זה." & vbNewLine & _
@@ -418,10 +418,10 @@ Public Class 楺滠
 
                 Else
 
-                    楺滲.Items.Add(楺漆.SelectedPath)
-                    Form3.CopyStringToLines(System.IO.FileMode.Create, 楺滲, "")
+                    ProfileCombo.Items.Add(FolderDialog.SelectedPath)
+                    Form3.CopyStringToLines(System.IO.FileMode.Create, ProfileCombo, "")
 
-                    楺滲.SelectedIndex = 楺滲.Items.Count - 1
+                    ProfileCombo.SelectedIndex = ProfileCombo.Items.Count - 1
 
                     UpdateButtonsState()
 
@@ -442,7 +442,7 @@ Public Class 楺滠
     Private Sub UpdateButtonsState()
 
         ' The list buttons and delete are usable only while a profile path is shown.
-        If 楺滲.Text = "" Then : 楺漊.Enabled = False : 楺漀.Enabled = False : Else : 楺漊.Enabled = True : 楺漀.Enabled = True : End If
+        If ProfileCombo.Text = "" Then : ListButtonsGroupBox.Enabled = False : DeleteProfileButton.Enabled = False : Else : ListButtonsGroupBox.Enabled = True : DeleteProfileButton.Enabled = True : End If
 
     End Sub
 

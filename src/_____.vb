@@ -1,4 +1,4 @@
-Public Class 楺濌
+Public Class GridRowComparer
     Implements IComparer
     ' Specifies the order in which to sort (1 ascending, -1 descending).
     Private sortDirection As Integer = 1

@@ -10,11 +10,11 @@ Public Class IndexTests
     End Function
 
     <Test> Public Sub NewIndexRefusesEmptyFolderOrNameElseMakesListsAndSelectsIt()
-        Dim manager As New 楺滠
+        Dim manager As New IndexManager
         manager.Show()
         Dim parent As String = NewFolder()
         Dim refused As New List(Of String)
-        Modal(Sub() manager.楺滾.PerformClick(), act:=Sub(dialog)
+        Modal(Sub() manager.NewProfileButton.PerformClick(), act:=Sub(dialog)
                                                          Dim form3 As Form3 = dialog
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
                                                          form3.SrcFolderLabel.Text = parent
@@ -31,7 +31,7 @@ Public Class IndexTests
         Assert.That(refused.Distinct().Count(), [Is].EqualTo(3))
         Dim index As String = parent & "\ספרים"
         Assert.That(Directory.Exists(index))
-        Assert.That(manager.楺滲.Text, [Is].EqualTo(index))
+        Assert.That(manager.ProfileCombo.Text, [Is].EqualTo(index))
         Dim listed As New ComboBox
         Module1.LoadIndexList(listed)
         Assert.That(listed.Items.Cast(Of String)(), [Is].EqualTo({index}))
@@ -39,28 +39,28 @@ Public Class IndexTests
     End Sub
 
     <Test> Public Sub OpenIndexListsABuiltIndexFolderAndRefusesAnother()
-        Dim manager As New 楺滠
+        Dim manager As New IndexManager
         manager.Show()
-        manager.楺漆.SelectedPath = NewFolder()
-        Dim seen = Modal(Sub() manager.楺漈.PerformClick())
+        manager.FolderDialog.SelectedPath = NewFolder()
+        Dim seen = Modal(Sub() manager.OpenProfileButton.PerformClick())
         Assert.That(seen.Count, [Is].EqualTo(2), "the folder dialog, then the refusal")
-        Assert.That(manager.楺滲.Items.Count, [Is].EqualTo(0))
+        Assert.That(manager.ProfileCombo.Items.Count, [Is].EqualTo(0))
         Dim index As String = NewFolder()
         File.WriteAllText(index & "\Start_SavingFileName.dat", "")
-        manager.楺漆.SelectedPath = index
-        Modal(Sub() manager.楺漈.PerformClick())
-        Assert.That(manager.楺滲.Text, [Is].EqualTo(index))
+        manager.FolderDialog.SelectedPath = index
+        Modal(Sub() manager.OpenProfileButton.PerformClick())
+        Assert.That(manager.ProfileCombo.Text, [Is].EqualTo(index))
         Dim listed As New ComboBox
         Module1.LoadIndexList(listed)
         Assert.That(listed.Items.Cast(Of String)(), [Is].EqualTo({index}))
         manager.Close()
     End Sub
 
-    Private Function ManagerOn(ByVal index As String) As 楺滠
+    Private Function ManagerOn(ByVal index As String) As IndexManager
         App.Forms.Form3.CopyStringToLines(FileMode.Create, Nothing, index)
-        Dim manager As New 楺滠
+        Dim manager As New IndexManager
         manager.Show()
-        manager.楺滲.SelectedIndex = 0
+        manager.ProfileCombo.SelectedIndex = 0
         Return manager
     End Function
 
@@ -68,68 +68,68 @@ Public Class IndexTests
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
 
-    Private Sub Drop(ByVal manager As 楺滠, ByVal ParamArray paths() As String)
+    Private Sub Drop(ByVal manager As IndexManager, ByVal ParamArray paths() As String)
         Dim dropped As New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
-        manager.GetType().GetMethod("FileList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(manager, New Object() {manager.楺滪, dropped})
+        manager.GetType().GetMethod("FileList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(manager, New Object() {manager.FileList, dropped})
     End Sub
 
     <Test> Public Sub FileListAddsDropsRemovesClearsKeepsTenAndComesBackFromIndl()
         Dim index As String = NewFolder()
-        Dim manager As 楺滠 = ManagerOn(index)
+        Dim manager As IndexManager = ManagerOn(index)
         Dim docs As String = NewFolder()
         File.WriteAllText(docs & "/a.txt", "")
-        manager.楺滬.FileName = docs & "/a.txt"
-        Modal(Sub() manager.楺滴.PerformClick(), act:=Sub(dialog) Descendants(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick())
-        manager.楺漆.SelectedPath = docs
-        Modal(Sub() manager.楺漄.PerformClick())
+        manager.AddFilesDialog.FileName = docs & "/a.txt"
+        Modal(Sub() manager.AddFilesButton.PerformClick(), act:=Sub(dialog) Descendants(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick())
+        manager.FolderDialog.SelectedPath = docs
+        Modal(Sub() manager.AddFolderButton.PerformClick())
         Drop(manager, docs & "/b.txt", docs & "/c.txt")
-        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs, docs & "/b.txt", docs & "/c.txt"}))
-        manager.楺滪.SelectedItem = docs
-        manager.楺滸.PerformClick()
-        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(3))
-        manager.楺滶.PerformClick()
-        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(0))
+        Assert.That(manager.FileList.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs, docs & "/b.txt", docs & "/c.txt"}))
+        manager.FileList.SelectedItem = docs
+        manager.RemoveSelectedButton.PerformClick()
+        Assert.That(manager.FileList.Items.Count, [Is].EqualTo(3))
+        manager.ClearListButton.PerformClick()
+        Assert.That(manager.FileList.Items.Count, [Is].EqualTo(0))
 
         Drop(manager, docs & "/1.txt", docs & "/2.txt")
         Drop(manager, Enumerable.Range(1, 12).Select(Function(i) docs & "/" & i & ".txt").ToArray())
-        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo(Enumerable.Range(1, 10).Select(Function(i) docs & "/" & i & ".txt")))
+        Assert.That(manager.FileList.Items.Cast(Of String)(), [Is].EqualTo(Enumerable.Range(1, 10).Select(Function(i) docs & "/" & i & ".txt")))
         Dim seen = Modal(Sub() Drop(manager, docs & "/more.txt"))
         Assert.That(seen.Count, [Is].EqualTo(1))
-        Assert.That(manager.楺滪.Items.Count, [Is].EqualTo(10))
-        Assert.That(manager.楺滴.Enabled Or manager.楺漄.Enabled, [Is].False)
+        Assert.That(manager.FileList.Items.Count, [Is].EqualTo(10))
+        Assert.That(manager.AddFilesButton.Enabled Or manager.AddFolderButton.Enabled, [Is].False)
 
         Dim writer As New BinaryWriter(File.Open(index & "\indl.dat", FileMode.Create), Module1.FileEncoding)
         writer.Write(docs & "/a.txt") : writer.Write(docs)
         writer.Close()
-        manager.楺滲.SelectedIndex = -1
-        manager.楺滲.SelectedIndex = 0
-        Assert.That(manager.楺滪.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs}))
+        manager.ProfileCombo.SelectedIndex = -1
+        manager.ProfileCombo.SelectedIndex = 0
+        Assert.That(manager.FileList.Items.Cast(Of String)(), [Is].EqualTo({docs & "/a.txt", docs}))
         manager.Close()
     End Sub
     Private status As String
 
     ''' <summary>Clicks build; stopNow presses the progress window's stop button as soon as it shows.</summary>
-    Private Function Build(ByVal manager As 楺滠, Optional ByVal stopNow As Boolean = False) As IndexBuilder.BuildProgress
-        Modal(Sub() manager.楺滨.PerformClick(), act:=Sub(window)
+    Private Function Build(ByVal manager As IndexManager, Optional ByVal stopNow As Boolean = False) As IndexBuilder.BuildProgress
+        Modal(Sub() manager.StartButton.PerformClick(), act:=Sub(window)
                                                          If stopNow Then DirectCast(window, IndexProgressForm).btnStop.PerformClick()
-                                                         Do While manager.楺滮.Enabled
+                                                         Do While manager.UpdateTimer.Enabled
                                                              Application.DoEvents()
                                                          Loop
                                                          status = DirectCast(window, IndexProgressForm).lblStatus.Text
                                                          window.Close()
                                                      End Sub)
-        Return manager.楺沲.Progress
+        Return manager.Builder.Progress
     End Function
 
     <Test> Public Sub BuildIndexesFilesAndFoldersShowsProgressAndSkipsUnreadable()
         Dim index As String = NewFolder()
-        Dim manager As 楺滠 = ManagerOn(index)
+        Dim manager As IndexManager = ManagerOn(index)
         Dim docs As String = NewFolder()
         File.WriteAllText(docs & "/one.txt", "שלום עולם hello world")
         File.WriteAllText(docs & "/two.html", "<html><body><p>שלום</p> בית ספר</body></html>")
         Directory.CreateDirectory(docs & "/deep")
         File.WriteAllText(docs & "/deep/three.txt", "alpha beta")
-        manager.楺滰.Checked = True
+        manager.IncludeSubfoldersCheckBox.Checked = True
         Drop(manager, docs, docs & "/missing.txt")
         Dim progress = Build(manager)
         Assert.That({progress.TotalFiles, progress.IndexedFiles, progress.SkippedFiles}, [Is].EqualTo({4, 3, 1}))
@@ -144,7 +144,7 @@ Public Class IndexTests
 
     <Test> Public Sub StopEndsTheBuildAfterTheCurrentFile()
         Dim index As String = NewFolder()
-        Dim manager As 楺滠 = ManagerOn(index)
+        Dim manager As IndexManager = ManagerOn(index)
         Dim docs As String = NewFolder()
         Dim text As String = String.Join(" ", Enumerable.Range(1, 3000).Select(Function(i) "מילה" & i))
         For i As Integer = 1 To 400
@@ -158,12 +158,12 @@ Public Class IndexTests
 
     <Test> Public Sub DeleteAsksThenRemovesTheFolderAndItsEntry()
         Dim index As String = NewFolder()
-        Dim manager As 楺滠 = ManagerOn(index)
-        Modal(Sub() manager.楺漀.PerformClick(), DialogResult.No)
+        Dim manager As IndexManager = ManagerOn(index)
+        Modal(Sub() manager.DeleteProfileButton.PerformClick(), DialogResult.No)
         Assert.That(Directory.Exists(index))
-        Modal(Sub() manager.楺漀.PerformClick(), DialogResult.Yes)
+        Modal(Sub() manager.DeleteProfileButton.PerformClick(), DialogResult.Yes)
         Assert.That(Directory.Exists(index), [Is].False)
-        Assert.That(manager.楺滲.Items.Count, [Is].EqualTo(0))
+        Assert.That(manager.ProfileCombo.Items.Count, [Is].EqualTo(0))
         Assert.That(File.ReadAllBytes(Module1.IndexListPath), [Is].Empty)
         manager.Close()
     End Sub

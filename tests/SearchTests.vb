@@ -1,15 +1,15 @@
 Public Class SearchTests
     Private docs As String
-    Private main As 楺潤
-    Private window As 楺湆
+    Private main As MainForm
+    Private window As SearchOptions
 
     <SetUp> Public Sub OpenMainWindow()
         UseFreshDataFolder()
         docs = NewFolder()
         App.Settings.הוסף_סיומות = False
         App.Settings.הוסף_קידומות = False
-        App.Forms.楺湆 = Nothing
-        main = App.Forms.楺潤
+        App.Forms.SearchOptions = Nothing
+        main = App.Forms.MainForm
         main.Show()
     End Sub
 
@@ -31,12 +31,12 @@ Public Class SearchTests
 
     ''' <summary>The text boxes of one word group of the search window, top to bottom.</summary>
     Private Function Boxes(ByVal group As Integer) As TextBox()
-        Return window.楺湎.Controls(group).Controls.OfType(Of TextBox)().ToArray()
+        Return window.GroupsBox.Controls(group).Controls.OfType(Of TextBox)().ToArray()
     End Function
 
     Private Sub OpenSearchWindow()
         main.StartSearchButton.PerformClick()
-        window = App.Forms.楺湆
+        window = App.Forms.SearchOptions
     End Sub
 
     ''' <summary>
@@ -45,7 +45,7 @@ Public Class SearchTests
     ''' </summary>
     Private Function Search(ByVal ParamArray groups() As String) As List(Of Form)
         OpenSearchWindow()
-        window.楺溲.PerformClick()
+        window.ClearButton.PerformClick()
         For group As Integer = 0 To groups.Length - 1
             Dim words() As String = groups(group).Split(" "c)
             For i As Integer = 0 To words.Length - 1
@@ -53,8 +53,8 @@ Public Class SearchTests
             Next
         Next
         Return Modal(Sub()
-                         window.楺溺.PerformClick()
-                         Do While window.楺滆.Enabled
+                         window.SearchButton.PerformClick()
+                         Do While window.SearchTimer.Enabled
                              Application.DoEvents()
                          Loop
                      End Sub, DialogResult.Cancel)
@@ -73,17 +73,17 @@ Public Class SearchTests
         Search("alpha")
         Assert.That(GridColumn(2), [Is].EquivalentTo({"1.txt", "2.txt"}))
         OpenSearchWindow()
-        window.楺溰.Value = 3
-        window.楺溮.PerformClick()
+        window.DistanceForAll.Value = 3
+        window.ApplyDistanceButton.PerformClick()
         Search("alpha", "delta")
         Assert.That(GridColumn(2), [Is].EqualTo({"1.txt"}))
         OpenSearchWindow()
-        window.楺溰.Value = 5
-        window.楺溮.PerformClick()
+        window.DistanceForAll.Value = 5
+        window.ApplyDistanceButton.PerformClick()
         Search("alpha", "delta")
         Assert.That(GridColumn(2), [Is].EquivalentTo({"1.txt", "2.txt"}))
         OpenSearchWindow()
-        window.楺溬.Checked = True
+        window.AllInOrderCheckBox.Checked = True
         Search("delta", "alpha")
         Assert.That(GridColumn(2), [Is].EqualTo({"2.txt"}))
         Assert.That(History().Select(Function(s) s.Groups.Count), [Is].EqualTo({1, 2, 2, 2}))
@@ -93,11 +93,11 @@ Public Class SearchTests
     <Test> Public Sub SuffixAndPrefixOptionsAddTheWildcardAndAreKept()
         ListIndexOf(Doc("1.txt", "alpha"), Doc("2.txt", "alphabet"), Doc("3.txt", "bigalpha"))
         OpenSearchWindow()
-        window.楺滂.Checked = True
+        window.AddSuffixesCheckBox.Checked = True
         Search("alpha")
         Assert.That(GridColumn(2), [Is].EquivalentTo({"1.txt", "2.txt"}))
-        window.楺滂.Checked = False
-        window.楺滀.Checked = True
+        window.AddSuffixesCheckBox.Checked = False
+        window.AddPrefixesCheckBox.Checked = True
         Search("alpha")
         Assert.That(GridColumn(2), [Is].EquivalentTo({"1.txt", "3.txt"}))
         Assert.That(App.Settings.הוסף_קידומות And Not App.Settings.הוסף_סיומות)
@@ -156,13 +156,13 @@ Public Class SearchTests
         Dim big As String = Doc("big.txt", String.Join(" ", Enumerable.Range(1, 200000).Select(Function(i) "w" & i)))
         ListIndexOf(Enumerable.Repeat(big, 9).ToArray())
         OpenSearchWindow()
-        window.楺滂.Checked = True
-        window.楺滀.Checked = True
+        window.AddSuffixesCheckBox.Checked = True
+        window.AddPrefixesCheckBox.Checked = True
         Boxes(0)(0).Text = "9999"
-        Modal(Sub() window.楺溺.PerformClick())
+        Modal(Sub() window.SearchButton.PerformClick())
         Modal(Sub() main.ResetSearchButton.PerformClick(), DialogResult.Yes)
         Assert.That(Module1.SharedData.Interrupt, [Is].True)
-        Do While window.楺滆.Enabled
+        Do While window.SearchTimer.Enabled
             Application.DoEvents()
         Loop
         Assert.That(Module1.SharedData.Results.Count, [Is].GreaterThan(0).And.LessThan(9))
@@ -171,13 +171,13 @@ Public Class SearchTests
     <Test> Public Sub HistoryPutsAnEarlierSearchBackAndCancelChangesNothing()
         ListIndexOf(Doc("1.txt", "alpha beta"))
         OpenSearchWindow()
-        window.楺溰.Value = 7
-        window.楺溮.PerformClick()
+        window.DistanceForAll.Value = 7
+        window.ApplyDistanceButton.PerformClick()
         Search("alpha", "beta gamma")
         Search("beta")
         OpenSearchWindow()
-        window.楺溰.Value = 1
-        window.楺溮.PerformClick()
+        window.DistanceForAll.Value = 1
+        window.ApplyDistanceButton.PerformClick()
         ' A word typed with a space after it moves on to the next box before the load is clicked.
         Dim typed As TextBox = Boxes(0)(0)
         typed.Text = "typed"
@@ -190,11 +190,11 @@ Public Class SearchTests
                        load.SearchList.SelectedIndex = 0
                        load.OkButton.PerformClick()
                    End Sub
-        Modal(Sub() window.楺溾.PerformClick(), act:=pick)
+        Modal(Sub() window.LoadSearchButton.PerformClick(), act:=pick)
         Assert.That({Boxes(0)(0).Text, Boxes(1)(0).Text, Boxes(1)(1).Text}, [Is].EqualTo({"alpha", "beta", "gamma"}))
-        Assert.That(window.楺溠.Value, [Is].EqualTo(7))
+        Assert.That(window.Group2Distance.Value, [Is].EqualTo(7))
         Boxes(0)(0).Text = "changed"
-        Modal(Sub() window.楺溾.PerformClick(), DialogResult.Cancel)
+        Modal(Sub() window.LoadSearchButton.PerformClick(), DialogResult.Cancel)
         Assert.That(Boxes(0)(0).Text, [Is].EqualTo("changed"))
     End Sub
 

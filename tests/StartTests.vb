@@ -10,7 +10,7 @@ Public Class StartTests
         GetType(App.MyApplication).GetMethod("OnCreateSplashScreen", flags).Invoke(application, Nothing)
         GetType(App.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(application, Nothing)
         Assert.That(GetType(App.MyApplication).GetProperty("SplashScreen", flags).GetValue(application), [Is].InstanceOf(Of מסך_פתיחה)())
-        Dim main As 楺潤 = GetType(App.MyApplication).GetProperty("MainForm", flags).GetValue(application)
+        Dim main As MainForm = GetType(App.MyApplication).GetProperty("MainForm", flags).GetValue(application)
         Assert.That(main.WindowState, [Is].EqualTo(FormWindowState.Maximized))
         main.Show()
         Assert.That(main.ResultsGrid.Rows.Count, [Is].EqualTo(1))
@@ -24,7 +24,7 @@ Public Class StartTests
     <Test> Public Sub SettingsSavesConfirmedFontAndHandsItToTheSearch()
         App.Settings.גופן_תוצאות = New Font("Tahoma", 12)
         Module1.SharedData = New Search
-        Dim main As New 楺潤
+        Dim main As New MainForm
         Dim seen = Modal(Sub() main.OpenDocumentButton.PerformClick(), DialogResult.Cancel)
         Assert.That(seen.Single(), [Is].InstanceOf(Of חלון_הגדרות)())
 
@@ -52,7 +52,7 @@ Public Class StartTests
     <Test> Public Sub AboutShowsTextAndPictureWritesPriceListAndStartsMail()
         Dim temp As String = NewFolder()
         Environment.SetEnvironmentVariable("Temp", temp)
-        Dim main As New 楺潤
+        Dim main As New MainForm
         Dim seen = Modal(Sub() main.AboutButton.PerformClick())
         Assert.That(seen.Single(), [Is].InstanceOf(Of AboutForm)())
 
@@ -70,15 +70,15 @@ Public Class StartTests
     End Sub
 
     <Test> Public Sub ToolBarOpensIndexManagerAndSearchWindow()
-        Dim main As New 楺潤
+        Dim main As New MainForm
         Dim seen = Modal(Sub() main.TopicSearchButton.PerformClick(), DialogResult.Cancel)
-        Assert.That(seen.Single(), [Is].InstanceOf(Of 楺滠)())
+        Assert.That(seen.Single(), [Is].InstanceOf(Of IndexManager)())
 
         seen = Modal(Sub() main.StartSearchButton.PerformClick())
         Assert.That(seen.Count, [Is].EqualTo(1), "with no index list the search window is refused with a message")
         File.WriteAllBytes(Module1.IndexListPath, New Byte() {})
         main.StartSearchButton.PerformClick()
-        Assert.That(App.Forms.楺湆.Visible, [Is].True)
-        App.Forms.楺湆.Hide()
+        Assert.That(App.Forms.SearchOptions.Visible, [Is].True)
+        App.Forms.SearchOptions.Hide()
     End Sub
 End Class

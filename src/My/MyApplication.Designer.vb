@@ -13,7 +13,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.楺潤
+            Me.MainForm = My.Forms.MainForm
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
