@@ -95,9 +95,9 @@ Public Class IndexBuilder
         Dim builder As New StringBuilder()
         TextExtractor.AppendFileText(builder, filePath, Nothing)
         For Each marker As String In Module1.Separators
-            builder.Replace(marker, 枅枢.旊斑服 & marker)
+            builder.Replace(marker, SearchChars.旊斑服 & marker)
         Next
-        Dim pieces() As String = builder.ToString().Split(New String() {枅枢.旌斑朎}, StringSplitOptions.None)
+        Dim pieces() As String = builder.ToString().Split(New String() {SearchChars.旌斑朎}, StringSplitOptions.None)
         Dim wordPositions As New Dictionary(Of String, List(Of Integer))(StringComparer.Ordinal)
         For i As Integer = 0 To pieces.Length - 1
             Dim word As String = pieces(i)

@@ -9,8 +9,8 @@ Module Module1
     Public Const SC_CLOSE As Integer = 61536
     Public IsBusy As Boolean = False
     Public SharedData As Search
-    Public SearchMode As Short
-    Public SearchOption As Short
+    Public HitsSortOrder As Short
+    Public ExtensionSortOrder As Short
     Public SearchWatch As New Stopwatch
     Public StopRequested As Boolean = False
     ''' <summary>

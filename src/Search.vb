@@ -14,52 +14,52 @@ Friend Class Search
     Public Font As Font
     Private _hitCount As Object
 
-    Public Property Footer As String = 枅枢.斞斑旜 & 枅枢.无斑旝 & 枅枢.旪斑旞 & 枅枢.无斑旟 & 枅枢.斟斑无 & 枅枢.旬斑旡 &
-        枅枢.斱斑既 & 枅枢.斶斑旣 & 枅枢.斘斑旤 & 枅枢.方斑日 & 枅枢.斪斑旦 & 枅枢.族斑旧 &
-        枅枢.旃斑旨 & 枅枢.日斑早 & 枅枢.斒斑旪 & 枅枢.斲斑旫 & 枅枢.旍斑旬 & 枅枢.斑斑旭 &
-        枅枢.斶斑旮 & 枅枢.斕斑旯 & 枅枢.斷斑旰 & 枅枢.斧斑旱 & 枅枢.斳斑旲 & 枅枢.旅斑旳 &
-        枅枢.斘斑旴 & 枅枢.斘斑旵 & 枅枢.斫斑时 & 枅枢.旇斑旷 & 枅枢.早斑旸 & 枅枢.斪斑旹 &
-        枅枢.斞斑旺 & 枅枢.旭斑旻 & 枅枢.旯斑旼 & 枅枢.旗斑旽 & 枅枢.斥斑旾 & 枅枢.旟斑旿 &
-        枅枢.旁斑昀 & 枅枢.斑斑昁 & 枅枢.旜斑昂 & 枅枢.斓斑昃 & 枅枢.斱斑昄 & 枅枢.斓斑昅 &
-        枅枢.斨斑昆 & 枅枢.斞斑昇 & 枅枢.旉斑昈 & 枅枢.旤斑昉 & 枅枢.旈斑昊 & 枅枢.斦斑昋 &
-        枅枢.旂斑昌 & 枅枢.无斑昍 & 枅枢.旓斑明 & 枅枢.斤斑昏 & 枅枢.旨斑昐 & 枅枢.旲斑昑 &
-        枅枢.方斑昒 & 枅枢.斶斑易 & 枅枢.斲斑昔 & 枅枢.旡斑昕 & 枅枢.旉斑昖 & 枅枢.斧斑昗 &
-        枅枢.料斑昘 & 枅枢.旯斑昙 & 枅枢.斦斑昚 & 枅枢.斱斑昛 & 枅枢.早斑昜 & 枅枢.於斑昝 &
-        枅枢.斬斑昞 & 枅枢.旘斑星 & 枅枢.斨斑映 & vbCrLf & 枅枢.斛斑昡 & 枅枢.斶斑昢 &
-        枅枢.斲斑昣 & 枅枢.旣斑昤 & 枅枢.斢斑春 & 枅枢.旪斑昦 & 枅枢.旦斑昧 & 枅枢.斪斑昨 &
-        枅枢.斡斑昩 & 枅枢.斱斑昪 & 枅枢.旑斑昫 & 枅枢.旲斑昬 & 枅枢.斕斑昭 & 枅枢.旡斑昮 &
-        枅枢.斕斑是 & 枅枢.旁斑昰 & 枅枢.旐斑昱 & 枅枢.旴斑昲 & 枅枢.旬斑昳 & 枅枢.无斑昴 &
-        枅枢.斣斑昵 & 枅枢.斝斑昶 & 枅枢.斵斑昷 & 枅枢.斝斑昸 & 枅枢.斴斑昹 & 枅枢.斳斑昺 &
-        枅枢.无斑昻 & 枅枢.旨斑昼 & 枅枢.断斑昽 & 枅枢.斬斑显 & 枅枢.斝斑昿 & 枅枢.无斑晀 &
-        枅枢.斒斑晁 & 枅枢.日斑時 & 枅枢.斴斑晃 & 枅枢.旀斑晄 & 枅枢.斝斑晅 & vbCrLf &
-        枅枢.方斑晆 & 枅枢.新斑晇 & 枅枢.旴斑晈 & 枅枢.旎斑晉 & 枅枢.旳斑晊 & 枅枢.旒斑晋 &
-        枅枢.旰斑晌 & vbCrLf & 枅枢.斖斑晍 & 枅枢.旯斑晎 & 枅枢.斟斑晏 & 枅枢.旍斑晐 &
-        枅枢.旲斑晑 & 枅枢.旝斑晒 & 枅枢.斢斑晓
+    Public Property Footer As String = SearchChars.斞斑旜 & SearchChars.无斑旝 & SearchChars.旪斑旞 & SearchChars.无斑旟 & SearchChars.斟斑无 & SearchChars.旬斑旡 &
+        SearchChars.斱斑既 & SearchChars.斶斑旣 & SearchChars.斘斑旤 & SearchChars.方斑日 & SearchChars.斪斑旦 & SearchChars.族斑旧 &
+        SearchChars.旃斑旨 & SearchChars.日斑早 & SearchChars.斒斑旪 & SearchChars.斲斑旫 & SearchChars.旍斑旬 & SearchChars.斑斑旭 &
+        SearchChars.斶斑旮 & SearchChars.斕斑旯 & SearchChars.斷斑旰 & SearchChars.斧斑旱 & SearchChars.斳斑旲 & SearchChars.旅斑旳 &
+        SearchChars.斘斑旴 & SearchChars.斘斑旵 & SearchChars.斫斑时 & SearchChars.旇斑旷 & SearchChars.早斑旸 & SearchChars.斪斑旹 &
+        SearchChars.斞斑旺 & SearchChars.旭斑旻 & SearchChars.旯斑旼 & SearchChars.旗斑旽 & SearchChars.斥斑旾 & SearchChars.旟斑旿 &
+        SearchChars.旁斑昀 & SearchChars.斑斑昁 & SearchChars.旜斑昂 & SearchChars.斓斑昃 & SearchChars.斱斑昄 & SearchChars.斓斑昅 &
+        SearchChars.斨斑昆 & SearchChars.斞斑昇 & SearchChars.旉斑昈 & SearchChars.旤斑昉 & SearchChars.旈斑昊 & SearchChars.斦斑昋 &
+        SearchChars.旂斑昌 & SearchChars.无斑昍 & SearchChars.旓斑明 & SearchChars.斤斑昏 & SearchChars.旨斑昐 & SearchChars.旲斑昑 &
+        SearchChars.方斑昒 & SearchChars.斶斑易 & SearchChars.斲斑昔 & SearchChars.旡斑昕 & SearchChars.旉斑昖 & SearchChars.斧斑昗 &
+        SearchChars.料斑昘 & SearchChars.旯斑昙 & SearchChars.斦斑昚 & SearchChars.斱斑昛 & SearchChars.早斑昜 & SearchChars.於斑昝 &
+        SearchChars.斬斑昞 & SearchChars.旘斑星 & SearchChars.斨斑映 & vbCrLf & SearchChars.斛斑昡 & SearchChars.斶斑昢 &
+        SearchChars.斲斑昣 & SearchChars.旣斑昤 & SearchChars.斢斑春 & SearchChars.旪斑昦 & SearchChars.旦斑昧 & SearchChars.斪斑昨 &
+        SearchChars.斡斑昩 & SearchChars.斱斑昪 & SearchChars.旑斑昫 & SearchChars.旲斑昬 & SearchChars.斕斑昭 & SearchChars.旡斑昮 &
+        SearchChars.斕斑是 & SearchChars.旁斑昰 & SearchChars.旐斑昱 & SearchChars.旴斑昲 & SearchChars.旬斑昳 & SearchChars.无斑昴 &
+        SearchChars.斣斑昵 & SearchChars.斝斑昶 & SearchChars.斵斑昷 & SearchChars.斝斑昸 & SearchChars.斴斑昹 & SearchChars.斳斑昺 &
+        SearchChars.无斑昻 & SearchChars.旨斑昼 & SearchChars.断斑昽 & SearchChars.斬斑显 & SearchChars.斝斑昿 & SearchChars.无斑晀 &
+        SearchChars.斒斑晁 & SearchChars.日斑時 & SearchChars.斴斑晃 & SearchChars.旀斑晄 & SearchChars.斝斑晅 & vbCrLf &
+        SearchChars.方斑晆 & SearchChars.新斑晇 & SearchChars.旴斑晈 & SearchChars.旎斑晉 & SearchChars.旳斑晊 & SearchChars.旒斑晋 &
+        SearchChars.旰斑晌 & vbCrLf & SearchChars.斖斑晍 & SearchChars.旯斑晎 & SearchChars.斟斑晏 & SearchChars.旍斑晐 &
+        SearchChars.旲斑晑 & SearchChars.旝斑晒 & SearchChars.斢斑晓
 
     ''' <summary>
     ''' GroupStart and GroupEnd wrap each passage group only in non-rich-text output.
     ''' </summary>
-    Public Property GroupEnd As String = 枅枢.斴斑晔 & 枅枢.旄斑晕 & 枅枢.斛斑晖 & 枅枢.旄斑晗 & 枅枢.斺斑晘 & 枅枢.断斑晙
+    Public Property GroupEnd As String = SearchChars.斴斑晔 & SearchChars.旄斑晕 & SearchChars.斛斑晖 & SearchChars.旄斑晗 & SearchChars.斺斑晘 & SearchChars.断斑晙
 
-    Public Property GroupStart As String = 枅枢.斤斑晚 & 枅枢.斴斑晛 & 枅枢.旣斑晜 & 枅枢.旄斑晝 & 枅枢.斳斑晞 & 枅枢.旇斑晟
+    Public Property GroupStart As String = SearchChars.斤斑晚 & SearchChars.斴斑晛 & SearchChars.旣斑晜 & SearchChars.旄斑晝 & SearchChars.斳斑晞 & SearchChars.旇斑晟
 
-    Public Property MarkEnd As String = 枅枢.旋斑晠 & 枅枢.旃斑晡 & 枅枢.旣斑晢 & 枅枢.斜斑晣 & 枅枢.斢斑晤 & 枅枢.斠斑晥 &
-        枅枢.旪斑晦 & 枅枢.斕斑晧
+    Public Property MarkEnd As String = SearchChars.旋斑晠 & SearchChars.旃斑晡 & SearchChars.旣斑晢 & SearchChars.斜斑晣 & SearchChars.斢斑晤 & SearchChars.斠斑晥 &
+        SearchChars.旪斑晦 & SearchChars.斕斑晧
 
     ''' <summary>
     ''' MarkStart and MarkEnd wrap the hit line in both output formats.
     ''' </summary>
-    Public Property MarkStart As String = 枅枢.斣斑晨 & 枅枢.旱斑晩 & 枅枢.斤斑晪 & 枅枢.断斑晫 & 枅枢.斳斑晬 & 枅枢.斚斑晭 &
-        枅枢.斩斑普 & 枅枢.斒斑景 & 枅枢.旓斑晰 & 枅枢.旡斑晱 & 枅枢.斵斑晲 & 枅枢.斢斑晳 &
-        枅枢.旭斑晴 & 枅枢.斘斑晵 & 枅枢.旓斑晶 & 枅枢.斤斑晷 & 枅枢.斴斑晸 & 枅枢.旂斑晹 &
-        枅枢.斻斑智 & 枅枢.斖斑晻 & 枅枢.族斑晼 & 枅枢.斻斑晽 & 枅枢.旓斑晾 & 枅枢.旃斑晿 &
-        枅枢.斑斑暀 & 枅枢.斴斑暁 & 枅枢.旱斑暂 & 枅枢.族斑暃 & 枅枢.旤斑暄 & 枅枢.旈斑暅 &
-        枅枢.旇斑暆 & 枅枢.旉斑暇 & 枅枢.斨斑暈 & 枅枢.旴斑暉 & 枅枢.旌斑暊 & 枅枢.旈斑暋 &
-        枅枢.斕斑暌 & 枅枢.於斑暍 & 枅枢.旧斑暎 & 枅枢.斤斑暏 & 枅枢.斕斑暐 & 枅枢.旨斑暑 &
-        枅枢.斾斑暒 & 枅枢.旱斑暓 & 枅枢.方斑暔 & 枅枢.斞斑暕 & 枅枢.旯斑暖 & 枅枢.旯斑暗 &
-        枅枢.斴斑暘 & 枅枢.旟斑暙 & 枅枢.旔斑暚 & 枅枢.旬斑暛 & 枅枢.斤斑暜 & 枅枢.断斑暝 &
-        枅枢.斵斑暞 & 枅枢.旆斑暟 & 枅枢.斾斑暠 & 枅枢.斳斑暡 & 枅枢.旭斑暢 & 枅枢.旮斑暣 &
-        枅枢.斵斑暤
+    Public Property MarkStart As String = SearchChars.斣斑晨 & SearchChars.旱斑晩 & SearchChars.斤斑晪 & SearchChars.断斑晫 & SearchChars.斳斑晬 & SearchChars.斚斑晭 &
+        SearchChars.斩斑普 & SearchChars.斒斑景 & SearchChars.旓斑晰 & SearchChars.旡斑晱 & SearchChars.斵斑晲 & SearchChars.斢斑晳 &
+        SearchChars.旭斑晴 & SearchChars.斘斑晵 & SearchChars.旓斑晶 & SearchChars.斤斑晷 & SearchChars.斴斑晸 & SearchChars.旂斑晹 &
+        SearchChars.斻斑智 & SearchChars.斖斑晻 & SearchChars.族斑晼 & SearchChars.斻斑晽 & SearchChars.旓斑晾 & SearchChars.旃斑晿 &
+        SearchChars.斑斑暀 & SearchChars.斴斑暁 & SearchChars.旱斑暂 & SearchChars.族斑暃 & SearchChars.旤斑暄 & SearchChars.旈斑暅 &
+        SearchChars.旇斑暆 & SearchChars.旉斑暇 & SearchChars.斨斑暈 & SearchChars.旴斑暉 & SearchChars.旌斑暊 & SearchChars.旈斑暋 &
+        SearchChars.斕斑暌 & SearchChars.於斑暍 & SearchChars.旧斑暎 & SearchChars.斤斑暏 & SearchChars.斕斑暐 & SearchChars.旨斑暑 &
+        SearchChars.斾斑暒 & SearchChars.旱斑暓 & SearchChars.方斑暔 & SearchChars.斞斑暕 & SearchChars.旯斑暖 & SearchChars.旯斑暗 &
+        SearchChars.斴斑暘 & SearchChars.旟斑暙 & SearchChars.旔斑暚 & SearchChars.旬斑暛 & SearchChars.斤斑暜 & SearchChars.断斑暝 &
+        SearchChars.斵斑暞 & SearchChars.旆斑暟 & SearchChars.斾斑暠 & SearchChars.斳斑暡 & SearchChars.旭斑暢 & SearchChars.旮斑暣 &
+        SearchChars.斵斑暤
 
     ''' <summary>
     ''' Both caches are keyed by the indexed file path that ReadFileEntry passes. Word entries
@@ -81,7 +81,7 @@ Friend Class Search
     ''' 1-based, like the resultNumber passed to ShowResult.
     ''' </summary>
     Public SelectedResult As Integer = 0
-    Public Property h_s As New Search_headers
+    Public Property Status As New SearchStatus
     Private _indexReader As BinaryReader
     Private _positionsReader As BinaryReader
 #End Region
@@ -95,104 +95,104 @@ Friend Class Search
             ' Setting "" or Nothing brings back the default, because VB compares Nothing as
             ' equal to "".
             If _header = "" Then
-                Return 枅枢.族斐斑 & 枅枢.斬斐斒 & 枅枢.旋斐斓 & 枅枢.斫斐斔 & 枅枢.斛斐斕 & 枅枢.旭斐斖 &
-                    vbCrLf & 枅枢.族斐斗 & 枅枢.旀斐斘 & 枅枢.旣斐料 & 枅枢.旳斐斚 & 枅枢.斖斐斛 &
-                    枅枢.族斐斜 & vbCrLf & 枅枢.斧斐斝 & 枅枢.於斐斞 & 枅枢.旲斐斟 & 枅枢.新斐斠 &
-                    枅枢.斛斐斡 & 枅枢.斧斐斢 & 枅枢.旎斐斣 & 枅枢.旎斐斤 & 枅枢.无斐斥 & 枅枢.族斐斦 &
-                    枅枢.斧斐斧 & 枅枢.旌斐斨 & 枅枢.旓斐斩 & 枅枢.旨斐斪 & 枅枢.斟斐斫 & 枅枢.斘斐斬 &
-                    vbCrLf & 枅枢.旞斐断 & 枅枢.斚斐斮 & 枅枢.料斐斯 & 枅枢.旕斐新 & 枅枢.旧斐斱 &
-                    枅枢.斷斐斲 & 枅枢.无斐斳 & 枅枢.斖斐斴 & 枅枢.旅斐斵 & 枅枢.斬斐斶 & 枅枢.旟斐斷 &
-                    枅枢.斻斐斸 & 枅枢.旕斐方 & 枅枢.断斐斺 & 枅枢.旁斐斻 & 枅枢.斯斐於 & 枅枢.斮斐施 &
-                    枅枢.旬斐斾 & 枅枢.旇斐斿 & 枅枢.旍斐旀 & 枅枢.斫斐旁 & 枅枢.旕斐旂 & 枅枢.斸斐旃 &
-                    枅枢.旟斐旄 & 枅枢.旘斐旅 & 枅枢.旌斐旆 & 枅枢.斝斐旇 & 枅枢.斿斐旈 & 枅枢.斶斐旉 &
-                    枅枢.旜斐旊 & 枅枢.旁斐旋 & 枅枢.斞斐旌 & 枅枢.斱斐旍 & 枅枢.斨斐旎 & 枅枢.断斐族 &
-                    枅枢.斥斐旐 & 枅枢.旭斐旑 & 枅枢.斫斐旒 & 枅枢.旯斐旓 & 枅枢.斨斐旔 & 枅枢.斕斐旕 &
-                    枅枢.旊斐旖 & 枅枢.斱斐旗 & 枅枢.旀斐旘 & 枅枢.旀斐旙 & 枅枢.斖斐旚 & 枅枢.旟斐旛 &
-                    枅枢.旐斐旜 & 枅枢.旔斐旝 & 枅枢.旓斐旞 & 枅枢.旆斐旟 & 枅枢.旨斐无 & 枅枢.旗斐旡 &
-                    枅枢.旇斐既 & 枅枢.斦斐旣 & 枅枢.斛斐旤 & 枅枢.於斐日 & 枅枢.斺斐旦 & 枅枢.旙斐旧 &
-                    枅枢.斿斐旨 & 枅枢.旱斐早 & 枅枢.斨斐旪 & 枅枢.斬斐旫 & 枅枢.斛斐旬 & 枅枢.方斐旭 &
-                    枅枢.斕斐旮 & 枅枢.旚斐旯 & 枅枢.斨斐旰 & 枅枢.旙斐旱 & 枅枢.斣斐旲 & 枅枢.斦斐旳 &
-                    枅枢.斱斐旴 & 枅枢.斗斐旵 & 枅枢.旍斐时 & 枅枢.旫斐旷 & 枅枢.旔斐旸 & 枅枢.斚斐旹 &
-                    枅枢.旉斐旺 & 枅枢.斛斐旻 & 枅枢.斞斐旼 & 枅枢.无斐旽 & 枅枢.旀斐旾 & 枅枢.旌斐旿 &
-                    枅枢.斢斐昀 & 枅枢.斳斐昁 & 枅枢.斚斐昂 & 枅枢.斧斐昃 & 枅枢.斛斐昄 & 枅枢.斴斐昅 &
-                    枅枢.旧斐昆 & 枅枢.旖斐昇 & 枅枢.旍斐昈 & 枅枢.斴斐昉 & 枅枢.旌斐昊 & 枅枢.旓斐昋 &
-                    枅枢.旄斐昌 & 枅枢.斺斐昍 & 枅枢.斯斐明 & 枅枢.料斐昏 & 枅枢.旡斐昐 & 枅枢.斡斐昑 &
-                    枅枢.於斐昒 & 枅枢.旜斐易 & 枅枢.旧斐昔 & 枅枢.旴斐昕 & 枅枢.斡斐昖 & 枅枢.斢斐昗 &
-                    枅枢.斔斐昘 & 枅枢.斿斐昙 & 枅枢.斚斐昚 & 枅枢.旍斐昛 & 枅枢.斲斐昜 & 枅枢.斖斐昝 &
-                    枅枢.斝斐昞 & 枅枢.斸斐星 & 枅枢.旄斐映 & 枅枢.斗斐昡 & 枅枢.旎斐昢 & 枅枢.旋斐昣 &
-                    枅枢.新斐昤 & 枅枢.旫斐春 & 枅枢.旙斐昦 & 枅枢.旕斐昧 & 枅枢.旯斐昨 & 枅枢.於斐昩 &
-                    枅枢.斜斐昪 & 枅枢.既斐昫 & 枅枢.旪斐昬 & 枅枢.旝斐昭 & 枅枢.无斐昮 & 枅枢.旴斐是 &
-                    枅枢.旯斐昰 & 枅枢.斠斐昱 & 枅枢.斮斐昲 & 枅枢.旘斐昳 & 枅枢.斷斐昴 & 枅枢.斩斐昵 &
-                    枅枢.斒斐昶 & 枅枢.无斐昷 & 枅枢.旌斐昸 & 枅枢.旁斐昹 & 枅枢.旭斐昺 & 枅枢.施斐昻 &
-                    枅枢.旞斐昼 & 枅枢.日斐昽 & 枅枢.方斐显 & 枅枢.旋斐昿 & 枅枢.旯斐晀 & 枅枢.无斐晁 &
-                    枅枢.斷斐時 & 枅枢.於斐晃 & 枅枢.斫斐晄 & 枅枢.斿斐晅 & 枅枢.旞斐晆 & 枅枢.斴斐晇 &
-                    枅枢.旂斐晈 & 枅枢.斜斐晉 & 枅枢.斘斐晊 & 枅枢.早斐晋 & 枅枢.旞斐晌 & 枅枢.旦斐晍 &
-                    枅枢.斮斐晎 & 枅枢.斝斐晏 & 枅枢.旔斐晐 & 枅枢.旌斐晑 & 枅枢.斔斐晒 & 枅枢.斪斐晓 &
-                    枅枢.方斐晔 & 枅枢.斦斐晕 & 枅枢.旰斐晖 & 枅枢.斻斐晗 & 枅枢.斷斐晘 & 枅枢.斖斐晙 &
-                    枅枢.斳斐晚 & 枅枢.旟斐晛 & 枅枢.旲斐晜 & 枅枢.旌斐晝 & 枅枢.斘斐晞 & 枅枢.既斐晟 &
-                    枅枢.旂斐晠 & 枅枢.斻斐晡 & 枅枢.旔斐晢 & 枅枢.旰斐晣 & 枅枢.旂斐晤 & 枅枢.施斐晥 &
-                    枅枢.无斐晦 & 枅枢.斴斐晧 & 枅枢.断斐晨 & 枅枢.斯斐晩 & 枅枢.旞斐晪 & 枅枢.斓斐晫 &
-                    枅枢.旕斐晬 & 枅枢.斛斐晭 & 枅枢.旋斐普 & 枅枢.斝斐景 & 枅枢.斔斐晰 & 枅枢.斸斐晱 &
-                    枅枢.旰斐晲 & 枅枢.旆斐晳 & 枅枢.旀斐晴 & 枅枢.新斐晵 & 枅枢.旜斐晶 & 枅枢.旙斐晷 &
-                    枅枢.施斐晸 & 枅枢.料斐晹 & 枅枢.旐斐智 & 枅枢.旝斐晻 & 枅枢.旀斐晼 & 枅枢.旖斐晽 &
-                    枅枢.旭斐晾 & 枅枢.旜斐晿 & 枅枢.斣斐暀 & 枅枢.旨斐暁 & 枅枢.旟斐暂 & 枅枢.断斐暃 &
-                    枅枢.旆斐暄 & 枅枢.斫斐暅 & 枅枢.旉斐暆 & 枅枢.斴斐暇 & 枅枢.斵斐暈 & 枅枢.旫斐暉 &
-                    枅枢.旀斐暊 & 枅枢.斸斐暋 & 枅枢.斡斐暌 & 枅枢.旬斐暍 & 枅枢.斾斐暎 & 枅枢.旒斐暏 &
-                    枅枢.斗斐暐 & 枅枢.斿斐暑 & 枅枢.斱斐暒 & 枅枢.旗斐暓 & 枅枢.斜斐暔 & 枅枢.旰斐暕 &
-                    枅枢.斤斐暖 & 枅枢.斲斐暗 & 枅枢.无斐暘 & 枅枢.旁斐暙 & 枅枢.斗斐暚 & 枅枢.旉斐暛 &
-                    枅枢.既斐暜 & 枅枢.旉斐暝 & 枅枢.旛斐暞 & 枅枢.斕斐暟 & 枅枢.斖斐暠 & 枅枢.斔斐暡 &
-                    枅枢.旳斐暢 & 枅枢.旋斐暣 & 枅枢.旫斐暤 & 枅枢.斱斐暥 & 枅枢.旨斐暦 & 枅枢.旴斐暧 &
-                    枅枢.旜斐暨 & 枅枢.旣斐暩 & 枅枢.斿斐暪 & 枅枢.斠斐暫 & 枅枢.旚斐暬 & 枅枢.旖斐暭 &
-                    枅枢.旔斐暮 & 枅枢.斶斐暯 & 枅枢.旟斐暰 & 枅枢.旗斐暱 & 枅枢.於斐暲 & 枅枢.旭斐暳 &
-                    枅枢.旦斐暴 & 枅枢.旆斐暵 & 枅枢.斗斐暶 & 枅枢.旬斐暷 & 枅枢.旀斐暸 & 枅枢.斡斐暹 &
-                    枅枢.旮斐暺 & 枅枢.斱斐暻 & 枅枢.旃斐暼 & 枅枢.旌斐暽 & 枅枢.新斐暾 & 枅枢.斴斐暿 &
-                    枅枢.斝斐曀 & 枅枢.旣斐曁 & 枅枢.旉斐曂 & 枅枢.斒斐曃 & 枅枢.斟斐曄 & 枅枢.斓斐曅 &
-                    枅枢.旂斐曆 & 枅枢.旮斐曇 & 枅枢.旀斐曈 & 枅枢.旲斐曉 & 枅枢.斒斐曊 & 枅枢.斾斐曋 &
-                    枅枢.旮斐曌 & 枅枢.旤斐曍 & vbCrLf & 枅枢.斓斐曎 & 枅枢.旮斐曏 & 枅枢.斧斐曐 &
-                    枅枢.斓斐曑 & 枅枢.旈斐曒 & 枅枢.斴斐曓 & 枅枢.斧斐曔 & vbCrLf & 枅枢.斿斐曕 &
-                    枅枢.斟斐曖 & 枅枢.斞斐曗 & 枅枢.旃斐曘 & 枅枢.斒斐曙 & 枅枢.旃斐曚 & 枅枢.斤斐曛 &
-                    枅枢.料斐曜 & 枅枢.斥斐曝 & 枅枢.方斐曞 & 枅枢.斱斐曟 & 枅枢.施斐曠 & 枅枢.斠斐曡 &
-                    枅枢.无斐曢 & 枅枢.旙斐曣 & 枅枢.旟斐曤 & 枅枢.旞斐曥 & 枅枢.斦斐曦 & 枅枢.旤斐曧 &
-                    枅枢.旊斐曨 & 枅枢.斫斐曩 & 枅枢.斻斐曪 & 枅枢.施斐曫 & 枅枢.断斐曬 & 枅枢.旜斐曭 &
-                    枅枢.斯斐曮 & 枅枢.旴斐曯 & 枅枢.斺斐曰 & 枅枢.斱斐曱 & 枅枢.旱斐曲 & 枅枢.斟斐曳 &
-                    枅枢.旝斐更 & 枅枢.斟斐曵 & 枅枢.斥斐曶 & 枅枢.旐斐曷 & 枅枢.旮斐書 & 枅枢.旰斐曹 &
-                    枅枢.斘斐曺 & 枅枢.斳斐曻 & 枅枢.斚斐曼 & 枅枢.无斐曽 & 枅枢.旡斐曾 & 枅枢.旐斐替 &
-                    枅枢.斓斐最 & 枅枢.旬斐朁 & 枅枢.旱斐朂 & 枅枢.旨斐會 & 枅枢.斴斐朄 & 枅枢.旳斐朅 &
-                    枅枢.既斐朆 & 枅枢.斴斐朇 & 枅枢.斘斐月 & 枅枢.旋斐有 & 枅枢.旱斐朊 & 枅枢.斮斐朋 &
-                    枅枢.斲斐朌 & 枅枢.旧斐服 & 枅枢.斬斐朎 & 枅枢.斥斐朏 & 枅枢.方斐朐 & 枅枢.旄斐朑 &
-                    枅枢.旱斐朒 & 枅枢.施斐朓 & 枅枢.斑斐朔 & 枅枢.旳斐朕 & 枅枢.斔斐朖 & 枅枢.料斐朗 &
-                    枅枢.旞斐朘 & 枅枢.早斐朙 & 枅枢.旫斐朚 & 枅枢.旮斐望 & 枅枢.斖斐朜 & 枅枢.旞斐朝 &
-                    枅枢.斮斐朞 & 枅枢.旬斐期 & 枅枢.旬斐朠 & 枅枢.斒斐朡 & 枅枢.斴斐朢 & 枅枢.族斐朣 &
-                    枅枢.斸斐朤 & 枅枢.斖斐朥 & 枅枢.斘斐朦 & 枅枢.斟斐朧 & 枅枢.斒斐木 & 枅枢.旦斐朩 &
-                    枅枢.旭斐未 & 枅枢.斠斐末 & 枅枢.旌斐本 & 枅枢.旉斐札 & 枅枢.旙斐朮 & 枅枢.斧斐术 &
-                    枅枢.斥斐朰 & 枅枢.旃斐朱 & 枅枢.既斐朲 & 枅枢.斻斐朳 & 枅枢.斿斐朴 & 枅枢.斸斐朵 &
-                    枅枢.斺斐朶 & 枅枢.斝斐朷 & 枅枢.斗斐朸 & 枅枢.旙斐朹 & 枅枢.斮斐机 & 枅枢.斛斐朻 &
-                    枅枢.旃斐朼 & 枅枢.旇斐朽 & 枅枢.旒斐朾 & 枅枢.旤斐朿 & 枅枢.斞斐杀 & 枅枢.斵斐杁 &
-                    枅枢.斩斐杂 & 枅枢.斝斐权 & 枅枢.斺斐杄 & 枅枢.方斐杅 & 枅枢.旞斐杆 & 枅枢.旧斐杇 &
-                    枅枢.斺斐杈 & 枅枢.旲斐杉 & 枅枢.旊斐杊 & 枅枢.斢斐杋 & 枅枢.旍斐杌 & 枅枢.斪斐杍 &
-                    枅枢.於斐李 & 枅枢.旘斐杏 & 枅枢.旦斐材 & Font.Name & 枅枢.斥斐村 & vbCrLf &
-                    枅枢.旡斐杒 & 枅枢.斨斐杓 & 枅枢.旕斐杔 & 枅枢.旞斐杕 & 枅枢.斝斐杖 & 枅枢.於斐杗 &
-                    枅枢.旤斐杘 & 枅枢.斴斐杙 & 枅枢.旅斐杚 & 枅枢.斒斐杛 & 枅枢.旱斐杜 & 枅枢.旃斐杝 &
-                    枅枢.旓斐杞 & Font.Size & 枅枢.斖斐束 & 枅枢.旙斐杠 & 枅枢.旨斐条 & 枅枢.旫斐杢 &
-                    枅枢.旆斐杣 & 枅枢.旱斐杤 & 枅枢.斻斐来 & vbCrLf & 枅枢.旖斐杦 & 枅枢.斡斐杧 &
-                    枅枢.新斐杨 & 枅枢.旦斐杩 & 枅枢.斤斐杪 & 枅枢.旅斐杫 & 枅枢.旫斐杬 & 枅枢.斴斐杭 &
-                    枅枢.斤斐杮 & 枅枢.斱斐杯 & 枅枢.斷斐杰 & 枅枢.旃斐東 & 枅枢.斦斐杲 & 枅枢.斓斐杳 &
-                    枅枢.斥斐杴 & 枅枢.旆斐杵 & 枅枢.旰斐杶 & 枅枢.旑斐杷 & 枅枢.斝斐杸 & 枅枢.旗斐杹 &
-                    枅枢.旧斐杺 & 枅枢.旤斐杻 & 枅枢.旳斐杼 & 枅枢.料斐杽 & 枅枢.斛斐松 & 枅枢.斨斐板 &
-                    枅枢.旗斐枀 & 枅枢.斾斐极 & 枅枢.旐斐枂 & 枅枢.斑斐枃 & 枅枢.旊斐构 & 枅枢.旅斐枅 &
-                    枅枢.旎斑斑 & 枅枢.旗斑斒 & 枅枢.旛斑斓 & 枅枢.斸斑斔 & 枅枢.斘斑斕 & 枅枢.斴斑斖 &
-                    枅枢.斒斑斗 & 枅枢.斪斑斘 & 枅枢.旝斑料 & 枅枢.旙斑斚 & 枅枢.旣斑斛 & 枅枢.斱斑斜 &
-                    枅枢.斲斑斝 & 枅枢.旱斑斞 & 枅枢.旆斑斟 & 枅枢.斘斑斠 & 枅枢.旔斑斡 & 枅枢.於斑斢 &
-                    枅枢.旰斑斣 & 枅枢.旓斑斤 & 枅枢.旍斑斥 & 枅枢.旘斑斦 & 枅枢.斘斑斧 & 枅枢.旓斑斨 &
-                    枅枢.旝斑斩 & 枅枢.斑斑斪 & 枅枢.斜斑斫 & 枅枢.旴斑斬 & 枅枢.旗斑断 & 枅枢.旖斑斮 &
-                    枅枢.旞斑斯 & 枅枢.斜斑新 & 枅枢.斱斑斱 & 枅枢.斟斑斲 & 枅枢.旚斑斳 & 枅枢.旃斑斴 &
-                    枅枢.旂斑斵 & vbCrLf & 枅枢.既斑斶 & 枅枢.旀斑斷 & 枅枢.斶斑斸 & 枅枢.旰斑方 &
-                    枅枢.旇斑斺 & 枅枢.斥斑斻 & 枅枢.旉斑於 & 枅枢.斻斑施 & 枅枢.斥斑斾 & 枅枢.斧斑斿 &
-                    枅枢.既斑旀 & 枅枢.斗斑旁 & 枅枢.於斑旂 & 枅枢.斴斑旃 & 枅枢.斠斑旄 & 枅枢.斓斑旅 &
-                    枅枢.无斑旆 & 枅枢.旞斑旇 & 枅枢.旔斑旈 & HitCount & 枅枢.斻斑旉 & 枅枢.斖斑旊 &
-                    枅枢.旳斑旋 & 枅枢.斺斑旌 & 枅枢.方斑旍 & 枅枢.旝斑旎 & 枅枢.料斑族 & 枅枢.旌斑旐 &
-                    枅枢.旍斑旑 & 枅枢.斞斑旒 & 枅枢.新斑旓 & 枅枢.斚斑旔 & 枅枢.旚斑旕 & 枅枢.斗斑旖 &
-                    枅枢.旡斑旗 & 枅枢.斜斑旘 & 枅枢.旅斑旙 & 枅枢.旀斑旚 & 枅枢.旉斑旛
+                Return SearchChars.族斐斑 & SearchChars.斬斐斒 & SearchChars.旋斐斓 & SearchChars.斫斐斔 & SearchChars.斛斐斕 & SearchChars.旭斐斖 &
+                    vbCrLf & SearchChars.族斐斗 & SearchChars.旀斐斘 & SearchChars.旣斐料 & SearchChars.旳斐斚 & SearchChars.斖斐斛 &
+                    SearchChars.族斐斜 & vbCrLf & SearchChars.斧斐斝 & SearchChars.於斐斞 & SearchChars.旲斐斟 & SearchChars.新斐斠 &
+                    SearchChars.斛斐斡 & SearchChars.斧斐斢 & SearchChars.旎斐斣 & SearchChars.旎斐斤 & SearchChars.无斐斥 & SearchChars.族斐斦 &
+                    SearchChars.斧斐斧 & SearchChars.旌斐斨 & SearchChars.旓斐斩 & SearchChars.旨斐斪 & SearchChars.斟斐斫 & SearchChars.斘斐斬 &
+                    vbCrLf & SearchChars.旞斐断 & SearchChars.斚斐斮 & SearchChars.料斐斯 & SearchChars.旕斐新 & SearchChars.旧斐斱 &
+                    SearchChars.斷斐斲 & SearchChars.无斐斳 & SearchChars.斖斐斴 & SearchChars.旅斐斵 & SearchChars.斬斐斶 & SearchChars.旟斐斷 &
+                    SearchChars.斻斐斸 & SearchChars.旕斐方 & SearchChars.断斐斺 & SearchChars.旁斐斻 & SearchChars.斯斐於 & SearchChars.斮斐施 &
+                    SearchChars.旬斐斾 & SearchChars.旇斐斿 & SearchChars.旍斐旀 & SearchChars.斫斐旁 & SearchChars.旕斐旂 & SearchChars.斸斐旃 &
+                    SearchChars.旟斐旄 & SearchChars.旘斐旅 & SearchChars.旌斐旆 & SearchChars.斝斐旇 & SearchChars.斿斐旈 & SearchChars.斶斐旉 &
+                    SearchChars.旜斐旊 & SearchChars.旁斐旋 & SearchChars.斞斐旌 & SearchChars.斱斐旍 & SearchChars.斨斐旎 & SearchChars.断斐族 &
+                    SearchChars.斥斐旐 & SearchChars.旭斐旑 & SearchChars.斫斐旒 & SearchChars.旯斐旓 & SearchChars.斨斐旔 & SearchChars.斕斐旕 &
+                    SearchChars.旊斐旖 & SearchChars.斱斐旗 & SearchChars.旀斐旘 & SearchChars.旀斐旙 & SearchChars.斖斐旚 & SearchChars.旟斐旛 &
+                    SearchChars.旐斐旜 & SearchChars.旔斐旝 & SearchChars.旓斐旞 & SearchChars.旆斐旟 & SearchChars.旨斐无 & SearchChars.旗斐旡 &
+                    SearchChars.旇斐既 & SearchChars.斦斐旣 & SearchChars.斛斐旤 & SearchChars.於斐日 & SearchChars.斺斐旦 & SearchChars.旙斐旧 &
+                    SearchChars.斿斐旨 & SearchChars.旱斐早 & SearchChars.斨斐旪 & SearchChars.斬斐旫 & SearchChars.斛斐旬 & SearchChars.方斐旭 &
+                    SearchChars.斕斐旮 & SearchChars.旚斐旯 & SearchChars.斨斐旰 & SearchChars.旙斐旱 & SearchChars.斣斐旲 & SearchChars.斦斐旳 &
+                    SearchChars.斱斐旴 & SearchChars.斗斐旵 & SearchChars.旍斐时 & SearchChars.旫斐旷 & SearchChars.旔斐旸 & SearchChars.斚斐旹 &
+                    SearchChars.旉斐旺 & SearchChars.斛斐旻 & SearchChars.斞斐旼 & SearchChars.无斐旽 & SearchChars.旀斐旾 & SearchChars.旌斐旿 &
+                    SearchChars.斢斐昀 & SearchChars.斳斐昁 & SearchChars.斚斐昂 & SearchChars.斧斐昃 & SearchChars.斛斐昄 & SearchChars.斴斐昅 &
+                    SearchChars.旧斐昆 & SearchChars.旖斐昇 & SearchChars.旍斐昈 & SearchChars.斴斐昉 & SearchChars.旌斐昊 & SearchChars.旓斐昋 &
+                    SearchChars.旄斐昌 & SearchChars.斺斐昍 & SearchChars.斯斐明 & SearchChars.料斐昏 & SearchChars.旡斐昐 & SearchChars.斡斐昑 &
+                    SearchChars.於斐昒 & SearchChars.旜斐易 & SearchChars.旧斐昔 & SearchChars.旴斐昕 & SearchChars.斡斐昖 & SearchChars.斢斐昗 &
+                    SearchChars.斔斐昘 & SearchChars.斿斐昙 & SearchChars.斚斐昚 & SearchChars.旍斐昛 & SearchChars.斲斐昜 & SearchChars.斖斐昝 &
+                    SearchChars.斝斐昞 & SearchChars.斸斐星 & SearchChars.旄斐映 & SearchChars.斗斐昡 & SearchChars.旎斐昢 & SearchChars.旋斐昣 &
+                    SearchChars.新斐昤 & SearchChars.旫斐春 & SearchChars.旙斐昦 & SearchChars.旕斐昧 & SearchChars.旯斐昨 & SearchChars.於斐昩 &
+                    SearchChars.斜斐昪 & SearchChars.既斐昫 & SearchChars.旪斐昬 & SearchChars.旝斐昭 & SearchChars.无斐昮 & SearchChars.旴斐是 &
+                    SearchChars.旯斐昰 & SearchChars.斠斐昱 & SearchChars.斮斐昲 & SearchChars.旘斐昳 & SearchChars.斷斐昴 & SearchChars.斩斐昵 &
+                    SearchChars.斒斐昶 & SearchChars.无斐昷 & SearchChars.旌斐昸 & SearchChars.旁斐昹 & SearchChars.旭斐昺 & SearchChars.施斐昻 &
+                    SearchChars.旞斐昼 & SearchChars.日斐昽 & SearchChars.方斐显 & SearchChars.旋斐昿 & SearchChars.旯斐晀 & SearchChars.无斐晁 &
+                    SearchChars.斷斐時 & SearchChars.於斐晃 & SearchChars.斫斐晄 & SearchChars.斿斐晅 & SearchChars.旞斐晆 & SearchChars.斴斐晇 &
+                    SearchChars.旂斐晈 & SearchChars.斜斐晉 & SearchChars.斘斐晊 & SearchChars.早斐晋 & SearchChars.旞斐晌 & SearchChars.旦斐晍 &
+                    SearchChars.斮斐晎 & SearchChars.斝斐晏 & SearchChars.旔斐晐 & SearchChars.旌斐晑 & SearchChars.斔斐晒 & SearchChars.斪斐晓 &
+                    SearchChars.方斐晔 & SearchChars.斦斐晕 & SearchChars.旰斐晖 & SearchChars.斻斐晗 & SearchChars.斷斐晘 & SearchChars.斖斐晙 &
+                    SearchChars.斳斐晚 & SearchChars.旟斐晛 & SearchChars.旲斐晜 & SearchChars.旌斐晝 & SearchChars.斘斐晞 & SearchChars.既斐晟 &
+                    SearchChars.旂斐晠 & SearchChars.斻斐晡 & SearchChars.旔斐晢 & SearchChars.旰斐晣 & SearchChars.旂斐晤 & SearchChars.施斐晥 &
+                    SearchChars.无斐晦 & SearchChars.斴斐晧 & SearchChars.断斐晨 & SearchChars.斯斐晩 & SearchChars.旞斐晪 & SearchChars.斓斐晫 &
+                    SearchChars.旕斐晬 & SearchChars.斛斐晭 & SearchChars.旋斐普 & SearchChars.斝斐景 & SearchChars.斔斐晰 & SearchChars.斸斐晱 &
+                    SearchChars.旰斐晲 & SearchChars.旆斐晳 & SearchChars.旀斐晴 & SearchChars.新斐晵 & SearchChars.旜斐晶 & SearchChars.旙斐晷 &
+                    SearchChars.施斐晸 & SearchChars.料斐晹 & SearchChars.旐斐智 & SearchChars.旝斐晻 & SearchChars.旀斐晼 & SearchChars.旖斐晽 &
+                    SearchChars.旭斐晾 & SearchChars.旜斐晿 & SearchChars.斣斐暀 & SearchChars.旨斐暁 & SearchChars.旟斐暂 & SearchChars.断斐暃 &
+                    SearchChars.旆斐暄 & SearchChars.斫斐暅 & SearchChars.旉斐暆 & SearchChars.斴斐暇 & SearchChars.斵斐暈 & SearchChars.旫斐暉 &
+                    SearchChars.旀斐暊 & SearchChars.斸斐暋 & SearchChars.斡斐暌 & SearchChars.旬斐暍 & SearchChars.斾斐暎 & SearchChars.旒斐暏 &
+                    SearchChars.斗斐暐 & SearchChars.斿斐暑 & SearchChars.斱斐暒 & SearchChars.旗斐暓 & SearchChars.斜斐暔 & SearchChars.旰斐暕 &
+                    SearchChars.斤斐暖 & SearchChars.斲斐暗 & SearchChars.无斐暘 & SearchChars.旁斐暙 & SearchChars.斗斐暚 & SearchChars.旉斐暛 &
+                    SearchChars.既斐暜 & SearchChars.旉斐暝 & SearchChars.旛斐暞 & SearchChars.斕斐暟 & SearchChars.斖斐暠 & SearchChars.斔斐暡 &
+                    SearchChars.旳斐暢 & SearchChars.旋斐暣 & SearchChars.旫斐暤 & SearchChars.斱斐暥 & SearchChars.旨斐暦 & SearchChars.旴斐暧 &
+                    SearchChars.旜斐暨 & SearchChars.旣斐暩 & SearchChars.斿斐暪 & SearchChars.斠斐暫 & SearchChars.旚斐暬 & SearchChars.旖斐暭 &
+                    SearchChars.旔斐暮 & SearchChars.斶斐暯 & SearchChars.旟斐暰 & SearchChars.旗斐暱 & SearchChars.於斐暲 & SearchChars.旭斐暳 &
+                    SearchChars.旦斐暴 & SearchChars.旆斐暵 & SearchChars.斗斐暶 & SearchChars.旬斐暷 & SearchChars.旀斐暸 & SearchChars.斡斐暹 &
+                    SearchChars.旮斐暺 & SearchChars.斱斐暻 & SearchChars.旃斐暼 & SearchChars.旌斐暽 & SearchChars.新斐暾 & SearchChars.斴斐暿 &
+                    SearchChars.斝斐曀 & SearchChars.旣斐曁 & SearchChars.旉斐曂 & SearchChars.斒斐曃 & SearchChars.斟斐曄 & SearchChars.斓斐曅 &
+                    SearchChars.旂斐曆 & SearchChars.旮斐曇 & SearchChars.旀斐曈 & SearchChars.旲斐曉 & SearchChars.斒斐曊 & SearchChars.斾斐曋 &
+                    SearchChars.旮斐曌 & SearchChars.旤斐曍 & vbCrLf & SearchChars.斓斐曎 & SearchChars.旮斐曏 & SearchChars.斧斐曐 &
+                    SearchChars.斓斐曑 & SearchChars.旈斐曒 & SearchChars.斴斐曓 & SearchChars.斧斐曔 & vbCrLf & SearchChars.斿斐曕 &
+                    SearchChars.斟斐曖 & SearchChars.斞斐曗 & SearchChars.旃斐曘 & SearchChars.斒斐曙 & SearchChars.旃斐曚 & SearchChars.斤斐曛 &
+                    SearchChars.料斐曜 & SearchChars.斥斐曝 & SearchChars.方斐曞 & SearchChars.斱斐曟 & SearchChars.施斐曠 & SearchChars.斠斐曡 &
+                    SearchChars.无斐曢 & SearchChars.旙斐曣 & SearchChars.旟斐曤 & SearchChars.旞斐曥 & SearchChars.斦斐曦 & SearchChars.旤斐曧 &
+                    SearchChars.旊斐曨 & SearchChars.斫斐曩 & SearchChars.斻斐曪 & SearchChars.施斐曫 & SearchChars.断斐曬 & SearchChars.旜斐曭 &
+                    SearchChars.斯斐曮 & SearchChars.旴斐曯 & SearchChars.斺斐曰 & SearchChars.斱斐曱 & SearchChars.旱斐曲 & SearchChars.斟斐曳 &
+                    SearchChars.旝斐更 & SearchChars.斟斐曵 & SearchChars.斥斐曶 & SearchChars.旐斐曷 & SearchChars.旮斐書 & SearchChars.旰斐曹 &
+                    SearchChars.斘斐曺 & SearchChars.斳斐曻 & SearchChars.斚斐曼 & SearchChars.无斐曽 & SearchChars.旡斐曾 & SearchChars.旐斐替 &
+                    SearchChars.斓斐最 & SearchChars.旬斐朁 & SearchChars.旱斐朂 & SearchChars.旨斐會 & SearchChars.斴斐朄 & SearchChars.旳斐朅 &
+                    SearchChars.既斐朆 & SearchChars.斴斐朇 & SearchChars.斘斐月 & SearchChars.旋斐有 & SearchChars.旱斐朊 & SearchChars.斮斐朋 &
+                    SearchChars.斲斐朌 & SearchChars.旧斐服 & SearchChars.斬斐朎 & SearchChars.斥斐朏 & SearchChars.方斐朐 & SearchChars.旄斐朑 &
+                    SearchChars.旱斐朒 & SearchChars.施斐朓 & SearchChars.斑斐朔 & SearchChars.旳斐朕 & SearchChars.斔斐朖 & SearchChars.料斐朗 &
+                    SearchChars.旞斐朘 & SearchChars.早斐朙 & SearchChars.旫斐朚 & SearchChars.旮斐望 & SearchChars.斖斐朜 & SearchChars.旞斐朝 &
+                    SearchChars.斮斐朞 & SearchChars.旬斐期 & SearchChars.旬斐朠 & SearchChars.斒斐朡 & SearchChars.斴斐朢 & SearchChars.族斐朣 &
+                    SearchChars.斸斐朤 & SearchChars.斖斐朥 & SearchChars.斘斐朦 & SearchChars.斟斐朧 & SearchChars.斒斐木 & SearchChars.旦斐朩 &
+                    SearchChars.旭斐未 & SearchChars.斠斐末 & SearchChars.旌斐本 & SearchChars.旉斐札 & SearchChars.旙斐朮 & SearchChars.斧斐术 &
+                    SearchChars.斥斐朰 & SearchChars.旃斐朱 & SearchChars.既斐朲 & SearchChars.斻斐朳 & SearchChars.斿斐朴 & SearchChars.斸斐朵 &
+                    SearchChars.斺斐朶 & SearchChars.斝斐朷 & SearchChars.斗斐朸 & SearchChars.旙斐朹 & SearchChars.斮斐机 & SearchChars.斛斐朻 &
+                    SearchChars.旃斐朼 & SearchChars.旇斐朽 & SearchChars.旒斐朾 & SearchChars.旤斐朿 & SearchChars.斞斐杀 & SearchChars.斵斐杁 &
+                    SearchChars.斩斐杂 & SearchChars.斝斐权 & SearchChars.斺斐杄 & SearchChars.方斐杅 & SearchChars.旞斐杆 & SearchChars.旧斐杇 &
+                    SearchChars.斺斐杈 & SearchChars.旲斐杉 & SearchChars.旊斐杊 & SearchChars.斢斐杋 & SearchChars.旍斐杌 & SearchChars.斪斐杍 &
+                    SearchChars.於斐李 & SearchChars.旘斐杏 & SearchChars.旦斐材 & Font.Name & SearchChars.斥斐村 & vbCrLf &
+                    SearchChars.旡斐杒 & SearchChars.斨斐杓 & SearchChars.旕斐杔 & SearchChars.旞斐杕 & SearchChars.斝斐杖 & SearchChars.於斐杗 &
+                    SearchChars.旤斐杘 & SearchChars.斴斐杙 & SearchChars.旅斐杚 & SearchChars.斒斐杛 & SearchChars.旱斐杜 & SearchChars.旃斐杝 &
+                    SearchChars.旓斐杞 & Font.Size & SearchChars.斖斐束 & SearchChars.旙斐杠 & SearchChars.旨斐条 & SearchChars.旫斐杢 &
+                    SearchChars.旆斐杣 & SearchChars.旱斐杤 & SearchChars.斻斐来 & vbCrLf & SearchChars.旖斐杦 & SearchChars.斡斐杧 &
+                    SearchChars.新斐杨 & SearchChars.旦斐杩 & SearchChars.斤斐杪 & SearchChars.旅斐杫 & SearchChars.旫斐杬 & SearchChars.斴斐杭 &
+                    SearchChars.斤斐杮 & SearchChars.斱斐杯 & SearchChars.斷斐杰 & SearchChars.旃斐東 & SearchChars.斦斐杲 & SearchChars.斓斐杳 &
+                    SearchChars.斥斐杴 & SearchChars.旆斐杵 & SearchChars.旰斐杶 & SearchChars.旑斐杷 & SearchChars.斝斐杸 & SearchChars.旗斐杹 &
+                    SearchChars.旧斐杺 & SearchChars.旤斐杻 & SearchChars.旳斐杼 & SearchChars.料斐杽 & SearchChars.斛斐松 & SearchChars.斨斐板 &
+                    SearchChars.旗斐枀 & SearchChars.斾斐极 & SearchChars.旐斐枂 & SearchChars.斑斐枃 & SearchChars.旊斐构 & SearchChars.旅斐枅 &
+                    SearchChars.旎斑斑 & SearchChars.旗斑斒 & SearchChars.旛斑斓 & SearchChars.斸斑斔 & SearchChars.斘斑斕 & SearchChars.斴斑斖 &
+                    SearchChars.斒斑斗 & SearchChars.斪斑斘 & SearchChars.旝斑料 & SearchChars.旙斑斚 & SearchChars.旣斑斛 & SearchChars.斱斑斜 &
+                    SearchChars.斲斑斝 & SearchChars.旱斑斞 & SearchChars.旆斑斟 & SearchChars.斘斑斠 & SearchChars.旔斑斡 & SearchChars.於斑斢 &
+                    SearchChars.旰斑斣 & SearchChars.旓斑斤 & SearchChars.旍斑斥 & SearchChars.旘斑斦 & SearchChars.斘斑斧 & SearchChars.旓斑斨 &
+                    SearchChars.旝斑斩 & SearchChars.斑斑斪 & SearchChars.斜斑斫 & SearchChars.旴斑斬 & SearchChars.旗斑断 & SearchChars.旖斑斮 &
+                    SearchChars.旞斑斯 & SearchChars.斜斑新 & SearchChars.斱斑斱 & SearchChars.斟斑斲 & SearchChars.旚斑斳 & SearchChars.旃斑斴 &
+                    SearchChars.旂斑斵 & vbCrLf & SearchChars.既斑斶 & SearchChars.旀斑斷 & SearchChars.斶斑斸 & SearchChars.旰斑方 &
+                    SearchChars.旇斑斺 & SearchChars.斥斑斻 & SearchChars.旉斑於 & SearchChars.斻斑施 & SearchChars.斥斑斾 & SearchChars.斧斑斿 &
+                    SearchChars.既斑旀 & SearchChars.斗斑旁 & SearchChars.於斑旂 & SearchChars.斴斑旃 & SearchChars.斠斑旄 & SearchChars.斓斑旅 &
+                    SearchChars.无斑旆 & SearchChars.旞斑旇 & SearchChars.旔斑旈 & HitCount & SearchChars.斻斑旉 & SearchChars.斖斑旊 &
+                    SearchChars.旳斑旋 & SearchChars.斺斑旌 & SearchChars.方斑旍 & SearchChars.旝斑旎 & SearchChars.料斑族 & SearchChars.旌斑旐 &
+                    SearchChars.旍斑旑 & SearchChars.斞斑旒 & SearchChars.新斑旓 & SearchChars.斚斑旔 & SearchChars.旚斑旕 & SearchChars.斗斑旖 &
+                    SearchChars.旡斑旗 & SearchChars.斜斑旘 & SearchChars.旅斑旙 & SearchChars.旀斑旚 & SearchChars.旉斑旛
             End If
             Return _header
         End Get
@@ -218,11 +218,11 @@ Friend Class Search
         Results.Clear()
         Dim totalMemory, freeMemory As Long
         Dim lastIndex, firstIndex, i As Integer
-        With h_s
+        With Status
             .IsRunning = True
             .FoundCount = 0
-            .Message = 枅枢.旍斑暥 & 枅枢.旂斑暦 & 枅枢.斺斑暧 & 枅枢.旆斑暨 & 枅枢.旁斑暩 & 枅枢.旧斑暪 &
-                枅枢.旃斑暫 & 枅枢.旱斑暬
+            .Message = SearchChars.旍斑暥 & SearchChars.旂斑暦 & SearchChars.斺斑暧 & SearchChars.旆斑暨 & SearchChars.旁斑暩 & SearchChars.旧斑暪 &
+                SearchChars.旃斑暫 & SearchChars.旱斑暬
             .FolderCount = Folders.Count
             ' Pumping messages keeps the form responsive while a previous search thread
             ' finishes. This must run on the UI thread.
@@ -266,12 +266,12 @@ Friend Class Search
         Dim entry As ResultFile
         For Each folder As String In Folders
             If Not File.Exists(folder & "\sun.dat") Then
-                MsgBox(枅枢.斶斑暭 & 枅枢.旯斑暮 & 枅枢.斦斑暯 & 枅枢.斢斑暰 & 枅枢.旳斑暱 & 枅枢.旖斑暲 &
-                    枅枢.旈斑暳 & 枅枢.旗斑暴 & 枅枢.旳斑暵 & 枅枢.斛斑暶 & 枅枢.断斑暷 & 枅枢.旣斑暸 &
-                    枅枢.旮斑暹 & 枅枢.旎斑暺 & 枅枢.旱斑暻 & 枅枢.施斑暼 & 枅枢.斶斑暽 & 枅枢.族斑暾 &
-                    枅枢.斢斑暿 & 枅枢.斴斑曀 & 枅枢.斫斑曁 & 枅枢.斴斑曂 & 枅枢.斗斑曃 & 枅枢.旓斑曄 &
-                    枅枢.旊斑曅 & 枅枢.旬斑曆 & 枅枢.斝斑曇 & 枅枢.旄斑曈 & 枅枢.斧斑曉 & 枅枢.旑斑曊 &
-                    枅枢.斡斑曋 & 枅枢.斑斑曌 & 枅枢.斤斑曍 & 枅枢.旓斑曎 & 枅枢.旍斑曏 & 枅枢.於斑曐 &
+                MsgBox(SearchChars.斶斑暭 & SearchChars.旯斑暮 & SearchChars.斦斑暯 & SearchChars.斢斑暰 & SearchChars.旳斑暱 & SearchChars.旖斑暲 &
+                    SearchChars.旈斑暳 & SearchChars.旗斑暴 & SearchChars.旳斑暵 & SearchChars.斛斑暶 & SearchChars.断斑暷 & SearchChars.旣斑暸 &
+                    SearchChars.旮斑暹 & SearchChars.旎斑暺 & SearchChars.旱斑暻 & SearchChars.施斑暼 & SearchChars.斶斑暽 & SearchChars.族斑暾 &
+                    SearchChars.斢斑暿 & SearchChars.斴斑曀 & SearchChars.斫斑曁 & SearchChars.斴斑曂 & SearchChars.斗斑曃 & SearchChars.旓斑曄 &
+                    SearchChars.旊斑曅 & SearchChars.旬斑曆 & SearchChars.斝斑曇 & SearchChars.旄斑曈 & SearchChars.斧斑曉 & SearchChars.旑斑曊 &
+                    SearchChars.斡斑曋 & SearchChars.斑斑曌 & SearchChars.斤斑曍 & SearchChars.旓斑曎 & SearchChars.旍斑曏 & SearchChars.於斑曐 &
                     vbCrLf & Path.GetFileName(folder), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Else
                 ' The whole index is loaded into memory so that parsing and seeks do not touch
@@ -295,8 +295,8 @@ Friend Class Search
                     ' entries are examined per folder.
                     If counter = 10 Then Exit Do
                     ' Percent of the index consumed: 512 of 2048 bytes gives 25.
-                    h_s.curfilenumber = CInt(_indexReader.BaseStream.Position / _indexReader.BaseStream.Length * 100)
-                    h_s.sourcefile = Path.GetFileName(folder)
+                    Status.PercentDone = CInt(_indexReader.BaseStream.Position / _indexReader.BaseStream.Length * 100)
+                    Status.FolderName = Path.GetFileName(folder)
                     entry = New ResultFile
                     With entry
                         ReadFileEntry(.FilePath, .Positions)
@@ -304,7 +304,7 @@ Friend Class Search
                             ' The result list is capped at eleven files.
                             If Results.Count = 11 Then Exit Do
                             Results.Add(entry)
-                            h_s.FoundCount = Results.Count
+                            Status.FoundCount = Results.Count
                         End If
                     End With
                 Loop
@@ -327,14 +327,14 @@ Friend Class Search
                 Exit For
             End If
         Next
-        h_s.IsRunning = False
-        h_s.Message = IIf(ResultCount > 0,
-            枅枢.旫斑曑 & 枅枢.旚斑曒 & 枅枢.旳斑曓 & 枅枢.旚斑曔 & 枅枢.旫斑曕 & 枅枢.新斑曖 &
-            枅枢.旜斑曗 & 枅枢.斠斑曘 & 枅枢.旘斑曙 & 枅枢.旪斑曚 & 枅枢.斨斑曛 & 枅枢.斫斑曜 &
-            枅枢.旳斑曝 & 枅枢.旋斑曞 & 枅枢.旯斑曟 & 枅枢.斚斑曠 & 枅枢.早斑曡 & 枅枢.旬斑曢 &
-            枅枢.斖斑曣,
-            枅枢.旑斑曤 & 枅枢.旝斑曥 & 枅枢.旰斑曦 & 枅枢.斨斑曧 & 枅枢.旉斑曨 & 枅枢.旴斑曩 &
-            枅枢.旌斑曪 & 枅枢.旈斑曫 & 枅枢.料斑曬 & 枅枢.斡斑曭)
+        Status.IsRunning = False
+        Status.Message = IIf(ResultCount > 0,
+            SearchChars.旫斑曑 & SearchChars.旚斑曒 & SearchChars.旳斑曓 & SearchChars.旚斑曔 & SearchChars.旫斑曕 & SearchChars.新斑曖 &
+            SearchChars.旜斑曗 & SearchChars.斠斑曘 & SearchChars.旘斑曙 & SearchChars.旪斑曚 & SearchChars.斨斑曛 & SearchChars.斫斑曜 &
+            SearchChars.旳斑曝 & SearchChars.旋斑曞 & SearchChars.旯斑曟 & SearchChars.斚斑曠 & SearchChars.早斑曡 & SearchChars.旬斑曢 &
+            SearchChars.斖斑曣,
+            SearchChars.旑斑曤 & SearchChars.旝斑曥 & SearchChars.旰斑曦 & SearchChars.斨斑曧 & SearchChars.旉斑曨 & SearchChars.旴斑曩 &
+            SearchChars.旌斑曪 & SearchChars.旈斑曫 & SearchChars.料斑曬 & SearchChars.斡斑曭)
     End Sub
 
     ''' <summary>
@@ -393,7 +393,7 @@ Friend Class Search
                     ' InStr is 1-based. 0 means an exact binary search. 1 means scanning the
                     ' whole list. Greater than 1 means scanning, but the first character must
                     ' match before the costlier MatchesWildcard test.
-                    starPosition = InStr(pattern, 枅枢.斠斑曮)
+                    starPosition = InStr(pattern, SearchChars.斠斑曮)
                     Select Case starPosition
                         Case 0
                             foundIndex = FindWord(wordList.Words, pattern)
@@ -544,8 +544,8 @@ Friend Class Search
     End Sub
 
     ''' <summary>
-    ''' Each entry of Module1.Separators gets 枅枢.旊斑服 inserted before it, and the text is then split on
-    ''' 枅枢.旌斑朎. If reading fails, the message is shown and whatever text is in builder is still
+    ''' Each entry of Module1.Separators gets SearchChars.旊斑服 inserted before it, and the text is then split on
+    ''' SearchChars.旌斑朎. If reading fails, the message is shown and whatever text is in builder is still
     ''' split.
     ''' </summary>
     Private Function LoadText(ByVal filePath As String) As String()
@@ -556,17 +556,17 @@ Friend Class Search
         Try
             TextExtractor.AppendFileText(builder, filePath, Nothing)
         Catch ex As Exception
-            MsgBox(枅枢.早斑曯 & 枅枢.斪斑曰 & 枅枢.於斑曱 & 枅枢.斨斑曲 & 枅枢.斮斑曳 & 枅枢.斸斑更 &
-                枅枢.斣斑曵 & 枅枢.旘斑曶 & 枅枢.旨斑曷 & 枅枢.旞斑書 & 枅枢.旬斑曹 & 枅枢.斢斑曺 &
-                枅枢.旝斑曻 & 枅枢.旊斑曼 & 枅枢.斷斑曽 & 枅枢.方斑曾 & 枅枢.斶斑替 & 枅枢.斚斑最 &
-                枅枢.斑斑朁 & 枅枢.斫斑朂 & 枅枢.旮斑會 & 枅枢.斦斑朄 & 枅枢.施斑朅 & 枅枢.旝斑朆 &
-                枅枢.斪斑朇 & 枅枢.斚斑月 & 枅枢.旊斑有 & 枅枢.斵斑朊 & 枅枢.旙斑朋 & 枅枢.斚斑朌 &
+            MsgBox(SearchChars.早斑曯 & SearchChars.斪斑曰 & SearchChars.於斑曱 & SearchChars.斨斑曲 & SearchChars.斮斑曳 & SearchChars.斸斑更 &
+                SearchChars.斣斑曵 & SearchChars.旘斑曶 & SearchChars.旨斑曷 & SearchChars.旞斑書 & SearchChars.旬斑曹 & SearchChars.斢斑曺 &
+                SearchChars.旝斑曻 & SearchChars.旊斑曼 & SearchChars.斷斑曽 & SearchChars.方斑曾 & SearchChars.斶斑替 & SearchChars.斚斑最 &
+                SearchChars.斑斑朁 & SearchChars.斫斑朂 & SearchChars.旮斑會 & SearchChars.斦斑朄 & SearchChars.施斑朅 & SearchChars.旝斑朆 &
+                SearchChars.斪斑朇 & SearchChars.斚斑月 & SearchChars.旊斑有 & SearchChars.斵斑朊 & SearchChars.旙斑朋 & SearchChars.斚斑朌 &
                 vbCrLf & filePath & vbCrLf & ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
         End Try
         For Each marker As String In Module1.Separators
-            builder.Replace(marker, 枅枢.旊斑服 & marker)
+            builder.Replace(marker, SearchChars.旊斑服 & marker)
         Next
-        separators = New String() {枅枢.旌斑朎}
+        separators = New String() {SearchChars.旌斑朎}
         ' StringSplitOptions.None keeps empty pieces, so piece numbers stay aligned with
         ' stored positions.
         Return builder.ToString().Split(separators, StringSplitOptions.None)
@@ -590,21 +590,21 @@ Friend Class Search
         Dim group As List(Of Long)
         Dim lineGroup As List(Of Long)
         Dim lineIndex As Integer
-        h_s.Message = 枅枢.旍斑朏 & 枅枢.斔斑朐 & 枅枢.斱斑朑 & 枅枢.日斑朒 & 枅枢.旃斑朓 & 枅枢.旌斑朔 &
-            枅枢.料斑朕 & 枅枢.旀斑朖 & 枅枢.斣斑朗 & 枅枢.斘斑朘 & 枅枢.新斑朙 & 枅枢.斜斑朚 &
-            枅枢.旊斑望 & 枅枢.斫斑朜 & 枅枢.旨斑朝 & 枅枢.斩斑朞 & 枅枢.斑斑期 & 枅枢.旜斑朠 &
-            枅枢.斷斑朡
+        Status.Message = SearchChars.旍斑朏 & SearchChars.斔斑朐 & SearchChars.斱斑朑 & SearchChars.日斑朒 & SearchChars.旃斑朓 & SearchChars.旌斑朔 &
+            SearchChars.料斑朕 & SearchChars.旀斑朖 & SearchChars.斣斑朗 & SearchChars.斘斑朘 & SearchChars.新斑朙 & SearchChars.斜斑朚 &
+            SearchChars.旊斑望 & SearchChars.斫斑朜 & SearchChars.旨斑朝 & SearchChars.斩斑朞 & SearchChars.斑斑期 & SearchChars.旜斑朠 &
+            SearchChars.斷斑朡
         builder = New StringBuilder()
         isRichText = False
         With LastResults(resultNumber - 1)
             ' A missing file gets a message naming its path written in place of passages.
             If Not File.Exists(.FilePath) Then
-                File.WriteAllText(Module1.HitsPath, 枅枢.斗斑朢 & 枅枢.旚斑朣 & 枅枢.斬斑朤 & 枅枢.旪斑朥 & 枅枢.旃斑朦 & 枅枢.旚斑朧 &
-                    枅枢.旃斑木 & 枅枢.旚斑朩 & 枅枢.族斑未 & 枅枢.旖斑末 & 枅枢.旰斑本 & 枅枢.旖斑札 &
-                    枅枢.斝斑朮 & 枅枢.斬斑术 & 枅枢.斢斑朰 & 枅枢.斷斑朱 & 枅枢.斨斑朲 & 枅枢.旑斑朳 &
-                    枅枢.斩斑朴 & 枅枢.旫斑朵 & 枅枢.旛斑朶 & 枅枢.斧斑朷 & 枅枢.斾斑朸 & 枅枢.旕斑朹 &
-                    枅枢.斴斑机 & 枅枢.旘斑朻 & 枅枢.斫斑朼 & 枅枢.旗斑朽 & 枅枢.斫斑朾 & 枅枢.斵斑朿 &
-                    枅枢.旀斑杀 & 枅枢.既斑杁 & 枅枢.旰斑杂 & 枅枢.旁斑权 & 枅枢.旚斑杄 & 枅枢.斸斑杅 &
+                File.WriteAllText(Module1.HitsPath, SearchChars.斗斑朢 & SearchChars.旚斑朣 & SearchChars.斬斑朤 & SearchChars.旪斑朥 & SearchChars.旃斑朦 & SearchChars.旚斑朧 &
+                    SearchChars.旃斑木 & SearchChars.旚斑朩 & SearchChars.族斑未 & SearchChars.旖斑末 & SearchChars.旰斑本 & SearchChars.旖斑札 &
+                    SearchChars.斝斑朮 & SearchChars.斬斑术 & SearchChars.斢斑朰 & SearchChars.斷斑朱 & SearchChars.斨斑朲 & SearchChars.旑斑朳 &
+                    SearchChars.斩斑朴 & SearchChars.旫斑朵 & SearchChars.旛斑朶 & SearchChars.斧斑朷 & SearchChars.斾斑朸 & SearchChars.旕斑朹 &
+                    SearchChars.斴斑机 & SearchChars.旘斑朻 & SearchChars.斫斑朼 & SearchChars.旗斑朽 & SearchChars.斫斑朾 & SearchChars.斵斑朿 &
+                    SearchChars.旀斑杀 & SearchChars.既斑杁 & SearchChars.旰斑杂 & SearchChars.旁斑权 & SearchChars.旚斑杄 & SearchChars.斸斑杅 &
                     .FilePath, Encoding.UTF8)
                 Return
             End If
@@ -613,8 +613,8 @@ Friend Class Search
             ' The extension is lowercased first, so case does not affect the choice of
             ' rich-text output.
             Select Case extension
-                Case 枅枢.斲斑杆 & 枅枢.斥斑杇 & 枅枢.斧斑杈 & 枅枢.斬斑杉 & 枅枢.斓斑杊,
-                    枅枢.旃斑杋 & 枅枢.旉斑杌 & 枅枢.旣斑杍 & 枅枢.旬斑李 & 枅枢.斾斑杏
+                Case SearchChars.斲斑杆 & SearchChars.斥斑杇 & SearchChars.斧斑杈 & SearchChars.斬斑杉 & SearchChars.斓斑杊,
+                    SearchChars.旃斑杋 & SearchChars.旉斑杌 & SearchChars.旣斑杍 & SearchChars.旬斑李 & SearchChars.斾斑杏
                     isRichText = True
             End Select
         End With
@@ -639,50 +639,50 @@ Friend Class Search
         HitCount = LastResults(resultNumber - 1).Positions.Count
         If isRichText Then
             For Each lineGroup In groups
-                builder.Append(枅枢.料斑材 & 枅枢.斷斑村 & 枅枢.斖斑杒 & 枅枢.旜斑杓 & 枅枢.斩斑杔 & 枅枢.旬斑杕 &
-                    枅枢.旕斑杖 & 枅枢.旃斑杗 & 枅枢.斳斑杘 & 枅枢.旣斑杙 & 枅枢.旊斑杚 & 枅枢.斤斑杛 &
-                    枅枢.斾斑杜 & 枅枢.斣斑杝 & 枅枢.旍斑杞 & 枅枢.旳斑束 & 枅枢.旔斑杠 & 枅枢.斘斑条 &
-                    枅枢.旍斑杢 & 枅枢.斦斑杣 & 枅枢.旃斑杤 & 枅枢.斨斑来 & 枅枢.斺斑杦 & 枅枢.斣斑杧 &
-                    枅枢.族斑杨 & 枅枢.旰斑杩 & 枅枢.斦斑杪 & 枅枢.斡斑杫 & 枅枢.旣斑杬 & 枅枢.斧斑杭 &
-                    枅枢.斛斑杮 & 枅枢.旑斑杯 & 枅枢.斡斑杰 & 枅枢.斛斑東 & 枅枢.旰斑杲 & 枅枢.旧斑杳 &
-                    枅枢.旃斑杴 & 枅枢.方斑杵 & 枅枢.於斑杶 & 枅枢.旊斑杷 & 枅枢.斞斑杸 & 枅枢.旃斑杹 &
-                    枅枢.方斑杺 & 枅枢.斖斑杻 & 枅枢.旝斑杼 & 枅枢.旌斑杽 & 枅枢.於斑松 & 枅枢.斷斑板 &
-                    枅枢.旛斑枀 & 枅枢.旰斑极 & 枅枢.旔斑枂 & 枅枢.旰斑枃 & 枅枢.旁斑构 & 枅枢.旖斑枅 &
-                    枅枢.旪斒斑 & 枅枢.斧斒斒 & 枅枢.斟斒斓 & 枅枢.旊斒斔 & 枅枢.旦斒斕 & 枅枢.旚斒斖 &
-                    枅枢.旒斒斗 & 枅枢.斤斒斘 & 枅枢.旧斒料 & 枅枢.斸斒斚 & 枅枢.旤斒斛 & 枅枢.斲斒斜 &
-                    枅枢.旌斒斝 & 枅枢.旴斒斞 & Font.Size & 枅枢.旭斒斟 & 枅枢.旑斒斠 & 枅枢.斢斒斡 &
-                    枅枢.旰斒斢 & 枅枢.斧斒斣 & 枅枢.旄斒斤 & 枅枢.旅斒斥 & 枅枢.斱斒斦 & 枅枢.料斒斧 &
-                    枅枢.斤斒斨 & 枅枢.旫斒斩 & 枅枢.斜斒斪)
-                builder.Append(GetLines(lines, lineGroup(0) - half, lineGroup(0), True) & 枅枢.斛斒斫)
+                builder.Append(SearchChars.料斑材 & SearchChars.斷斑村 & SearchChars.斖斑杒 & SearchChars.旜斑杓 & SearchChars.斩斑杔 & SearchChars.旬斑杕 &
+                    SearchChars.旕斑杖 & SearchChars.旃斑杗 & SearchChars.斳斑杘 & SearchChars.旣斑杙 & SearchChars.旊斑杚 & SearchChars.斤斑杛 &
+                    SearchChars.斾斑杜 & SearchChars.斣斑杝 & SearchChars.旍斑杞 & SearchChars.旳斑束 & SearchChars.旔斑杠 & SearchChars.斘斑条 &
+                    SearchChars.旍斑杢 & SearchChars.斦斑杣 & SearchChars.旃斑杤 & SearchChars.斨斑来 & SearchChars.斺斑杦 & SearchChars.斣斑杧 &
+                    SearchChars.族斑杨 & SearchChars.旰斑杩 & SearchChars.斦斑杪 & SearchChars.斡斑杫 & SearchChars.旣斑杬 & SearchChars.斧斑杭 &
+                    SearchChars.斛斑杮 & SearchChars.旑斑杯 & SearchChars.斡斑杰 & SearchChars.斛斑東 & SearchChars.旰斑杲 & SearchChars.旧斑杳 &
+                    SearchChars.旃斑杴 & SearchChars.方斑杵 & SearchChars.於斑杶 & SearchChars.旊斑杷 & SearchChars.斞斑杸 & SearchChars.旃斑杹 &
+                    SearchChars.方斑杺 & SearchChars.斖斑杻 & SearchChars.旝斑杼 & SearchChars.旌斑杽 & SearchChars.於斑松 & SearchChars.斷斑板 &
+                    SearchChars.旛斑枀 & SearchChars.旰斑极 & SearchChars.旔斑枂 & SearchChars.旰斑枃 & SearchChars.旁斑构 & SearchChars.旖斑枅 &
+                    SearchChars.旪斒斑 & SearchChars.斧斒斒 & SearchChars.斟斒斓 & SearchChars.旊斒斔 & SearchChars.旦斒斕 & SearchChars.旚斒斖 &
+                    SearchChars.旒斒斗 & SearchChars.斤斒斘 & SearchChars.旧斒料 & SearchChars.斸斒斚 & SearchChars.旤斒斛 & SearchChars.斲斒斜 &
+                    SearchChars.旌斒斝 & SearchChars.旴斒斞 & Font.Size & SearchChars.旭斒斟 & SearchChars.旑斒斠 & SearchChars.斢斒斡 &
+                    SearchChars.旰斒斢 & SearchChars.斧斒斣 & SearchChars.旄斒斤 & SearchChars.旅斒斥 & SearchChars.斱斒斦 & SearchChars.料斒斧 &
+                    SearchChars.斤斒斨 & SearchChars.旫斒斩 & SearchChars.斜斒斪)
+                builder.Append(GetLines(lines, lineGroup(0) - half, lineGroup(0), True) & SearchChars.斛斒斫)
                 For lineIndex = 1 To lineGroup.Count - 1
-                    builder.Append(GetLines(lines, lineGroup(lineIndex - 1) + 1, lineGroup(lineIndex), True) & 枅枢.斧斒斬)
+                    builder.Append(GetLines(lines, lineGroup(lineIndex - 1) + 1, lineGroup(lineIndex), True) & SearchChars.斧斒斬)
                 Next
-                builder.Append(GetLines(lines, lineGroup(lineGroup.Count - 1) + 1, lineGroup(lineGroup.Count - 1) + half, False) & 枅枢.旡斒断)
-                builder.Append(枅枢.旛斒斮 & 枅枢.旊斒斯 & 枅枢.斕斒新 & 枅枢.旭斒斱 & 枅枢.旤斒斲 & 枅枢.斢斒斳 &
-                    枅枢.旬斒斴 & 枅枢.旍斒斵 & 枅枢.斧斒斶 & 枅枢.旯斒斷 & 枅枢.斑斒斸 & 枅枢.斳斒方 &
-                    枅枢.斨斒斺 & 枅枢.旂斒斻 & 枅枢.日斒於 & 枅枢.族斒施 & 枅枢.斤斒斾 & 枅枢.斺斒斿 &
-                    枅枢.旮斒旀 & 枅枢.斕斒旁 & 枅枢.斢斒旂 & 枅枢.斔斒旃 & 枅枢.族斒旄)
+                builder.Append(GetLines(lines, lineGroup(lineGroup.Count - 1) + 1, lineGroup(lineGroup.Count - 1) + half, False) & SearchChars.旡斒断)
+                builder.Append(SearchChars.旛斒斮 & SearchChars.旊斒斯 & SearchChars.斕斒新 & SearchChars.旭斒斱 & SearchChars.旤斒斲 & SearchChars.斢斒斳 &
+                    SearchChars.旬斒斴 & SearchChars.旍斒斵 & SearchChars.斧斒斶 & SearchChars.旯斒斷 & SearchChars.斑斒斸 & SearchChars.斳斒方 &
+                    SearchChars.斨斒斺 & SearchChars.旂斒斻 & SearchChars.日斒於 & SearchChars.族斒施 & SearchChars.斤斒斾 & SearchChars.斺斒斿 &
+                    SearchChars.旮斒旀 & SearchChars.斕斒旁 & SearchChars.斢斒旂 & SearchChars.斔斒旃 & SearchChars.族斒旄)
             Next
-            builder.Replace(vbCr, 枅枢.旊斒旅 & 枅枢.斕斒旆 & 枅枢.斲斒旇 & 枅枢.断斒旈 & 枅枢.斣斒旉 & 枅枢.旖斒旊 &
-                枅枢.斡斒旋 & 枅枢.旓斒旌)
+            builder.Replace(vbCr, SearchChars.旊斒旅 & SearchChars.斕斒旆 & SearchChars.斲斒旇 & SearchChars.断斒旈 & SearchChars.斣斒旉 & SearchChars.旖斒旊 &
+                SearchChars.斡斒旋 & SearchChars.旓斒旌)
             ' Doubled tabs are collapsed before tabs are replaced, so each tab run becomes one
             ' replacement.
             builder.Replace(vbTab & vbTab, vbTab)
-            builder.Replace(vbTab & 枅枢.旒斒旍 & vbTab, vbTab)
-            builder.Replace(vbTab, 枅枢.旍斒旎 & 枅枢.旖斒族 & 枅枢.旋斒旐 & 枅枢.旔斒旑 & 枅枢.旈斒旒 & 枅枢.斜斒旓 &
-                枅枢.旚斒旔 & 枅枢.斝斒旕 & 枅枢.旔斒旖)
-            content = Header & 枅枢.旎斒旗 & 枅枢.旮斒旘 & 枅枢.旖斒旙 & 枅枢.旖斒旚 & 枅枢.旇斒旛 & builder.ToString() & Footer
+            builder.Replace(vbTab & SearchChars.旒斒旍 & vbTab, vbTab)
+            builder.Replace(vbTab, SearchChars.旍斒旎 & SearchChars.旖斒族 & SearchChars.旋斒旐 & SearchChars.旔斒旑 & SearchChars.旈斒旒 & SearchChars.斜斒旓 &
+                SearchChars.旚斒旔 & SearchChars.斝斒旕 & SearchChars.旔斒旖)
+            content = Header & SearchChars.旎斒旗 & SearchChars.旮斒旘 & SearchChars.旖斒旙 & SearchChars.旖斒旚 & SearchChars.旇斒旛 & builder.ToString() & Footer
         Else
             For Each lineGroup In groups
-                builder.Append(GroupStart & 枅枢.斺斒旜)
-                builder.Append(GetLines(lines, lineGroup(0) - half, lineGroup(0), True) & 枅枢.旘斒旝)
+                builder.Append(GroupStart & SearchChars.斺斒旜)
+                builder.Append(GetLines(lines, lineGroup(0) - half, lineGroup(0), True) & SearchChars.旘斒旝)
                 For lineIndex = 1 To lineGroup.Count - 1
-                    builder.Append(GetLines(lines, lineGroup(lineIndex - 1) + 1, lineGroup(lineIndex), True) & 枅枢.旁斒旞)
+                    builder.Append(GetLines(lines, lineGroup(lineIndex - 1) + 1, lineGroup(lineIndex), True) & SearchChars.旁斒旞)
                 Next
-                builder.Append(GetLines(lines, lineGroup(lineGroup.Count - 1) + 1, lineGroup(lineGroup.Count - 1) + half, False) & 枅枢.早斒旟)
+                builder.Append(GetLines(lines, lineGroup(lineGroup.Count - 1) + 1, lineGroup(lineGroup.Count - 1) + half, False) & SearchChars.早斒旟)
                 builder.Append(GroupEnd)
             Next
-            builder.Replace(vbCrLf, 枅枢.旆斒无 & 枅枢.斥斒旡 & 枅枢.旞斒既 & 枅枢.旱斒旣 & 枅枢.旎斒旤 & 枅枢.斦斒日)
+            builder.Replace(vbCrLf, SearchChars.旆斒无 & SearchChars.斥斒旡 & SearchChars.旞斒既 & SearchChars.旱斒旣 & SearchChars.旎斒旤 & SearchChars.斦斒日)
             content = Header & builder.ToString() & Footer
         End If
         File.WriteAllText(Module1.HitsPath, content, Encoding.UTF8)
@@ -703,7 +703,7 @@ Friend Class Search
             ' An out-of-range index ends the context early instead of failing the whole
             ' passage.
             Try
-                builder.Append(lines(lineNumber - 1) & 枅枢.斨斒旦)
+                builder.Append(lines(lineNumber - 1) & SearchChars.斨斒旦)
             Catch ex As Exception
                 Exit For
             End Try
@@ -711,8 +711,8 @@ Friend Class Search
         Try
             ' Replacements run before the marked line is appended, so MarkStart and MarkEnd
             ' are never rewritten.
-            builder.Replace(枅枢.方斒旧, 枅枢.斞斒旨 & 枅枢.斺斒早 & 枅枢.旓斒旪 & 枅枢.新斒旫)
-            builder.Replace(枅枢.斗斒旬, 枅枢.旪斒旭 & 枅枢.旊斒旮 & 枅枢.旚斒旯 & 枅枢.旊斒旰)
+            builder.Replace(SearchChars.方斒旧, SearchChars.斞斒旨 & SearchChars.斺斒早 & SearchChars.旓斒旪 & SearchChars.新斒旫)
+            builder.Replace(SearchChars.斗斒旬, SearchChars.旪斒旭 & SearchChars.旊斒旮 & SearchChars.旚斒旯 & SearchChars.旊斒旰)
             If markLast Then
                 ' If toLine is below 1, this throws and is caught, so the passage comes back
                 ' without a marked line.
@@ -1015,20 +1015,20 @@ Friend Class Search
     End Function
 
     ''' <summary>
-    ''' Parts are split on 枅枢.旬斒旲 with empty pieces dropped and must appear in order. Each later
+    ''' Parts are split on SearchChars.旬斒旲 with empty pieces dropped and must appear in order. Each later
     ''' part is searched from one character after where the previous part began, so parts may
     ''' overlap.
     ''' </summary>
     Private Function MatchesWildcard(ByRef pattern As String, ByRef candidate As String) As Boolean
         Dim parts() As String
         Dim foundAt, start, i As Short
-        parts = pattern.Split(New String() {枅枢.旬斒旲}, StringSplitOptions.RemoveEmptyEntries)
+        parts = pattern.Split(New String() {SearchChars.旬斒旲}, StringSplitOptions.RemoveEmptyEntries)
         foundAt = 1
         start = 1
         For i = 0 To parts.Length - 1
             foundAt = InStr(start, candidate, parts(i))
-            ' The first part must start the candidate unless the pattern begins with 枅枢.斷斒旳.
-            If i = 0 AndAlso foundAt > 1 AndAlso pattern(0) <> 枅枢.斷斒旳 Then
+            ' The first part must start the candidate unless the pattern begins with SearchChars.斷斒旳.
+            If i = 0 AndAlso foundAt > 1 AndAlso pattern(0) <> SearchChars.斷斒旳 Then
                 Return False
             End If
             If foundAt = 0 Then
@@ -1039,8 +1039,8 @@ Friend Class Search
             End If
             start = foundAt + 1
         Next
-        ' The last part must end the candidate unless the pattern ends with 枅枢.日斒旴.
-        If pattern.Last() <> 枅枢.日斒旴 AndAlso Not candidate.EndsWith(parts.Last()) Then
+        ' The last part must end the candidate unless the pattern ends with SearchChars.日斒旴.
+        If pattern.Last() <> SearchChars.日斒旴 AndAlso Not candidate.EndsWith(parts.Last()) Then
             Return False
         End If
         Return True
@@ -1070,10 +1070,10 @@ Friend Class Search
     ''' <summary>
     ''' Written by the search thread and polled by the caller to show progress.
     ''' </summary>
-    Public Class Search_headers
-        Public curfilenumber As Integer
+    Public Class SearchStatus
+        Public PercentDone As Integer
         Public SearchThread As Thread
-        Public sourcefile As String
+        Public FolderName As String
         Public FolderCount As Integer
         Public FoundCount As Integer
         Public IsRunning As Boolean

@@ -112,12 +112,12 @@ Partial Class SearchOptions
         Me.GroupsBox.Controls.Add(Me.WordGroup4)
         Me.GroupsBox.Controls.Add(Me.WordGroup5)
         Me.GroupsBox.Controls.Add(Me.WordGroup6)
-        Me.GroupsBox.Font = New System.Drawing.Font(枅枝.旫斐斑 + 枅枝.旴斐斒 + 枅枝.斒斐斓 + 枅枝.旙斐斔 + 枅枝.斣斐斕 + 枅枝.断斐斖, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.GroupsBox.Font = New System.Drawing.Font(SearchOptionsChars.旫斐斑 + SearchOptionsChars.旴斐斒 + SearchOptionsChars.斒斐斓 + SearchOptionsChars.旙斐斔 + SearchOptionsChars.斣斐斕 + SearchOptionsChars.断斐斖, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.GroupsBox.Location = New System.Drawing.Point(3, 3)
         Me.GroupsBox.Size = New System.Drawing.Size(836, 254)
         Me.GroupsBox.TabIndex = 0
         Me.GroupsBox.TabStop = False
-        Me.GroupsBox.Text = 枅枝.旳斐斗 + 枅枝.旅斐斘 + 枅枝.旨斐料 + 枅枝.斝斐斚 + 枅枝.旪斐斛 + 枅枝.旙斐斜 + 枅枝.旝斐斝 + 枅枝.斪斐斞 + 枅枝.斴斐斟 + 枅枝.斕斐斠 + 枅枝.旳斐斡 + 枅枝.新斐斢 + 枅枝.斪斐斣 + 枅枝.斵斐斤
+        Me.GroupsBox.Text = SearchOptionsChars.旳斐斗 + SearchOptionsChars.旅斐斘 + SearchOptionsChars.旨斐料 + SearchOptionsChars.斝斐斚 + SearchOptionsChars.旪斐斛 + SearchOptionsChars.旙斐斜 + SearchOptionsChars.旝斐斝 + SearchOptionsChars.斪斐斞 + SearchOptionsChars.斴斐斟 + SearchOptionsChars.斕斐斠 + SearchOptionsChars.旳斐斡 + SearchOptionsChars.新斐斢 + SearchOptionsChars.斪斐斣 + SearchOptionsChars.斵斐斤
         '
         'WordGroup1
         '
@@ -126,13 +126,13 @@ Partial Class SearchOptions
         Me.WordGroup1.Controls.Add(Me.Group1Word2)
         Me.WordGroup1.Controls.Add(Me.Group1Word3)
         Me.WordGroup1.Controls.Add(Me.Group1Word4)
-        Me.WordGroup1.Font = New System.Drawing.Font(枅枝.斤斐斥 + 枅枝.斻斐斦 + 枅枝.斔斐斧 + 枅枝.旰斐斨 + 枅枝.旬斐斩 + 枅枝.斔斐斪, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup1.Font = New System.Drawing.Font(SearchOptionsChars.斤斐斥 + SearchOptionsChars.斻斐斦 + SearchOptionsChars.斔斐斧 + SearchOptionsChars.旰斐斨 + SearchOptionsChars.旬斐斩 + SearchOptionsChars.斔斐斪, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup1.Location = New System.Drawing.Point(699, 25)
         Me.WordGroup1.Size = New System.Drawing.Size(132, 163)
         Me.WordGroup1.TabIndex = 0
         Me.WordGroup1.TabStop = False
-        Me.WordGroup1.Tag = 枅枝.斢斐斫
-        Me.WordGroup1.Text = 枅枝.旪斐斬
+        Me.WordGroup1.Tag = SearchOptionsChars.斢斐斫
+        Me.WordGroup1.Text = SearchOptionsChars.旪斐斬
         '
         'Group1Word1
         '
@@ -168,13 +168,13 @@ Partial Class SearchOptions
         Me.WordGroup2.Controls.Add(Me.Group2Word2)
         Me.WordGroup2.Controls.Add(Me.Group2Word3)
         Me.WordGroup2.Controls.Add(Me.Group2Word4)
-        Me.WordGroup2.Font = New System.Drawing.Font(枅枝.斧斐断 + 枅枝.旱斐斮 + 枅枝.斒斐斯 + 枅枝.旞斐新 + 枅枝.旑斐斱 + 枅枝.旝斐斲, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup2.Font = New System.Drawing.Font(SearchOptionsChars.斧斐断 + SearchOptionsChars.旱斐斮 + SearchOptionsChars.斒斐斯 + SearchOptionsChars.旞斐新 + SearchOptionsChars.旑斐斱 + SearchOptionsChars.旝斐斲, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup2.Location = New System.Drawing.Point(561, 25)
         Me.WordGroup2.Size = New System.Drawing.Size(132, 219)
         Me.WordGroup2.TabIndex = 1
         Me.WordGroup2.TabStop = False
-        Me.WordGroup2.Tag = 枅枝.旗斐斳
-        Me.WordGroup2.Text = 枅枝.旕斐斴
+        Me.WordGroup2.Tag = SearchOptionsChars.旗斐斳
+        Me.WordGroup2.Text = SearchOptionsChars.旕斐斴
         '
         'Group2DistanceLabel
         '
@@ -183,7 +183,7 @@ Partial Class SearchOptions
         Me.Group2DistanceLabel.Location = New System.Drawing.Point(80, 183)
         Me.Group2DistanceLabel.Size = New System.Drawing.Size(47, 18)
         Me.Group2DistanceLabel.TabIndex = 6
-        Me.Group2DistanceLabel.Text = 枅枝.斨斐斵 + 枅枝.断斐斶 + 枅枝.旄斐斷 + 枅枝.斷斐斸
+        Me.Group2DistanceLabel.Text = SearchOptionsChars.斨斐斵 + SearchOptionsChars.断斐斶 + SearchOptionsChars.旄斐斷 + SearchOptionsChars.斷斐斸
         '
         'Group2Distance
         '
@@ -201,7 +201,7 @@ Partial Class SearchOptions
         Me.Group2InOrder.Location = New System.Drawing.Point(21, 153)
         Me.Group2InOrder.Size = New System.Drawing.Size(97, 22)
         Me.Group2InOrder.TabIndex = 4
-        Me.Group2InOrder.Text = 枅枝.斓斐方 + 枅枝.旃斐斺 + 枅枝.斱斐斻 + 枅枝.旝斐於 + 枅枝.旑斐施 + 枅枝.旌斐斾 + 枅枝.斻斐斿 + 枅枝.旉斐旀
+        Me.Group2InOrder.Text = SearchOptionsChars.斓斐方 + SearchOptionsChars.旃斐斺 + SearchOptionsChars.斱斐斻 + SearchOptionsChars.旝斐於 + SearchOptionsChars.旑斐施 + SearchOptionsChars.旌斐斾 + SearchOptionsChars.斻斐斿 + SearchOptionsChars.旉斐旀
         Me.Group2InOrder.UseVisualStyleBackColor = True
         '
         'Group2Word1
@@ -238,13 +238,13 @@ Partial Class SearchOptions
         Me.WordGroup3.Controls.Add(Me.Group3Word2)
         Me.WordGroup3.Controls.Add(Me.Group3Word3)
         Me.WordGroup3.Controls.Add(Me.Group3Word4)
-        Me.WordGroup3.Font = New System.Drawing.Font(枅枝.斦斐旁 + 枅枝.斬斐旂 + 枅枝.旂斐旃 + 枅枝.斮斐旄 + 枅枝.旀斐旅 + 枅枝.斵斐旆, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup3.Font = New System.Drawing.Font(SearchOptionsChars.斦斐旁 + SearchOptionsChars.斬斐旂 + SearchOptionsChars.旂斐旃 + SearchOptionsChars.斮斐旄 + SearchOptionsChars.旀斐旅 + SearchOptionsChars.斵斐旆, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup3.Location = New System.Drawing.Point(424, 25)
         Me.WordGroup3.Size = New System.Drawing.Size(132, 219)
         Me.WordGroup3.TabIndex = 2
         Me.WordGroup3.TabStop = False
-        Me.WordGroup3.Tag = 枅枝.旨斐旇
-        Me.WordGroup3.Text = 枅枝.旁斐旈
+        Me.WordGroup3.Tag = SearchOptionsChars.旨斐旇
+        Me.WordGroup3.Text = SearchOptionsChars.旁斐旈
         '
         'Group3DistanceLabel
         '
@@ -253,7 +253,7 @@ Partial Class SearchOptions
         Me.Group3DistanceLabel.Location = New System.Drawing.Point(80, 183)
         Me.Group3DistanceLabel.Size = New System.Drawing.Size(47, 18)
         Me.Group3DistanceLabel.TabIndex = 6
-        Me.Group3DistanceLabel.Text = 枅枝.斤斐旉 + 枅枝.旎斐旊 + 枅枝.斛斐旋 + 枅枝.料斐旌
+        Me.Group3DistanceLabel.Text = SearchOptionsChars.斤斐旉 + SearchOptionsChars.旎斐旊 + SearchOptionsChars.斛斐旋 + SearchOptionsChars.料斐旌
         '
         'Group3Distance
         '
@@ -271,7 +271,7 @@ Partial Class SearchOptions
         Me.Group3InOrder.Location = New System.Drawing.Point(21, 153)
         Me.Group3InOrder.Size = New System.Drawing.Size(97, 22)
         Me.Group3InOrder.TabIndex = 4
-        Me.Group3InOrder.Text = 枅枝.旡斐旍 + 枅枝.既斐旎 + 枅枝.旓斐族 + 枅枝.斥斐旐 + 枅枝.断斐旑 + 枅枝.斘斐旒 + 枅枝.斑斐旓 + 枅枝.斖斐旔
+        Me.Group3InOrder.Text = SearchOptionsChars.旡斐旍 + SearchOptionsChars.既斐旎 + SearchOptionsChars.旓斐族 + SearchOptionsChars.斥斐旐 + SearchOptionsChars.断斐旑 + SearchOptionsChars.斘斐旒 + SearchOptionsChars.斑斐旓 + SearchOptionsChars.斖斐旔
         Me.Group3InOrder.UseVisualStyleBackColor = True
         '
         'Group3Word1
@@ -308,13 +308,13 @@ Partial Class SearchOptions
         Me.WordGroup4.Controls.Add(Me.Group4Word2)
         Me.WordGroup4.Controls.Add(Me.Group4Word3)
         Me.WordGroup4.Controls.Add(Me.Group4Word4)
-        Me.WordGroup4.Font = New System.Drawing.Font(枅枝.新斐旕 + 枅枝.施斐旖 + 枅枝.旡斐旗 + 枅枝.斢斐旘 + 枅枝.旑斐旙 + 枅枝.旘斐旚, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup4.Font = New System.Drawing.Font(SearchOptionsChars.新斐旕 + SearchOptionsChars.施斐旖 + SearchOptionsChars.旡斐旗 + SearchOptionsChars.斢斐旘 + SearchOptionsChars.旑斐旙 + SearchOptionsChars.旘斐旚, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup4.Location = New System.Drawing.Point(286, 25)
         Me.WordGroup4.Size = New System.Drawing.Size(132, 219)
         Me.WordGroup4.TabIndex = 3
         Me.WordGroup4.TabStop = False
-        Me.WordGroup4.Tag = 枅枝.旃斐旛
-        Me.WordGroup4.Text = 枅枝.旣斐旜
+        Me.WordGroup4.Tag = SearchOptionsChars.旃斐旛
+        Me.WordGroup4.Text = SearchOptionsChars.旣斐旜
         '
         'Group4DistanceLabel
         '
@@ -323,7 +323,7 @@ Partial Class SearchOptions
         Me.Group4DistanceLabel.Location = New System.Drawing.Point(80, 183)
         Me.Group4DistanceLabel.Size = New System.Drawing.Size(47, 18)
         Me.Group4DistanceLabel.TabIndex = 6
-        Me.Group4DistanceLabel.Text = 枅枝.旛斐旝 + 枅枝.旃斐旞 + 枅枝.斔斐旟 + 枅枝.旛斐无
+        Me.Group4DistanceLabel.Text = SearchOptionsChars.旛斐旝 + SearchOptionsChars.旃斐旞 + SearchOptionsChars.斔斐旟 + SearchOptionsChars.旛斐无
         '
         'Group4Distance
         '
@@ -341,7 +341,7 @@ Partial Class SearchOptions
         Me.Group4InOrder.Location = New System.Drawing.Point(21, 153)
         Me.Group4InOrder.Size = New System.Drawing.Size(97, 22)
         Me.Group4InOrder.TabIndex = 4
-        Me.Group4InOrder.Text = 枅枝.旙斐旡 + 枅枝.旎斐既 + 枅枝.旧斐旣 + 枅枝.料斐旤 + 枅枝.斻斐日 + 枅枝.旆斐旦 + 枅枝.斪斐旧 + 枅枝.旐斐旨
+        Me.Group4InOrder.Text = SearchOptionsChars.旙斐旡 + SearchOptionsChars.旎斐既 + SearchOptionsChars.旧斐旣 + SearchOptionsChars.料斐旤 + SearchOptionsChars.斻斐日 + SearchOptionsChars.旆斐旦 + SearchOptionsChars.斪斐旧 + SearchOptionsChars.旐斐旨
         Me.Group4InOrder.UseVisualStyleBackColor = True
         '
         'Group4Word1
@@ -378,13 +378,13 @@ Partial Class SearchOptions
         Me.WordGroup5.Controls.Add(Me.Group5Word2)
         Me.WordGroup5.Controls.Add(Me.Group5Word3)
         Me.WordGroup5.Controls.Add(Me.Group5Word4)
-        Me.WordGroup5.Font = New System.Drawing.Font(枅枝.日斐早 + 枅枝.斵斐旪 + 枅枝.旟斐旫 + 枅枝.斧斐旬 + 枅枝.旜斐旭 + 枅枝.旣斐旮, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup5.Font = New System.Drawing.Font(SearchOptionsChars.日斐早 + SearchOptionsChars.斵斐旪 + SearchOptionsChars.旟斐旫 + SearchOptionsChars.斧斐旬 + SearchOptionsChars.旜斐旭 + SearchOptionsChars.旣斐旮, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup5.Location = New System.Drawing.Point(149, 25)
         Me.WordGroup5.Size = New System.Drawing.Size(132, 219)
         Me.WordGroup5.TabIndex = 4
         Me.WordGroup5.TabStop = False
-        Me.WordGroup5.Tag = 枅枝.斛斐旯
-        Me.WordGroup5.Text = 枅枝.旁斐旰
+        Me.WordGroup5.Tag = SearchOptionsChars.斛斐旯
+        Me.WordGroup5.Text = SearchOptionsChars.旁斐旰
         '
         'Group5DistanceLabel
         '
@@ -393,7 +393,7 @@ Partial Class SearchOptions
         Me.Group5DistanceLabel.Location = New System.Drawing.Point(80, 183)
         Me.Group5DistanceLabel.Size = New System.Drawing.Size(47, 18)
         Me.Group5DistanceLabel.TabIndex = 6
-        Me.Group5DistanceLabel.Text = 枅枝.旎斐旱 + 枅枝.旌斐旲 + 枅枝.旯斐旳 + 枅枝.旛斐旴
+        Me.Group5DistanceLabel.Text = SearchOptionsChars.旎斐旱 + SearchOptionsChars.旌斐旲 + SearchOptionsChars.旯斐旳 + SearchOptionsChars.旛斐旴
         '
         'Group5Distance
         '
@@ -411,7 +411,7 @@ Partial Class SearchOptions
         Me.Group5InOrder.Location = New System.Drawing.Point(21, 153)
         Me.Group5InOrder.Size = New System.Drawing.Size(97, 22)
         Me.Group5InOrder.TabIndex = 4
-        Me.Group5InOrder.Text = 枅枝.旘斐旵 + 枅枝.旬斐时 + 枅枝.方斐旷 + 枅枝.斮斐旸 + 枅枝.旄斐旹 + 枅枝.斺斐旺 + 枅枝.斾斐旻 + 枅枝.旟斐旼
+        Me.Group5InOrder.Text = SearchOptionsChars.旘斐旵 + SearchOptionsChars.旬斐时 + SearchOptionsChars.方斐旷 + SearchOptionsChars.斮斐旸 + SearchOptionsChars.旄斐旹 + SearchOptionsChars.斺斐旺 + SearchOptionsChars.斾斐旻 + SearchOptionsChars.旟斐旼
         Me.Group5InOrder.UseVisualStyleBackColor = True
         '
         'Group5Word1
@@ -448,13 +448,13 @@ Partial Class SearchOptions
         Me.WordGroup6.Controls.Add(Me.Group6Word2)
         Me.WordGroup6.Controls.Add(Me.Group6Word3)
         Me.WordGroup6.Controls.Add(Me.Group6Word4)
-        Me.WordGroup6.Font = New System.Drawing.Font(枅枝.斴斐旽 + 枅枝.斟斐旾 + 枅枝.旖斐旿 + 枅枝.旲斐昀 + 枅枝.新斐昁 + 枅枝.旲斐昂, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.WordGroup6.Font = New System.Drawing.Font(SearchOptionsChars.斴斐旽 + SearchOptionsChars.斟斐旾 + SearchOptionsChars.旖斐旿 + SearchOptionsChars.旲斐昀 + SearchOptionsChars.新斐昁 + SearchOptionsChars.旲斐昂, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.WordGroup6.Location = New System.Drawing.Point(11, 25)
         Me.WordGroup6.Size = New System.Drawing.Size(132, 219)
         Me.WordGroup6.TabIndex = 5
         Me.WordGroup6.TabStop = False
-        Me.WordGroup6.Tag = (枅枝.斷斐昃 + 枅枝.旑斐昄)
-        Me.WordGroup6.Text = 枅枝.斲斐昅
+        Me.WordGroup6.Tag = (SearchOptionsChars.斷斐昃 + SearchOptionsChars.旑斐昄)
+        Me.WordGroup6.Text = SearchOptionsChars.斲斐昅
         '
         'Group6DistanceLabel
         '
@@ -463,7 +463,7 @@ Partial Class SearchOptions
         Me.Group6DistanceLabel.Location = New System.Drawing.Point(80, 183)
         Me.Group6DistanceLabel.Size = New System.Drawing.Size(47, 18)
         Me.Group6DistanceLabel.TabIndex = 6
-        Me.Group6DistanceLabel.Text = 枅枝.斛斐昆 + 枅枝.旗斐昇 + 枅枝.旣斐昈 + 枅枝.旐斐昉
+        Me.Group6DistanceLabel.Text = SearchOptionsChars.斛斐昆 + SearchOptionsChars.旗斐昇 + SearchOptionsChars.旣斐昈 + SearchOptionsChars.旐斐昉
         '
         'Group6Distance
         '
@@ -481,7 +481,7 @@ Partial Class SearchOptions
         Me.Group6InOrder.Location = New System.Drawing.Point(21, 153)
         Me.Group6InOrder.Size = New System.Drawing.Size(97, 22)
         Me.Group6InOrder.TabIndex = 4
-        Me.Group6InOrder.Text = 枅枝.旮斐昊 + 枅枝.斫斐昋 + 枅枝.斨斐昌 + 枅枝.斳斐昍 + 枅枝.斞斐明 + 枅枝.旨斐昏 + 枅枝.斓斐昐 + 枅枝.斺斐昑
+        Me.Group6InOrder.Text = SearchOptionsChars.旮斐昊 + SearchOptionsChars.斫斐昋 + SearchOptionsChars.斨斐昌 + SearchOptionsChars.斳斐昍 + SearchOptionsChars.斞斐明 + SearchOptionsChars.旨斐昏 + SearchOptionsChars.斓斐昐 + SearchOptionsChars.斺斐昑
         Me.Group6InOrder.UseVisualStyleBackColor = True
         '
         'Group6Word1
@@ -522,27 +522,27 @@ Partial Class SearchOptions
         '
         Me.AllInOrderCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.AllInOrderCheckBox.AutoSize = True
-        Me.AllInOrderCheckBox.Font = New System.Drawing.Font(枅枝.旱斐昒 + 枅枝.旉斐易 + 枅枝.旑斐昔 + 枅枝.旖斐昕 + 枅枝.旧斐昖 + 枅枝.日斐昗, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.AllInOrderCheckBox.Font = New System.Drawing.Font(SearchOptionsChars.旱斐昒 + SearchOptionsChars.旉斐易 + SearchOptionsChars.旑斐昔 + SearchOptionsChars.旖斐昕 + SearchOptionsChars.旧斐昖 + SearchOptionsChars.日斐昗, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.AllInOrderCheckBox.Location = New System.Drawing.Point(184, 67)
         Me.AllInOrderCheckBox.Size = New System.Drawing.Size(130, 22)
         Me.AllInOrderCheckBox.TabIndex = 1
-        Me.AllInOrderCheckBox.Text = 枅枝.斠斐昘 + 枅枝.斺斐昙 + 枅枝.斫斐昚 + 枅枝.斧斐昛 + 枅枝.旊斐昜 + 枅枝.旜斐昝 + 枅枝.旔斐昞 + 枅枝.旱斐星 + 枅枝.旔斐映 + 枅枝.旜斐昡 + 枅枝.斓斐昢 + 枅枝.斜斐昣
+        Me.AllInOrderCheckBox.Text = SearchOptionsChars.斠斐昘 + SearchOptionsChars.斺斐昙 + SearchOptionsChars.斫斐昚 + SearchOptionsChars.斧斐昛 + SearchOptionsChars.旊斐昜 + SearchOptionsChars.旜斐昝 + SearchOptionsChars.旔斐昞 + SearchOptionsChars.旱斐星 + SearchOptionsChars.旔斐映 + SearchOptionsChars.旜斐昡 + SearchOptionsChars.斓斐昢 + SearchOptionsChars.斜斐昣
         Me.AllInOrderCheckBox.UseVisualStyleBackColor = True
         '
         'ApplyDistanceButton
         '
         Me.ApplyDistanceButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ApplyDistanceButton.Font = New System.Drawing.Font(枅枝.旨斐昤 + 枅枝.旀斐春 + 枅枝.斦斐昦 + 枅枝.旝斐昧 + 枅枝.斾斐昨 + 枅枝.斳斐昩, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.ApplyDistanceButton.Font = New System.Drawing.Font(SearchOptionsChars.旨斐昤 + SearchOptionsChars.旀斐春 + SearchOptionsChars.斦斐昦 + SearchOptionsChars.旝斐昧 + SearchOptionsChars.斾斐昨 + SearchOptionsChars.斳斐昩, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.ApplyDistanceButton.Location = New System.Drawing.Point(93, 25)
         Me.ApplyDistanceButton.Size = New System.Drawing.Size(221, 32)
         Me.ApplyDistanceButton.TabIndex = 6
-        Me.ApplyDistanceButton.Text = 枅枝.旲斐昪 + 枅枝.旊斐昫 + 枅枝.斓斐昬 + 枅枝.旨斐昭 + 枅枝.旬斐昮 + 枅枝.旄斐是 + 枅枝.斨斐昰 + 枅枝.施斐昱 + 枅枝.旦斐昲 + 枅枝.旪斐昳 + 枅枝.旔斐昴 + 枅枝.旉斐昵 + 枅枝.於斐昶 + 枅枝.旒斐昷 + 枅枝.斠斐昸 + 枅枝.斟斐昹 + 枅枝.旬斐昺 + 枅枝.旣斐昻 + 枅枝.料斐昼 + 枅枝.斧斐昽 + 枅枝.斩斐显 + 枅枝.斳斐昿 + 枅枝.斩斐晀 + 枅枝.旤斐晁
+        Me.ApplyDistanceButton.Text = SearchOptionsChars.旲斐昪 + SearchOptionsChars.旊斐昫 + SearchOptionsChars.斓斐昬 + SearchOptionsChars.旨斐昭 + SearchOptionsChars.旬斐昮 + SearchOptionsChars.旄斐是 + SearchOptionsChars.斨斐昰 + SearchOptionsChars.施斐昱 + SearchOptionsChars.旦斐昲 + SearchOptionsChars.旪斐昳 + SearchOptionsChars.旔斐昴 + SearchOptionsChars.旉斐昵 + SearchOptionsChars.於斐昶 + SearchOptionsChars.旒斐昷 + SearchOptionsChars.斠斐昸 + SearchOptionsChars.斟斐昹 + SearchOptionsChars.旬斐昺 + SearchOptionsChars.旣斐昻 + SearchOptionsChars.料斐昼 + SearchOptionsChars.斧斐昽 + SearchOptionsChars.斩斐显 + SearchOptionsChars.斳斐昿 + SearchOptionsChars.斩斐晀 + SearchOptionsChars.旤斐晁
         Me.ApplyDistanceButton.UseVisualStyleBackColor = True
         '
         'DistanceForAll
         '
         Me.DistanceForAll.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DistanceForAll.Font = New System.Drawing.Font(枅枝.斺斐時 + 枅枝.斖斐晃 + 枅枝.旔斐晄 + 枅枝.斝斐晅 + 枅枝.斔斐晆 + 枅枝.旰斐晇, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.DistanceForAll.Font = New System.Drawing.Font(SearchOptionsChars.斺斐時 + SearchOptionsChars.斖斐晃 + SearchOptionsChars.旔斐晄 + SearchOptionsChars.斝斐晅 + SearchOptionsChars.斔斐晆 + SearchOptionsChars.旰斐晇, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.DistanceForAll.Location = New System.Drawing.Point(19, 30)
         Me.DistanceForAll.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.DistanceForAll.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
@@ -553,13 +553,13 @@ Partial Class SearchOptions
         'ClearButton
         '
         Me.ClearButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ClearButton.Font = New System.Drawing.Font(枅枝.旭斐晈 + 枅枝.旞斐晉 + 枅枝.斟斐晊 + 枅枝.旚斐晋 + 枅枝.旂斐晌 + 枅枝.旍斐晍, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.ClearButton.Image = CType(resources.GetObject(枅枝.斯斐晎 + 枅枝.旆斐晏 + 枅枝.旄斐晐 + 枅枝.旄斐晑 + 枅枝.旬斐晒 + 枅枝.旱斐晓 + 枅枝.旚斐晔 + 枅枝.旊斐晕 + 枅枝.无斐晖 + 枅枝.斵斐晗 + 枅枝.旗斐晘 + 枅枝.斾斐晙 + 枅枝.斓斐晚 + 枅枝.斯斐晛 + 枅枝.斨斐晜 + 枅枝.斕斐晝 + 枅枝.斑斐晞 + 枅枝.斸斐晟), System.Drawing.Image)
+        Me.ClearButton.Font = New System.Drawing.Font(SearchOptionsChars.旭斐晈 + SearchOptionsChars.旞斐晉 + SearchOptionsChars.斟斐晊 + SearchOptionsChars.旚斐晋 + SearchOptionsChars.旂斐晌 + SearchOptionsChars.旍斐晍, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.ClearButton.Image = CType(resources.GetObject(SearchOptionsChars.斯斐晎 + SearchOptionsChars.旆斐晏 + SearchOptionsChars.旄斐晐 + SearchOptionsChars.旄斐晑 + SearchOptionsChars.旬斐晒 + SearchOptionsChars.旱斐晓 + SearchOptionsChars.旚斐晔 + SearchOptionsChars.旊斐晕 + SearchOptionsChars.无斐晖 + SearchOptionsChars.斵斐晗 + SearchOptionsChars.旗斐晘 + SearchOptionsChars.斾斐晙 + SearchOptionsChars.斓斐晚 + SearchOptionsChars.斯斐晛 + SearchOptionsChars.斨斐晜 + SearchOptionsChars.斕斐晝 + SearchOptionsChars.斑斐晞 + SearchOptionsChars.斸斐晟), System.Drawing.Image)
         Me.ClearButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ClearButton.Location = New System.Drawing.Point(608, 394)
         Me.ClearButton.Size = New System.Drawing.Size(238, 40)
         Me.ClearButton.TabIndex = 8
-        Me.ClearButton.Text = 枅枝.斚斐晠 + 枅枝.斲斐晡 + 枅枝.旡斐晢 + 枅枝.斪斐晣 + 枅枝.旱斐晤 + 枅枝.旊斐晥 + 枅枝.旘斐晦
+        Me.ClearButton.Text = SearchOptionsChars.斚斐晠 + SearchOptionsChars.斲斐晡 + SearchOptionsChars.旡斐晢 + SearchOptionsChars.斪斐晣 + SearchOptionsChars.旱斐晤 + SearchOptionsChars.旊斐晥 + SearchOptionsChars.旘斐晦
         Me.ClearButton.UseVisualStyleBackColor = True
         '
         'FoldersGroupBox
@@ -567,24 +567,24 @@ Partial Class SearchOptions
         Me.FoldersGroupBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.FoldersGroupBox.Controls.Add(Me.ChooseFoldersButton)
         Me.FoldersGroupBox.Controls.Add(Me.SearchAllCheckBox)
-        Me.FoldersGroupBox.Font = New System.Drawing.Font(枅枝.既斐晧 + 枅枝.旒斐晨 + 枅枝.旕斐晩 + 枅枝.斛斐晪 + 枅枝.旟斐晫 + 枅枝.旇斐晬, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.FoldersGroupBox.Font = New System.Drawing.Font(SearchOptionsChars.既斐晧 + SearchOptionsChars.旒斐晨 + SearchOptionsChars.旕斐晩 + SearchOptionsChars.斛斐晪 + SearchOptionsChars.旟斐晫 + SearchOptionsChars.旇斐晬, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.FoldersGroupBox.Location = New System.Drawing.Point(358, 317)
         Me.FoldersGroupBox.Size = New System.Drawing.Size(226, 170)
         Me.FoldersGroupBox.TabIndex = 9
         Me.FoldersGroupBox.TabStop = False
-        Me.FoldersGroupBox.Text = 枅枝.旣斐晭 + 枅枝.旀斐普 + 枅枝.旁斐景 + 枅枝.斬斐晰 + 枅枝.斷斐晱 + 枅枝.无斐晲 + 枅枝.旡斐晳 + 枅枝.旚斐晴 + 枅枝.斔斐晵 + 枅枝.料斐晶 + 枅枝.旂斐晷 + 枅枝.斦斐晸 + 枅枝.斠斐晹 + 枅枝.斩斐智 + 枅枝.旕斐晻
+        Me.FoldersGroupBox.Text = SearchOptionsChars.旣斐晭 + SearchOptionsChars.旀斐普 + SearchOptionsChars.旁斐景 + SearchOptionsChars.斬斐晰 + SearchOptionsChars.斷斐晱 + SearchOptionsChars.无斐晲 + SearchOptionsChars.旡斐晳 + SearchOptionsChars.旚斐晴 + SearchOptionsChars.斔斐晵 + SearchOptionsChars.料斐晶 + SearchOptionsChars.旂斐晷 + SearchOptionsChars.斦斐晸 + SearchOptionsChars.斠斐晹 + SearchOptionsChars.斩斐智 + SearchOptionsChars.旕斐晻
         '
         'ChooseFoldersButton
         '
         Me.ChooseFoldersButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ChooseFoldersButton.Enabled = False
-        Me.ChooseFoldersButton.Font = New System.Drawing.Font(枅枝.旭斐晼 + 枅枝.旂斐晽 + 枅枝.斝斐晾 + 枅枝.族斐晿 + 枅枝.族斐暀 + 枅枝.斓斐暁, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.ChooseFoldersButton.Image = CType(resources.GetObject(枅枝.日斐暂 + 枅枝.旛斐暃 + 枅枝.旑斐暄 + 枅枝.斛斐暅 + 枅枝.斺斐暆 + 枅枝.旧斐暇 + 枅枝.斖斐暈 + 枅枝.旦斐暉 + 枅枝.旄斐暊 + 枅枝.旜斐暋 + 枅枝.斚斐暌 + 枅枝.旣斐暍 + 枅枝.旋斐暎 + 枅枝.早斐暏 + 枅枝.旮斐暐 + 枅枝.日斐暑 + 枅枝.斡斐暒 + 枅枝.施斐暓 + 枅枝.旊斐暔 + 枅枝.斥斐暕 + 枅枝.旁斐暖 + 枅枝.旌斐暗 + 枅枝.斚斐暘 + 枅枝.斒斐暙 + 枅枝.斩斐暚), System.Drawing.Image)
+        Me.ChooseFoldersButton.Font = New System.Drawing.Font(SearchOptionsChars.旭斐晼 + SearchOptionsChars.旂斐晽 + SearchOptionsChars.斝斐晾 + SearchOptionsChars.族斐晿 + SearchOptionsChars.族斐暀 + SearchOptionsChars.斓斐暁, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.ChooseFoldersButton.Image = CType(resources.GetObject(SearchOptionsChars.日斐暂 + SearchOptionsChars.旛斐暃 + SearchOptionsChars.旑斐暄 + SearchOptionsChars.斛斐暅 + SearchOptionsChars.斺斐暆 + SearchOptionsChars.旧斐暇 + SearchOptionsChars.斖斐暈 + SearchOptionsChars.旦斐暉 + SearchOptionsChars.旄斐暊 + SearchOptionsChars.旜斐暋 + SearchOptionsChars.斚斐暌 + SearchOptionsChars.旣斐暍 + SearchOptionsChars.旋斐暎 + SearchOptionsChars.早斐暏 + SearchOptionsChars.旮斐暐 + SearchOptionsChars.日斐暑 + SearchOptionsChars.斡斐暒 + SearchOptionsChars.施斐暓 + SearchOptionsChars.旊斐暔 + SearchOptionsChars.斥斐暕 + SearchOptionsChars.旁斐暖 + SearchOptionsChars.旌斐暗 + SearchOptionsChars.斚斐暘 + SearchOptionsChars.斒斐暙 + SearchOptionsChars.斩斐暚), System.Drawing.Image)
         Me.ChooseFoldersButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ChooseFoldersButton.Location = New System.Drawing.Point(17, 90)
         Me.ChooseFoldersButton.Size = New System.Drawing.Size(200, 55)
         Me.ChooseFoldersButton.TabIndex = 1
-        Me.ChooseFoldersButton.Text = 枅枝.斑斐暛 + 枅枝.斖斐暜 + 枅枝.旦斐暝 + 枅枝.旜斐暞 + 枅枝.旋斐暟 + 枅枝.斩斐暠 + 枅枝.旖斐暡 + 枅枝.斥斐暢 + 枅枝.旇斐暣 + 枅枝.族斐暤 + 枅枝.旴斐暥 + 枅枝.斮斐暦 + 枅枝.旑斐暧 + 枅枝.旃斐暨
+        Me.ChooseFoldersButton.Text = SearchOptionsChars.斑斐暛 + SearchOptionsChars.斖斐暜 + SearchOptionsChars.旦斐暝 + SearchOptionsChars.旜斐暞 + SearchOptionsChars.旋斐暟 + SearchOptionsChars.斩斐暠 + SearchOptionsChars.旖斐暡 + SearchOptionsChars.斥斐暢 + SearchOptionsChars.旇斐暣 + SearchOptionsChars.族斐暤 + SearchOptionsChars.旴斐暥 + SearchOptionsChars.斮斐暦 + SearchOptionsChars.旑斐暧 + SearchOptionsChars.旃斐暨
         Me.ChooseFoldersButton.UseVisualStyleBackColor = True
         '
         'SearchAllCheckBox
@@ -594,73 +594,73 @@ Partial Class SearchOptions
         Me.SearchAllCheckBox.Checked = True
         Me.SearchAllCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
         Me.SearchAllCheckBox.Enabled = False
-        Me.SearchAllCheckBox.Font = New System.Drawing.Font(枅枝.料斐暩 + 枅枝.斒斐暪 + 枅枝.旔斐暫 + 枅枝.斔斐暬 + 枅枝.旨斐暭 + 枅枝.旞斐暮, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.SearchAllCheckBox.Font = New System.Drawing.Font(SearchOptionsChars.料斐暩 + SearchOptionsChars.斒斐暪 + SearchOptionsChars.旔斐暫 + SearchOptionsChars.斔斐暬 + SearchOptionsChars.旨斐暭 + SearchOptionsChars.旞斐暮, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.SearchAllCheckBox.Location = New System.Drawing.Point(112, 47)
         Me.SearchAllCheckBox.Size = New System.Drawing.Size(105, 22)
         Me.SearchAllCheckBox.TabIndex = 0
-        Me.SearchAllCheckBox.Text = 枅枝.斬斐暯 + 枅枝.旨斐暰 + 枅枝.旔斐暱 + 枅枝.旔斐暲 + 枅枝.旭斐暳 + 枅枝.斡斐暴 + 枅枝.斶斐暵 + 枅枝.斝斐暶
+        Me.SearchAllCheckBox.Text = SearchOptionsChars.斬斐暯 + SearchOptionsChars.旨斐暰 + SearchOptionsChars.旔斐暱 + SearchOptionsChars.旔斐暲 + SearchOptionsChars.旭斐暳 + SearchOptionsChars.斡斐暴 + SearchOptionsChars.斶斐暵 + SearchOptionsChars.斝斐暶
         Me.SearchAllCheckBox.UseVisualStyleBackColor = True
         '
         'SearchButton
         '
         Me.SearchButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SearchButton.Font = New System.Drawing.Font(枅枝.斤斐暷 + 枅枝.旚斐暸 + 枅枝.旡斐暹 + 枅枝.旓斐暺 + 枅枝.断斐暻 + 枅枝.旆斐暼, 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.SearchButton.Image = CType(resources.GetObject(枅枝.斺斐暽 + 枅枝.斕斐暾 + 枅枝.旟斐暿 + 枅枝.斵斐曀 + 枅枝.斞斐曁 + 枅枝.旅斐曂 + 枅枝.旗斐曃 + 枅枝.旡斐曄 + 枅枝.旄斐曅 + 枅枝.旂斐曆 + 枅枝.旕斐曇 + 枅枝.施斐曈 + 枅枝.斟斐曉 + 枅枝.斬斐曊 + 枅枝.旊斐曋 + 枅枝.断斐曌 + 枅枝.斫斐曍 + 枅枝.斥斐曎 + 枅枝.斣斐曏 + 枅枝.旅斐曐), System.Drawing.Image)
+        Me.SearchButton.Font = New System.Drawing.Font(SearchOptionsChars.斤斐暷 + SearchOptionsChars.旚斐暸 + SearchOptionsChars.旡斐暹 + SearchOptionsChars.旓斐暺 + SearchOptionsChars.断斐暻 + SearchOptionsChars.旆斐暼, 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.SearchButton.Image = CType(resources.GetObject(SearchOptionsChars.斺斐暽 + SearchOptionsChars.斕斐暾 + SearchOptionsChars.旟斐暿 + SearchOptionsChars.斵斐曀 + SearchOptionsChars.斞斐曁 + SearchOptionsChars.旅斐曂 + SearchOptionsChars.旗斐曃 + SearchOptionsChars.旡斐曄 + SearchOptionsChars.旄斐曅 + SearchOptionsChars.旂斐曆 + SearchOptionsChars.旕斐曇 + SearchOptionsChars.施斐曈 + SearchOptionsChars.斟斐曉 + SearchOptionsChars.斬斐曊 + SearchOptionsChars.旊斐曋 + SearchOptionsChars.断斐曌 + SearchOptionsChars.斫斐曍 + SearchOptionsChars.斥斐曎 + SearchOptionsChars.斣斐曏 + SearchOptionsChars.旅斐曐), System.Drawing.Image)
         Me.SearchButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.SearchButton.Location = New System.Drawing.Point(608, 317)
         Me.SearchButton.Size = New System.Drawing.Size(239, 60)
         Me.SearchButton.TabIndex = 4
-        Me.SearchButton.Text = 枅枝.旓斐曑 + 枅枝.旲斐曒 + 枅枝.斫斐曓 + 枅枝.斺斐曔 + 枅枝.旣斐曕 + 枅枝.斢斐曖 + 枅枝.旡斐曗 + 枅枝.旈斐曘 + 枅枝.斱斐曙
+        Me.SearchButton.Text = SearchOptionsChars.旓斐曑 + SearchOptionsChars.旲斐曒 + SearchOptionsChars.斫斐曓 + SearchOptionsChars.斺斐曔 + SearchOptionsChars.旣斐曕 + SearchOptionsChars.斢斐曖 + SearchOptionsChars.旡斐曗 + SearchOptionsChars.旈斐曘 + SearchOptionsChars.斱斐曙
         Me.SearchButton.UseVisualStyleBackColor = True
         '
         'ReadOnlyToolTip
         '
         Me.ReadOnlyToolTip.IsBalloon = True
         Me.ReadOnlyToolTip.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-        Me.ReadOnlyToolTip.ToolTipTitle = (枅枝.斢斐曚 + 枅枝.旉斐曛 + 枅枝.斬斐曜 + 枅枝.斾斐曝 + 枅枝.斡斐曞 + 枅枝.旞斐曟 + 枅枝.斷斐曠 + 枅枝.斜斐曡)
+        Me.ReadOnlyToolTip.ToolTipTitle = (SearchOptionsChars.斢斐曚 + SearchOptionsChars.旉斐曛 + SearchOptionsChars.斬斐曜 + SearchOptionsChars.斾斐曝 + SearchOptionsChars.斡斐曞 + SearchOptionsChars.旞斐曟 + SearchOptionsChars.斷斐曠 + SearchOptionsChars.斜斐曡)
         '
         'LoadSearchButton
         '
         Me.LoadSearchButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LoadSearchButton.Image = CType(resources.GetObject(枅枝.旀斐曢 + 枅枝.斨斐曣 + 枅枝.斛斐曤 + 枅枝.旱斐曥 + 枅枝.斣斐曦 + 枅枝.旄斐曧 + 枅枝.斪斐曨 + 枅枝.既斐曩 + 枅枝.旯斐曪 + 枅枝.旂斐曫 + 枅枝.旛斐曬 + 枅枝.斫斐曭 + 枅枝.斕斐曮 + 枅枝.斞斐曯 + 枅枝.斫斐曰 + 枅枝.旊斐曱 + 枅枝.旙斐曲 + 枅枝.旂斐曳), System.Drawing.Image)
+        Me.LoadSearchButton.Image = CType(resources.GetObject(SearchOptionsChars.旀斐曢 + SearchOptionsChars.斨斐曣 + SearchOptionsChars.斛斐曤 + SearchOptionsChars.旱斐曥 + SearchOptionsChars.斣斐曦 + SearchOptionsChars.旄斐曧 + SearchOptionsChars.斪斐曨 + SearchOptionsChars.既斐曩 + SearchOptionsChars.旯斐曪 + SearchOptionsChars.旂斐曫 + SearchOptionsChars.旛斐曬 + SearchOptionsChars.斫斐曭 + SearchOptionsChars.斕斐曮 + SearchOptionsChars.斞斐曯 + SearchOptionsChars.斫斐曰 + SearchOptionsChars.旊斐曱 + SearchOptionsChars.旙斐曲 + SearchOptionsChars.旂斐曳), System.Drawing.Image)
         Me.LoadSearchButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LoadSearchButton.Location = New System.Drawing.Point(608, 447)
         Me.LoadSearchButton.Size = New System.Drawing.Size(238, 40)
         Me.LoadSearchButton.TabIndex = 13
-        Me.LoadSearchButton.Text = 枅枝.斧斐更 + 枅枝.日斐曵 + 枅枝.无斐曶 + 枅枝.旳斐曷 + 枅枝.旰斐書 + 枅枝.斳斐曹 + 枅枝.斻斐曺
+        Me.LoadSearchButton.Text = SearchOptionsChars.斧斐更 + SearchOptionsChars.日斐曵 + SearchOptionsChars.无斐曶 + SearchOptionsChars.旳斐曷 + SearchOptionsChars.旰斐書 + SearchOptionsChars.斳斐曹 + SearchOptionsChars.斻斐曺
         Me.LoadSearchButton.UseVisualStyleBackColor = True
         '
         'AddPrefixesCheckBox
         '
         Me.AddPrefixesCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.AddPrefixesCheckBox.AutoSize = True
-        Me.AddPrefixesCheckBox.Font = New System.Drawing.Font(枅枝.旨斐曻 + 枅枝.斣斐曼 + 枅枝.斩斐曽 + 枅枝.斪斐曾 + 枅枝.料斐替 + 枅枝.旘斐最, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.AddPrefixesCheckBox.Font = New System.Drawing.Font(SearchOptionsChars.旨斐曻 + SearchOptionsChars.斣斐曼 + SearchOptionsChars.斩斐曽 + SearchOptionsChars.斪斐曾 + SearchOptionsChars.料斐替 + SearchOptionsChars.旘斐最, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.AddPrefixesCheckBox.Location = New System.Drawing.Point(125, 95)
         Me.AddPrefixesCheckBox.Size = New System.Drawing.Size(189, 22)
         Me.AddPrefixesCheckBox.TabIndex = 14
-        Me.AddPrefixesCheckBox.Text = 枅枝.斺斐朁 + 枅枝.旖斐朂 + 枅枝.斣斐會 + 枅枝.方斐朄 + 枅枝.旎斐朅 + 枅枝.旄斐朆 + 枅枝.旓斐朇 + 枅枝.斳斐月 + 枅枝.早斐有 + 枅枝.旖斐朊 + 枅枝.斾斐朋 + 枅枝.斱斐朌 + 枅枝.斡斐服 + 枅枝.於斐朎 + 枅枝.旔斐朏 + 枅枝.旆斐朐 + 枅枝.斥斐朑 + 枅枝.旋斐朒 + 枅枝.旓斐朓 + 枅枝.旃斐朔 + 枅枝.旖斐朕
+        Me.AddPrefixesCheckBox.Text = SearchOptionsChars.斺斐朁 + SearchOptionsChars.旖斐朂 + SearchOptionsChars.斣斐會 + SearchOptionsChars.方斐朄 + SearchOptionsChars.旎斐朅 + SearchOptionsChars.旄斐朆 + SearchOptionsChars.旓斐朇 + SearchOptionsChars.斳斐月 + SearchOptionsChars.早斐有 + SearchOptionsChars.旖斐朊 + SearchOptionsChars.斾斐朋 + SearchOptionsChars.斱斐朌 + SearchOptionsChars.斡斐服 + SearchOptionsChars.於斐朎 + SearchOptionsChars.旔斐朏 + SearchOptionsChars.旆斐朐 + SearchOptionsChars.斥斐朑 + SearchOptionsChars.旋斐朒 + SearchOptionsChars.旓斐朓 + SearchOptionsChars.旃斐朔 + SearchOptionsChars.旖斐朕
         Me.AddPrefixesCheckBox.UseVisualStyleBackColor = True
         '
         'AddSuffixesCheckBox
         '
         Me.AddSuffixesCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.AddSuffixesCheckBox.AutoSize = True
-        Me.AddSuffixesCheckBox.Font = New System.Drawing.Font(枅枝.斞斐朖 + 枅枝.斩斐朗 + 枅枝.斳斐朘 + 枅枝.旒斐朙 + 枅枝.斘斐朚 + 枅枝.斨斐望, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.AddSuffixesCheckBox.Font = New System.Drawing.Font(SearchOptionsChars.斞斐朖 + SearchOptionsChars.斩斐朗 + SearchOptionsChars.斳斐朘 + SearchOptionsChars.旒斐朙 + SearchOptionsChars.斘斐朚 + SearchOptionsChars.斨斐望, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.AddSuffixesCheckBox.Location = New System.Drawing.Point(133, 123)
         Me.AddSuffixesCheckBox.Size = New System.Drawing.Size(181, 22)
         Me.AddSuffixesCheckBox.TabIndex = 15
-        Me.AddSuffixesCheckBox.Text = 枅枝.斡斐朜 + 枅枝.斘斐朝 + 枅枝.旁斐朞 + 枅枝.斧斐期 + 枅枝.旝斐朠 + 枅枝.既斐朡 + 枅枝.旦斐朢 + 枅枝.旉斐朣 + 枅枝.旐斐朤 + 枅枝.旛斐朥 + 枅枝.旒斐朦 + 枅枝.旓斐朧 + 枅枝.斞斐木 + 枅枝.斝斐朩 + 枅枝.斠斐未 + 枅枝.旁斐末 + 枅枝.旭斐本 + 枅枝.斩斐札 + 枅枝.旇斐朮 + 枅枝.新斐术
+        Me.AddSuffixesCheckBox.Text = SearchOptionsChars.斡斐朜 + SearchOptionsChars.斘斐朝 + SearchOptionsChars.旁斐朞 + SearchOptionsChars.斧斐期 + SearchOptionsChars.旝斐朠 + SearchOptionsChars.既斐朡 + SearchOptionsChars.旦斐朢 + SearchOptionsChars.旉斐朣 + SearchOptionsChars.旐斐朤 + SearchOptionsChars.旛斐朥 + SearchOptionsChars.旒斐朦 + SearchOptionsChars.旓斐朧 + SearchOptionsChars.斞斐木 + SearchOptionsChars.斝斐朩 + SearchOptionsChars.斠斐未 + SearchOptionsChars.旁斐末 + SearchOptionsChars.旭斐本 + SearchOptionsChars.斩斐札 + SearchOptionsChars.旇斐朮 + SearchOptionsChars.新斐术
         Me.AddSuffixesCheckBox.UseVisualStyleBackColor = True
         '
         'SaveSearchesCheckBox
         '
         Me.SaveSearchesCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.SaveSearchesCheckBox.AutoSize = True
-        Me.SaveSearchesCheckBox.Font = New System.Drawing.Font(枅枝.旘斐朰 + 枅枝.斲斐朱 + 枅枝.斦斐朲 + 枅枝.旟斐朳 + 枅枝.斡斐朴 + 枅枝.旔斐朵, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.SaveSearchesCheckBox.Font = New System.Drawing.Font(SearchOptionsChars.旘斐朰 + SearchOptionsChars.斲斐朱 + SearchOptionsChars.斦斐朲 + SearchOptionsChars.旟斐朳 + SearchOptionsChars.斡斐朴 + SearchOptionsChars.旔斐朵, 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.SaveSearchesCheckBox.Location = New System.Drawing.Point(12, 498)
         Me.SaveSearchesCheckBox.Size = New System.Drawing.Size(444, 22)
         Me.SaveSearchesCheckBox.TabIndex = 16
-        Me.SaveSearchesCheckBox.Text = 枅枝.斳斐朶 + 枅枝.斝斐朷 + 枅枝.斞斐朸 + 枅枝.斓斐朹 + 枅枝.旞斐机 + 枅枝.旖斐朻 + 枅枝.斜斐朼 + 枅枝.斧斐朽 + 枅枝.斑斐朾 + 枅枝.旜斐朿 + 枅枝.旭斐杀 + 枅枝.斛斐杁 + 枅枝.旍斐杂 + 枅枝.於斐权 + 枅枝.旖斐杄 + 枅枝.旑斐杅 + 枅枝.旚斐杆 + 枅枝.斖斐杇 + 枅枝.斒斐杈 + 枅枝.斱斐杉 + 枅枝.斑斐杊 + 枅枝.族斐杋 + 枅枝.斾斐杌 + 枅枝.旟斐杍 + 枅枝.旅斐李 + 枅枝.旍斐杏 + 枅枝.斦斐材 + 枅枝.旚斐村 + 枅枝.斪斐杒 + 枅枝.旪斐杓 + 枅枝.斚斐杔 + 枅枝.斗斐杕 + 枅枝.旌斐杖 + 枅枝.斠斐杗 + 枅枝.旙斐杘 + 枅枝.斩斐杙 + 枅枝.斣斐杚 + 枅枝.斬斐杛 + 枅枝.旰斐杜 + 枅枝.旲斐杝 + 枅枝.旲斐杞 + 枅枝.斣斐束 + 枅枝.族斐杠 + 枅枝.斗斐条 + 枅枝.旍斐杢 + 枅枝.无斐杣 + 枅枝.旁斐杤 + 枅枝.旌斐来 + 枅枝.旮斐杦 + 枅枝.斴斐杧 + 枅枝.方斐杨 + 枅枝.斪斐杩 + 枅枝.早斐杪 + 枅枝.旫斐杫
+        Me.SaveSearchesCheckBox.Text = SearchOptionsChars.斳斐朶 + SearchOptionsChars.斝斐朷 + SearchOptionsChars.斞斐朸 + SearchOptionsChars.斓斐朹 + SearchOptionsChars.旞斐机 + SearchOptionsChars.旖斐朻 + SearchOptionsChars.斜斐朼 + SearchOptionsChars.斧斐朽 + SearchOptionsChars.斑斐朾 + SearchOptionsChars.旜斐朿 + SearchOptionsChars.旭斐杀 + SearchOptionsChars.斛斐杁 + SearchOptionsChars.旍斐杂 + SearchOptionsChars.於斐权 + SearchOptionsChars.旖斐杄 + SearchOptionsChars.旑斐杅 + SearchOptionsChars.旚斐杆 + SearchOptionsChars.斖斐杇 + SearchOptionsChars.斒斐杈 + SearchOptionsChars.斱斐杉 + SearchOptionsChars.斑斐杊 + SearchOptionsChars.族斐杋 + SearchOptionsChars.斾斐杌 + SearchOptionsChars.旟斐杍 + SearchOptionsChars.旅斐李 + SearchOptionsChars.旍斐杏 + SearchOptionsChars.斦斐材 + SearchOptionsChars.旚斐村 + SearchOptionsChars.斪斐杒 + SearchOptionsChars.旪斐杓 + SearchOptionsChars.斚斐杔 + SearchOptionsChars.斗斐杕 + SearchOptionsChars.旌斐杖 + SearchOptionsChars.斠斐杗 + SearchOptionsChars.旙斐杘 + SearchOptionsChars.斩斐杙 + SearchOptionsChars.斣斐杚 + SearchOptionsChars.斬斐杛 + SearchOptionsChars.旰斐杜 + SearchOptionsChars.旲斐杝 + SearchOptionsChars.旲斐杞 + SearchOptionsChars.斣斐束 + SearchOptionsChars.族斐杠 + SearchOptionsChars.斗斐条 + SearchOptionsChars.旍斐杢 + SearchOptionsChars.无斐杣 + SearchOptionsChars.旁斐杤 + SearchOptionsChars.旌斐来 + SearchOptionsChars.旮斐杦 + SearchOptionsChars.斴斐杧 + SearchOptionsChars.方斐杨 + SearchOptionsChars.斪斐杩 + SearchOptionsChars.早斐杪 + SearchOptionsChars.旫斐杫
         Me.SaveSearchesCheckBox.UseVisualStyleBackColor = True
         '
         'SearchTimer
@@ -675,12 +675,12 @@ Partial Class SearchOptions
         Me.OptionsGroupBox.Controls.Add(Me.AddSuffixesCheckBox)
         Me.OptionsGroupBox.Controls.Add(Me.ApplyDistanceButton)
         Me.OptionsGroupBox.Controls.Add(Me.DistanceForAll)
-        Me.OptionsGroupBox.Font = New System.Drawing.Font(枅枝.旣斐杬 + 枅枝.斗斐杭 + 枅枝.旅斐杮 + 枅枝.斖斐杯 + 枅枝.斾斐杰 + 枅枝.斤斐東, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.OptionsGroupBox.Font = New System.Drawing.Font(SearchOptionsChars.旣斐杬 + SearchOptionsChars.斗斐杭 + SearchOptionsChars.旅斐杮 + SearchOptionsChars.斖斐杯 + SearchOptionsChars.斾斐杰 + SearchOptionsChars.斤斐東, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.OptionsGroupBox.Location = New System.Drawing.Point(12, 317)
         Me.OptionsGroupBox.Size = New System.Drawing.Size(331, 170)
         Me.OptionsGroupBox.TabIndex = 10
         Me.OptionsGroupBox.TabStop = False
-        Me.OptionsGroupBox.Text = 枅枝.斶斐杲 + 枅枝.斓斐杳 + 枅枝.斧斐杴 + 枅枝.斞斐杵 + 枅枝.斔斐杶 + 枅枝.旧斐杷 + 枅枝.旄斐杸 + 枅枝.斚斐杹 + 枅枝.旰斐杺 + 枅枝.斒斐杻 + 枅枝.旊斐杼 + 枅枝.旍斐杽 + 枅枝.旇斐松 + 枅枝.斖斐板
+        Me.OptionsGroupBox.Text = SearchOptionsChars.斶斐杲 + SearchOptionsChars.斓斐杳 + SearchOptionsChars.斧斐杴 + SearchOptionsChars.斞斐杵 + SearchOptionsChars.斔斐杶 + SearchOptionsChars.旧斐杷 + SearchOptionsChars.旄斐杸 + SearchOptionsChars.斚斐杹 + SearchOptionsChars.旰斐杺 + SearchOptionsChars.斒斐杻 + SearchOptionsChars.旊斐杼 + SearchOptionsChars.旍斐杽 + SearchOptionsChars.旇斐松 + SearchOptionsChars.斖斐板
         '
         'SearchOptions
         '
@@ -694,13 +694,13 @@ Partial Class SearchOptions
         Me.Controls.Add(Me.SearchButton)
         Me.Controls.Add(Me.FoldersGroupBox)
         Me.Controls.Add(Me.GroupsPanel)
-        Me.Font = New System.Drawing.Font(枅枝.斪斐枀 + 枅枝.旀斐极 + 枅枝.旄斐枂 + 枅枝.旗斐枃 + 枅枝.旭斐构 + 枅枝.旧斐枅, 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.Icon = CType(resources.GetObject(枅枝.方斑斑 + 枅枝.斛斑斒 + 枅枝.旗斑斓 + 枅枝.旘斑斔 + 枅枝.斿斑斕 + 枅枝.斴斑斖 + 枅枝.旮斑斗 + 枅枝.斶斑斘 + 枅枝.旗斑料 + 枅枝.斧斑斚), System.Drawing.Icon)
-        Me.Name = 枅枝.旣斑斛 + 枅枝.旂斑斜 + 枅枝.斨斑斝 + 枅枝.斥斑斞 + 枅枝.施斑斟 + 枅枝.斢斑斠 + 枅枝.既斑斡 + 枅枝.旟斑斢 + 枅枝.旭斑斣 + 枅枝.斳斑斤 + 枅枝.旜斑斥 + 枅枝.旮斑斦 + 枅枝.旪斑斧 + 枅枝.方斑斨 + 枅枝.早斑斩 + 枅枝.旪斑斪
+        Me.Font = New System.Drawing.Font(SearchOptionsChars.斪斐枀 + SearchOptionsChars.旀斐极 + SearchOptionsChars.旄斐枂 + SearchOptionsChars.旗斐枃 + SearchOptionsChars.旭斐构 + SearchOptionsChars.旧斐枅, 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.Icon = CType(resources.GetObject(SearchOptionsChars.方斑斑 + SearchOptionsChars.斛斑斒 + SearchOptionsChars.旗斑斓 + SearchOptionsChars.旘斑斔 + SearchOptionsChars.斿斑斕 + SearchOptionsChars.斴斑斖 + SearchOptionsChars.旮斑斗 + SearchOptionsChars.斶斑斘 + SearchOptionsChars.旗斑料 + SearchOptionsChars.斧斑斚), System.Drawing.Icon)
+        Me.Name = SearchOptionsChars.旣斑斛 + SearchOptionsChars.旂斑斜 + SearchOptionsChars.斨斑斝 + SearchOptionsChars.斥斑斞 + SearchOptionsChars.施斑斟 + SearchOptionsChars.斢斑斠 + SearchOptionsChars.既斑斡 + SearchOptionsChars.旟斑斢 + SearchOptionsChars.旭斑斣 + SearchOptionsChars.斳斑斤 + SearchOptionsChars.旜斑斥 + SearchOptionsChars.旮斑斦 + SearchOptionsChars.旪斑斧 + SearchOptionsChars.方斑斨 + SearchOptionsChars.早斑斩 + SearchOptionsChars.旪斑斪
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = 枅枝.斦斑斫 + 枅枝.斜斑斬 + 枅枝.旳斑断 + 枅枝.斢斑斮 + 枅枝.旫斑斯 + 枅枝.旛斑新 + 枅枝.斮斑斱 + 枅枝.旤斑斲 + 枅枝.斱斑斳 + 枅枝.斿斑斴 + 枅枝.斸斑斵
+        Me.Text = SearchOptionsChars.斦斑斫 + SearchOptionsChars.斜斑斬 + SearchOptionsChars.旳斑断 + SearchOptionsChars.斢斑斮 + SearchOptionsChars.旫斑斯 + SearchOptionsChars.旛斑新 + SearchOptionsChars.斮斑斱 + SearchOptionsChars.旤斑斲 + SearchOptionsChars.斱斑斳 + SearchOptionsChars.斿斑斴 + SearchOptionsChars.斸斑斵
         Me.TopMost = True
         Me.GroupsBox.ResumeLayout(False)
         Me.WordGroup1.ResumeLayout(False)

@@ -69,7 +69,7 @@ Friend Class SearchOptions
                 Me.spaceText = textBox.Text
                 ' A read-only box raises no TextChanged, so it has to move on from here.
                 If textBox.ReadOnly = True Then
-                    Me.FocusNextTextBox(CType(sender, TextBox))
+                    Me.FocusNextTextBox(textBox)
                 End If
             Case Else
                 spaceMode = False
@@ -231,10 +231,10 @@ Friend Class SearchOptions
 
     Private Sub SearchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchTimer.Tick
         With MainForm.StatusLabel
-            .Text = CharacterPool.He6 + CharacterPool.Zayin2 + CharacterPool.Mem6 + CharacterPool.FinalNun5 + CharacterPool.Space27 + CharacterPool.Shin9 + CharacterPool.Het6 + CharacterPool.Lamed7 + CharacterPool.FinalPe1 + CharacterPool.Colon11 + CharacterPool.Space14 + Me.ElapsedText + CharacterPool.Space10 + CharacterPool.Pipe1 + CharacterPool.Space7 + Module1.SharedData.h_s.sourcefile + CharacterPool.Space30 + CharacterPool.Pipe4 + CharacterPool.Space20 + CStr(Module1.SharedData.h_s.curfilenumber) + CharacterPool.Percent1 + CharacterPool.Space35 + CharacterPool.Pipe3 + CharacterPool.Space45 + If(Module1.SharedData.h_s.IsRunning = False, CharacterPool.Space22 + CharacterPool.Bet8 + CharacterPool.Vav13 + CharacterPool.Tsadi4 + CharacterPool.Ayin2 + CharacterPool.Space21, CharacterPool.Space44 + CharacterPool.Bet6 + CharacterPool.Pe4 + CharacterPool.Ayin4 + CharacterPool.Vav14 + CharacterPool.Lamed9 + CharacterPool.He2 + CharacterPool.Dot4 + CharacterPool.Dot3 + CharacterPool.Dot1) + CharacterPool.Space3 + CharacterPool.Pipe5 + CharacterPool.Space9 + CStr(Module1.SharedData.h_s.FoundCount) + CharacterPool.Space31 + CharacterPool.Pipe2 + CharacterPool.Space25 + Module1.SharedData.h_s.Message
+            .Text = CharacterPool.He6 + CharacterPool.Zayin2 + CharacterPool.Mem6 + CharacterPool.FinalNun5 + CharacterPool.Space27 + CharacterPool.Shin9 + CharacterPool.Het6 + CharacterPool.Lamed7 + CharacterPool.FinalPe1 + CharacterPool.Colon11 + CharacterPool.Space14 + Me.ElapsedText + CharacterPool.Space10 + CharacterPool.Pipe1 + CharacterPool.Space7 + Module1.SharedData.Status.FolderName + CharacterPool.Space30 + CharacterPool.Pipe4 + CharacterPool.Space20 + CStr(Module1.SharedData.Status.PercentDone) + CharacterPool.Percent1 + CharacterPool.Space35 + CharacterPool.Pipe3 + CharacterPool.Space45 + If(Module1.SharedData.Status.IsRunning = False, CharacterPool.Space22 + CharacterPool.Bet8 + CharacterPool.Vav13 + CharacterPool.Tsadi4 + CharacterPool.Ayin2 + CharacterPool.Space21, CharacterPool.Space44 + CharacterPool.Bet6 + CharacterPool.Pe4 + CharacterPool.Ayin4 + CharacterPool.Vav14 + CharacterPool.Lamed9 + CharacterPool.He2 + CharacterPool.Dot4 + CharacterPool.Dot3 + CharacterPool.Dot1) + CharacterPool.Space3 + CharacterPool.Pipe5 + CharacterPool.Space9 + CStr(Module1.SharedData.Status.FoundCount) + CharacterPool.Space31 + CharacterPool.Pipe2 + CharacterPool.Space25 + Module1.SharedData.Status.Message
         End With
-        MainForm.StatusProgressBar.Value = Module1.SharedData.h_s.curfilenumber
-        If Module1.SharedData.h_s.IsRunning = False Then
+        MainForm.StatusProgressBar.Value = Module1.SharedData.Status.PercentDone
+        If Module1.SharedData.Status.IsRunning = False Then
             MainForm.ResetSearchButton.Enabled = False
             MainForm.StartSearchButton.Enabled = True
             ' Results are shown once IsRunning is False and the list is not empty. Otherwise the timer
@@ -264,7 +264,7 @@ Friend Class SearchOptions
                     If i = 10 Then Exit For
                 Next
                 MainForm.ResultsGrid.Sort(New GridRowComparer(SortOrder.Descending, 3))
-                Module1.SearchMode = SortOrder.Descending
+                Module1.HitsSortOrder = SortOrder.Descending
                 MainForm.LoadingSearch = True
                 Cursor = Cursors.WaitCursor
                 MainForm.ResultsGrid.Rows(0).Selected = True
@@ -308,7 +308,6 @@ Friend Class SearchOptions
             If IO.File.Exists(Module1.IndexListPath) = True Then
                 Me.Folders.Clear()
                 Using reader As New IO.BinaryReader(IO.File.Open(Module1.IndexListPath, IO.FileMode.Open), Module1.FileEncoding)
-                    Dim counter As Short = 0
                     ' The file is read as length-prefixed strings up to its end, one folder per
                     ' string.
                     While reader.BaseStream.Position < reader.BaseStream.Length
@@ -320,7 +319,6 @@ Friend Class SearchOptions
             If IO.File.Exists(Module1.SIndexPath) = True Then
                 Me.Folders.Clear()
                 Dim reader As New IO.BinaryReader(IO.File.Open(Module1.SIndexPath, IO.FileMode.Open), Module1.FileEncoding)
-                Dim counter As Short = 0
                 While reader.BaseStream.Position < reader.BaseStream.Length
                     Me.Folders.Add(reader.ReadString)
                 End While
@@ -364,7 +362,7 @@ Friend Class SearchOptions
                             Dim firstFlag As Boolean = False
                             Dim secondFlag As Boolean = False
                             Dim searchWord As New Search.SearchTerm.TermWord
-                            savedWord.Tag = CType(ctl.Tag, Object)
+                            savedWord.Tag = ctl.Tag
                             savedWord.Text = ctl.Text
                             savedWord.IsReadOnly = CType(ctl, TextBox).ReadOnly
                             savedGroup.Words.Add(savedWord)

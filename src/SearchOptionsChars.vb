@@ -2,7 +2,7 @@
 ''' One-character Public Shared Strings that SearchOptions.Designer.vb joins into its fonts, tags,
 ''' resource keys and texts.
 ''' </summary>
-Public Class 枅枝
+Public Class SearchOptionsChars
 Public Shared 斑斐旓 As String = "ד"
 Public Shared 斑斐晞 As String = "g"
 Public Shared 斑斐暛 As String = "ב"

@@ -218,7 +218,7 @@ Public Class SearchTests
                                 search.Terms.Last().Words.AddRange(group.Split(" "c).Select(Function(w) New Search.SearchTerm.TermWord With {.Text = w}))
                             Next
                             search.StartSearch()
-                            Do While search.h_s.IsRunning
+                            Do While search.Status.IsRunning
                                 Threading.Thread.Sleep(20)
                             Loop
                             Return search.Results.SelectMany(Function(r) r.Positions).ToArray()

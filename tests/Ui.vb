@@ -74,7 +74,7 @@ Public Module Ui
             search.Terms.Add(term)
         Next
         search.StartSearch()
-        Do While search.h_s.IsRunning
+        Do While search.Status.IsRunning
             Threading.Thread.Sleep(20)
         Loop
         Return search

@@ -67,10 +67,10 @@ Public Class IndexManager
                 End If
                 .lblStatus.Text = Builder.Progress.StatusText
 
-                ' &HF060 is the system menu's Close command. Start passes it with &H2 and this
-                ' passes it with &H0, so the two calls form a pair.
+                ' SC_CLOSE is the system menu's Close command. Start disables it and this enables
+                ' it again, so the two calls form a pair.
                 Dim menuHandle As IntPtr = Module1.GetSystemMenu(.Handle, False)
-                Module1.EnableMenuItem(menuHandle, &HF060, &H0)
+                Module1.EnableMenuItem(menuHandle, Module1.SC_CLOSE, Module1.MF_BYCOMMAND Or Module1.MF_ENABLED)
             End With
 
             elapsedWatch.Stop()
@@ -129,7 +129,7 @@ Public Class IndexManager
             With IndexProgressForm
 
                 Dim menuHandle As IntPtr = Module1.GetSystemMenu(.Handle, False)
-                Module1.EnableMenuItem(menuHandle, &HF060, &H2)
+                Module1.EnableMenuItem(menuHandle, Module1.SC_CLOSE, Module1.MF_BYCOMMAND Or Module1.MF_DISABLED)
 
                 ' The progress bar is reset before ShowDialog blocks. The modal loop still pumps
                 ' messages, so timer ticks keep updating the dialog.
@@ -222,9 +222,8 @@ Public Class IndexManager
             End If
 
             Dim droppedFiles() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
-            Dim start As Integer = 0
 
-            For index As Integer = start To droppedFiles.Length - 1
+            For index As Integer = 0 To droppedFiles.Length - 1
                 ' As with the add buttons, paths already listed are skipped and the list stops at
                 ' ten paths.
                 If Not FileList.Items.Contains(droppedFiles(index)) Then FileList.Items.Add(droppedFiles(index))
@@ -404,7 +403,7 @@ Public Class IndexManager
 
             ' GetExtension returns ".dat", so a folder counts as a base folder only if it directly
             ' holds "Start_SavingFileName.dat".
-            Dim files() As String = Directory.GetFiles(FolderDialog.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), IO.SearchOption.TopDirectoryOnly)
+            Dim files() As String = Directory.GetFiles(FolderDialog.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), SearchOption.TopDirectoryOnly)
 
             If files.Length > 0 Then
 

@@ -43,20 +43,20 @@ Public Class MainForm
 
     Private Sub ResultsGrid_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ResultsGrid.ColumnHeaderMouseClick
         If e.ColumnIndex = 3 Then
-            If Module1.SearchMode = 2 Then
+            If Module1.HitsSortOrder = Windows.Forms.SortOrder.Descending Then
                 ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Ascending, 3))
-                Module1.SearchMode = 1
+                Module1.HitsSortOrder = Windows.Forms.SortOrder.Ascending
             Else
                 ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Descending, 3))
-                Module1.SearchMode = 2
+                Module1.HitsSortOrder = Windows.Forms.SortOrder.Descending
             End If
         ElseIf e.ColumnIndex = 0 Then
-            If Module1.SearchOption = 2 Then
+            If Module1.ExtensionSortOrder = Windows.Forms.SortOrder.Descending Then
                 ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Ascending, 5))
-                Module1.SearchOption = 1
+                Module1.ExtensionSortOrder = Windows.Forms.SortOrder.Ascending
             Else
                 ResultsGrid.Sort(New GridRowComparer(Windows.Forms.SortOrder.Descending, 5))
-                Module1.SearchOption = 2
+                Module1.ExtensionSortOrder = Windows.Forms.SortOrder.Descending
             End If
         End If
     End Sub

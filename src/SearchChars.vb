@@ -6,7 +6,7 @@
 ''' literals that depend on nothing else, so their order in this file does not matter. Each field is
 ''' set before the class is first used. None of them starts out as Nothing.
 ''' </summary>
-Public Class 枅枢
+Public Class SearchChars
 ''' <summary>
 ''' The same character is stored under many different names, and "n" alone appears many times.
 ''' Editing one field changes only the places that read that name, not the other copies of the
