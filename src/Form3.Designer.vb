@@ -24,8 +24,8 @@ Partial Class Form3
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form3))
         Me.BrowseButton = New System.Windows.Forms.Button()
-        Me.SrcFolderLabel = New System.Windows.Forms.Label()
-        Me.SrcFolder = New System.Windows.Forms.TextBox()
+        Me.SaveFolderLabel = New System.Windows.Forms.Label()
+        Me.IndexNameBox = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.OK_Button = New System.Windows.Forms.Button()
@@ -40,21 +40,21 @@ Partial Class Form3
         Me.BrowseButton.Text = "מקום שמירה"
         Me.BrowseButton.UseVisualStyleBackColor = True
         '
-        'SrcFolderLabel
+        'SaveFolderLabel
         '
-        Me.SrcFolderLabel.BackColor = System.Drawing.SystemColors.Control
-        Me.SrcFolderLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SrcFolderLabel.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.SrcFolderLabel.Location = New System.Drawing.Point(187, 49)
-        Me.SrcFolderLabel.Size = New System.Drawing.Size(383, 36)
-        Me.SrcFolderLabel.TabIndex = 26
+        Me.SaveFolderLabel.BackColor = System.Drawing.SystemColors.Control
+        Me.SaveFolderLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.SaveFolderLabel.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.SaveFolderLabel.Location = New System.Drawing.Point(187, 49)
+        Me.SaveFolderLabel.Size = New System.Drawing.Size(383, 36)
+        Me.SaveFolderLabel.TabIndex = 26
         '
-        'SrcFolder
+        'IndexNameBox
         '
-        Me.SrcFolder.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
-        Me.SrcFolder.Location = New System.Drawing.Point(187, 117)
-        Me.SrcFolder.Size = New System.Drawing.Size(383, 26)
-        Me.SrcFolder.TabIndex = 27
+        Me.IndexNameBox.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
+        Me.IndexNameBox.Location = New System.Drawing.Point(187, 117)
+        Me.IndexNameBox.Size = New System.Drawing.Size(383, 26)
+        Me.IndexNameBox.TabIndex = 27
         '
         'Label3
         '
@@ -83,8 +83,8 @@ Partial Class Form3
         Me.ClientSize = New System.Drawing.Size(582, 273)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.BrowseButton)
-        Me.Controls.Add(Me.SrcFolderLabel)
-        Me.Controls.Add(Me.SrcFolder)
+        Me.Controls.Add(Me.SaveFolderLabel)
+        Me.Controls.Add(Me.IndexNameBox)
         Me.Controls.Add(Me.Label3)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -99,8 +99,8 @@ Partial Class Form3
 
     End Sub
     Friend WithEvents BrowseButton As System.Windows.Forms.Button
-    Friend WithEvents SrcFolderLabel As System.Windows.Forms.Label
-    Friend WithEvents SrcFolder As System.Windows.Forms.TextBox
+    Friend WithEvents SaveFolderLabel As System.Windows.Forms.Label
+    Friend WithEvents IndexNameBox As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents OK_Button As System.Windows.Forms.Button

@@ -6,26 +6,26 @@ Public Class Form3
 
     Private Sub BrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseButton.Click
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            SrcFolderLabel.Text = FolderBrowserDialog1.SelectedPath
-            SrcFolder.Focus()
+            SaveFolderLabel.Text = FolderBrowserDialog1.SelectedPath
+            IndexNameBox.Focus()
         End If
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Const otherButton = MsgBoxStyle.MsgBoxRtlReading
-        If SrcFolderLabel.Text = "" Then
-            MsgBox("לא נבחרה תיקיה לשמירת האינדקס !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+        Const rtlReading = MsgBoxStyle.MsgBoxRtlReading
+        If SaveFolderLabel.Text = "" Then
+            MsgBox("לא נבחרה תיקיה לשמירת האינדקס !", MsgBoxStyle.Critical Or rtlReading Or MsgBoxStyle.MsgBoxRight, Nothing)
             BrowseButton.Focus()
         Else
-            If SrcFolder.Text = "" Then
-                MsgBox("לא נבחר שם לאינדקס !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
-                SrcFolder.Focus()
+            If IndexNameBox.Text = "" Then
+                MsgBox("לא נבחר שם לאינדקס !", MsgBoxStyle.Critical Or rtlReading Or MsgBoxStyle.MsgBoxRight, Nothing)
+                IndexNameBox.Focus()
             Else
-                Dim New_Addon As String
-                New_Addon = (SrcFolderLabel.Text) + "\" + SrcFolder.Text
+                Dim newIndexPath As String
+                newIndexPath = (SaveFolderLabel.Text) + "\" + IndexNameBox.Text
                 ' Lines must be set before OK is clicked. The match is exact and case-sensitive.
-                If Lines.Contains(New_Addon) = True Then
-                    MsgBox("אינדקס עם שם זהה כבר קיים !", MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
+                If Lines.Contains(newIndexPath) = True Then
+                    MsgBox("אינדקס עם שם זהה כבר קיים !", MsgBoxStyle.Critical Or rtlReading Or MsgBoxStyle.MsgBoxRight, Nothing)
 
                 Else
 
@@ -33,13 +33,13 @@ Public Class Form3
                     ' The folder is created before the entry is saved, so a name that cannot
                     ' become a folder is refused and never listed.
                     Try
-                        System.IO.Directory.CreateDirectory(New_Addon)
-                        CopyStringToLines(FileMode.Append, Nothing, New_Addon)
+                        System.IO.Directory.CreateDirectory(newIndexPath)
+                        CopyStringToLines(FileMode.Append, Nothing, newIndexPath)
                         ' Setting DialogResult closes the modal dialog.
                         Me.DialogResult = Windows.Forms.DialogResult.OK
                     Catch ex As Exception
-                        MsgBox(ex.Message, MsgBoxStyle.Critical Or otherButton Or MsgBoxStyle.MsgBoxRight, Nothing)
-                        SrcFolder.Focus()
+                        MsgBox(ex.Message, MsgBoxStyle.Critical Or rtlReading Or MsgBoxStyle.MsgBoxRight, Nothing)
+                        IndexNameBox.Focus()
                     End Try
                     Me.Cursor = Windows.Forms.Cursors.Default
                 End If
@@ -48,10 +48,10 @@ Public Class Form3
 
     End Sub
     ''' <summary>
-    ''' With ComboList, every item is written; otherwise only LineLine. The FileMode decides whether
+    ''' With ComboList, every item is written; otherwise only line. The FileMode decides whether
     ''' the list is extended or replaced.
     ''' </summary>
-    Public Sub CopyStringToLines(ByVal FileMode As FileMode, Optional ByVal ComboList As System.Windows.Forms.ComboBox = Nothing, Optional ByVal LineLine As String = "")
+    Public Sub CopyStringToLines(ByVal FileMode As FileMode, Optional ByVal ComboList As System.Windows.Forms.ComboBox = Nothing, Optional ByVal line As String = "")
         ' Each Write(String) stores a length-prefixed string, so the list file is a run of such
         ' strings rather than text lines and must be read back with BinaryReader.ReadString.
         Dim bw As New BinaryWriter(File.Open(Module1.IndexListPath, FileMode), Module1.FileEncoding)
@@ -61,12 +61,12 @@ Public Class Form3
                 bw.Write(Item)
             Next
         Else
-            bw.Write(LineLine)
+            bw.Write(line)
         End If
         bw.Close()
     End Sub
 
-    Private Sub SrcFolder_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles SrcFolder.PreviewKeyDown
+    Private Sub IndexNameBox_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles IndexNameBox.PreviewKeyDown
         If e.KeyCode = Keys.Enter Then
             OK_Button.Focus()
         End If

@@ -17,14 +17,14 @@ Public Class IndexTests
         Modal(Sub() manager.NewProfileButton.PerformClick(), act:=Sub(dialog)
                                                          Dim form3 As Form3 = dialog
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
-                                                         form3.SrcFolderLabel.Text = parent
+                                                         form3.SaveFolderLabel.Text = parent
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
                                                          ' A name that a file in the folder already holds cannot become a folder.
                                                          File.WriteAllText(parent & "/taken", "")
-                                                         form3.SrcFolder.Text = "taken"
+                                                         form3.IndexNameBox.Text = "taken"
                                                          refused.AddRange(Messages(Modal(Sub() form3.OK_Button.PerformClick())))
                                                          Assert.That(form3.Cursor, [Is].EqualTo(Cursors.Default))
-                                                         form3.SrcFolder.Text = "ספרים"
+                                                         form3.IndexNameBox.Text = "ספרים"
                                                          form3.OK_Button.PerformClick()
                                                      End Sub)
         Assert.That(refused.Count, [Is].EqualTo(3))
