@@ -115,7 +115,7 @@ Public Class IndexManager
             IndexedPaths.Clear()
             ' FileMode.Create truncates any earlier list. The encoding must match the reader in
             ' ReadFileList, or saved paths read back wrong.
-            Dim writer As New BinaryWriter(File.Open(ProfileCombo.Text & "\indl.dat", FileMode.Create), Module1.FileEncoding)
+            Dim writer As New BinaryWriter(File.Open(ProfileCombo.Text & Module1.IndlFileName, FileMode.Create), Module1.FileEncoding)
             ' The saved file and IndexedPaths get the same items in the same order.
             For Each item As String In FileList.Items
                 writer.Write(item)
@@ -285,11 +285,11 @@ Public Class IndexManager
     ''' </summary>
     Private Function ReadFileList(ByVal basePath As String) As String()
 
-        If Not File.Exists(basePath & "\indl.dat") Then : Return Nothing : End If
+        If Not File.Exists(basePath & Module1.IndlFileName) Then : Return Nothing : End If
 
         Dim items As New List(Of String)
 
-        Using reader As New BinaryReader(File.Open(basePath & "\indl.dat", FileMode.Open), Module1.FileEncoding)
+        Using reader As New BinaryReader(File.Open(basePath & Module1.IndlFileName, FileMode.Open), Module1.FileEncoding)
             ' Each item is a length-prefixed string as written by BinaryWriter.Write. Reading stops
             ' at the end of the stream.
             Do Until reader.BaseStream.Position >= reader.BaseStream.Length
@@ -403,7 +403,7 @@ Public Class IndexManager
 
             ' GetExtension returns ".dat", so a folder counts as a base folder only if it directly
             ' holds "Start_SavingFileName.dat".
-            Dim files() As String = Directory.GetFiles(FolderDialog.SelectedPath, "Start_SavingFileName" & Path.GetExtension("\sum2.dat"), SearchOption.TopDirectoryOnly)
+            Dim files() As String = Directory.GetFiles(FolderDialog.SelectedPath, "Start_SavingFileName" & Path.GetExtension(Module1.Sum2FileName), SearchOption.TopDirectoryOnly)
 
             If files.Length > 0 Then
 

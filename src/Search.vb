@@ -265,7 +265,7 @@ Friend Class Search
         Dim length As Long
         Dim entry As ResultFile
         For Each folder As String In Folders
-            If Not File.Exists(folder & "\sun.dat") Then
+            If Not File.Exists(folder & Module1.SunFileName) Then
                 MsgBox(SearchChars.斶斑暭 & SearchChars.旯斑暮 & SearchChars.斦斑暯 & SearchChars.斢斑暰 & SearchChars.旳斑暱 & SearchChars.旖斑暲 &
                     SearchChars.旈斑暳 & SearchChars.旗斑暴 & SearchChars.旳斑暵 & SearchChars.斛斑暶 & SearchChars.断斑暷 & SearchChars.旣斑暸 &
                     SearchChars.旮斑暹 & SearchChars.旎斑暺 & SearchChars.旱斑暻 & SearchChars.施斑暼 & SearchChars.斶斑暽 & SearchChars.族斑暾 &
@@ -276,7 +276,7 @@ Friend Class Search
             Else
                 ' The whole index is loaded into memory so that parsing and seeks do not touch
                 ' the disk. CInt limits it to under 2 GB.
-                dataStream = New FileStream(folder & "\sun.dat", FileMode.Open)
+                dataStream = New FileStream(folder & Module1.SunFileName, FileMode.Open)
                 dataReader = New BinaryReader(dataStream, Module1.FileEncoding)
                 ReDim data(CInt(dataReader.BaseStream.Length - 1))
                 dataReader.Read(data, 0, CInt(dataReader.BaseStream.Length))
@@ -286,7 +286,7 @@ Friend Class Search
                 _indexReader = New BinaryReader(memory, Module1.FileEncoding)
                 ' sum2.dat must sit next to sun.dat. It stays open for the whole folder,
                 ' because every entry seeks into it.
-                _positionsReader = New BinaryReader(File.Open(folder & "\sum2.dat", FileMode.Open), Module1.FileEncoding)
+                _positionsReader = New BinaryReader(File.Open(folder & Module1.Sum2FileName, FileMode.Open), Module1.FileEncoding)
                 counter = 0
                 length = _indexReader.BaseStream.Length
                 Do While _indexReader.BaseStream.Position < length And Not Interrupt
