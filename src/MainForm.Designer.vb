@@ -45,14 +45,14 @@ Partial Class MainForm
         Me.OpenFileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip
         Me.StartSearchButton = New System.Windows.Forms.ToolStripButton
-        Me.ResetSearchButton = New System.Windows.Forms.ToolStripButton
+        Me.StopSearchButton = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.PageSizeLabel = New System.Windows.Forms.ToolStripLabel
         Me.PageSizeComboBox = New System.Windows.Forms.ToolStripComboBox
         Me.HighlightButton = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.TopicSearchButton = New System.Windows.Forms.ToolStripButton
-        Me.OpenDocumentButton = New System.Windows.Forms.ToolStripButton
+        Me.IndexManagerButton = New System.Windows.Forms.ToolStripButton
+        Me.SettingsButton = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
         Me.AboutButton = New System.Windows.Forms.ToolStripButton
         Me.MainTimer = New System.Windows.Forms.Timer(Me.components)
@@ -236,7 +236,7 @@ Partial Class MainForm
         Me.MainToolStrip.BackgroundImage = CType(resources.GetObject("MainToolStrip.BackgroundImage"), System.Drawing.Image)
         Me.MainToolStrip.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.MainToolStrip.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartSearchButton, Me.ResetSearchButton, Me.ToolStripSeparator1, Me.PageSizeLabel, Me.PageSizeComboBox, Me.HighlightButton, Me.ToolStripSeparator2, Me.TopicSearchButton, Me.OpenDocumentButton, Me.ToolStripSeparator3, Me.AboutButton})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartSearchButton, Me.StopSearchButton, Me.ToolStripSeparator1, Me.PageSizeLabel, Me.PageSizeComboBox, Me.HighlightButton, Me.ToolStripSeparator2, Me.IndexManagerButton, Me.SettingsButton, Me.ToolStripSeparator3, Me.AboutButton})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainToolStrip.Size = New System.Drawing.Size(1032, 42)
         Me.MainToolStrip.TabIndex = 17
@@ -252,15 +252,15 @@ Partial Class MainForm
         Me.StartSearchButton.Size = New System.Drawing.Size(76, 36)
         Me.StartSearchButton.Text = "ברוך הבא..."
         '
-        'ResetSearchButton
+        'StopSearchButton
         '
-        Me.ResetSearchButton.Enabled = False
-        Me.ResetSearchButton.Image = CType(resources.GetObject("ResetSearchButton.Image"), System.Drawing.Image)
-        Me.ResetSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.ResetSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ResetSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
-        Me.ResetSearchButton.Size = New System.Drawing.Size(68, 36)
-        Me.ResetSearchButton.Text = "טען חיפוש"
+        Me.StopSearchButton.Enabled = False
+        Me.StopSearchButton.Image = CType(resources.GetObject("StopSearchButton.Image"), System.Drawing.Image)
+        Me.StopSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.StopSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.StopSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.StopSearchButton.Size = New System.Drawing.Size(68, 36)
+        Me.StopSearchButton.Text = "טען חיפוש"
         '
         'ToolStripSeparator1
         '
@@ -294,23 +294,23 @@ Partial Class MainForm
         '
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 42)
         '
-        'TopicSearchButton
+        'IndexManagerButton
         '
-        Me.TopicSearchButton.Image = CType(resources.GetObject("TopicSearchButton.Image"), System.Drawing.Image)
-        Me.TopicSearchButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.TopicSearchButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.TopicSearchButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
-        Me.TopicSearchButton.Size = New System.Drawing.Size(146, 36)
-        Me.TopicSearchButton.Text = "חפש בעזרת נושא"
+        Me.IndexManagerButton.Image = CType(resources.GetObject("IndexManagerButton.Image"), System.Drawing.Image)
+        Me.IndexManagerButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.IndexManagerButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.IndexManagerButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.IndexManagerButton.Size = New System.Drawing.Size(146, 36)
+        Me.IndexManagerButton.Text = "חפש בעזרת נושא"
         '
-        'OpenDocumentButton
+        'SettingsButton
         '
-        Me.OpenDocumentButton.Image = CType(resources.GetObject("OpenDocumentButton.Image"), System.Drawing.Image)
-        Me.OpenDocumentButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.OpenDocumentButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.OpenDocumentButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
-        Me.OpenDocumentButton.Size = New System.Drawing.Size(94, 36)
-        Me.OpenDocumentButton.Text = "פתיחת מסמך"
+        Me.SettingsButton.Image = CType(resources.GetObject("SettingsButton.Image"), System.Drawing.Image)
+        Me.SettingsButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SettingsButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SettingsButton.Margin = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.SettingsButton.Size = New System.Drawing.Size(94, 36)
+        Me.SettingsButton.Text = "פתיחת מסמך"
         '
         'ToolStripSeparator3
         '
@@ -368,15 +368,15 @@ Partial Class MainForm
     Friend WithEvents MainSplitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents MainToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents StartSearchButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents TopicSearchButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents IndexManagerButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ResultsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents PageSizeComboBox As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PageSizeLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents OpenDocumentButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SettingsButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents HighlightButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ResetSearchButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StopSearchButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents RowContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenWithTextMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileMenuItem As System.Windows.Forms.ToolStripMenuItem

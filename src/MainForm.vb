@@ -36,7 +36,7 @@ Public Class MainForm
         My.Forms.SearchOptions.Show()
     End Sub
 
-    Private Sub TopicSearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopicSearchButton.Click
+    Private Sub IndexManagerButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexManagerButton.Click
         Dim dialog As New IndexManager
         dialog.ShowDialog()
     End Sub
@@ -112,7 +112,7 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OpenDocumentButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDocumentButton.Click
+    Private Sub SettingsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsButton.Click
         My.Forms.חלון_הגדרות.ShowDialog()
     End Sub
 
@@ -141,7 +141,7 @@ Public Class MainForm
         StatusLabel.Text = StatusLabel.Text.Replace("טוען / " & vbCrLf & "‌Loading...", "מחובר, מספר מצטרפים: " & vbCrLf & "227 ")
     End Sub
 
-    Private Sub ResetSearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetSearchButton.Click
+    Private Sub StopSearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopSearchButton.Click
         If MsgBox("טענת חיפוש נראית להיות טענה המכילה מילות חיפוש זהויות לשהייה במחקר שלו כי הם מזוויות את הצורה" & vbCrLf _
         & "< Do you want to load the old search from file or reset to zero? >" & vbCrLf _
         & "לכן מגוף שלישי ]] אבל אני חושב שהמילים המקוריים של המילים המקוריים של [[ " & vbCrLf _

@@ -235,7 +235,7 @@ Friend Class SearchOptions
         End With
         MainForm.StatusProgressBar.Value = Module1.SharedData.Status.PercentDone
         If Module1.SharedData.Status.IsRunning = False Then
-            MainForm.ResetSearchButton.Enabled = False
+            MainForm.StopSearchButton.Enabled = False
             MainForm.StartSearchButton.Enabled = True
             ' Results are shown once IsRunning is False and the list is not empty. Otherwise the timer
             ' stops and the bar drops to 0.
@@ -428,7 +428,7 @@ Friend Class SearchOptions
             Module1.SharedData.Folders = Folders
             Module1.SharedData.Terms = Me.Terms
             Module1.SharedData.StartSearch()
-            MainForm.ResetSearchButton.Enabled = True
+            MainForm.StopSearchButton.Enabled = True
             MainForm.StartSearchButton.Enabled = False
             Module1.SharedData.ContextWidth = CInt(MainForm.PageSizeComboBox.Text)
             Module1.SharedData.Font = My.Settings.גופן_תוצאות

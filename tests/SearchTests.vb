@@ -160,7 +160,7 @@ Public Class SearchTests
         window.AddPrefixesCheckBox.Checked = True
         Boxes(0)(0).Text = "9999"
         Modal(Sub() window.SearchButton.PerformClick())
-        Modal(Sub() main.ResetSearchButton.PerformClick(), DialogResult.Yes)
+        Modal(Sub() main.StopSearchButton.PerformClick(), DialogResult.Yes)
         Assert.That(Module1.SharedData.Interrupt, [Is].True)
         Do While window.SearchTimer.Enabled
             Application.DoEvents()

@@ -25,7 +25,7 @@ Public Class StartTests
         App.Settings.גופן_תוצאות = New Font("Tahoma", 12)
         Module1.SharedData = New Search
         Dim main As New MainForm
-        Dim seen = Modal(Sub() main.OpenDocumentButton.PerformClick(), DialogResult.Cancel)
+        Dim seen = Modal(Sub() main.SettingsButton.PerformClick(), DialogResult.Cancel)
         Assert.That(seen.Single(), [Is].InstanceOf(Of חלון_הגדרות)())
 
         Dim settings As New חלון_הגדרות
@@ -71,7 +71,7 @@ Public Class StartTests
 
     <Test> Public Sub ToolBarOpensIndexManagerAndSearchWindow()
         Dim main As New MainForm
-        Dim seen = Modal(Sub() main.TopicSearchButton.PerformClick(), DialogResult.Cancel)
+        Dim seen = Modal(Sub() main.IndexManagerButton.PerformClick(), DialogResult.Cancel)
         Assert.That(seen.Single(), [Is].InstanceOf(Of IndexManager)())
 
         seen = Modal(Sub() main.StartSearchButton.PerformClick())
